@@ -1,0 +1,55 @@
+Partial Class DashboardNew
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Guna2Button5 As Guna.UI2.WinForms.Guna2Button
+    Friend WithEvents Guna2Button4 As Guna.UI2.WinForms.Guna2Button
+    Friend WithEvents Guna2Button3 As Guna.UI2.WinForms.Guna2Button
+    Public WithEvents pictureBoxProfile As Guna.UI2.WinForms.Guna2CirclePictureBox
+    Friend WithEvents TreeView1 As System.Windows.Forms.TreeView
+    Friend WithEvents forceLogoutTimer As System.Windows.Forms.Timer
+    Private WithEvents Label11 As Label
+    Friend WithEvents updatebtn As Guna.UI2.WinForms.Guna2Button
+    Friend WithEvents licencewarning As PictureBox
+    Public WithEvents Label12 As Label
+    Friend WithEvents LinkLabel3 As LinkLabel
+    Friend WithEvents nextexpirepanel As FlowLayoutPanel
+    Friend WithEvents refreshbutton As Guna.UI2.WinForms.Guna2Button
+    Friend WithEvents ToolTip1 As ToolTip
+    Friend WithEvents Label13 As Label
+    Friend WithEvents Guna2Panel7 As Guna.UI2.WinForms.Guna2Panel
+    Friend WithEvents log_list As ListBox
+    Friend WithEvents btnsendalert As Guna.UI2.WinForms.Guna2Button
+    Private WithEvents log_close_btn As Guna.UI2.WinForms.Guna2Button
+    Private WithEvents download_log As Guna.UI2.WinForms.Guna2Button
+    Private WithEvents clearlog As Guna.UI2.WinForms.Guna2Button
+    Private WithEvents sharelog As Guna.UI2.WinForms.Guna2Button
+    Friend WithEvents LinkLabel4 As LinkLabel
+    Private WithEvents Label15 As Label
+    Private WithEvents Label14 As Label
+    Friend WithEvents btnautosendemail As Guna.UI2.WinForms.Guna2Button
+    Friend WithEvents mytaskpanel As Guna.UI2.WinForms.Guna2Panel
+    Friend WithEvents taskpanelfloat As FlowLayoutPanel
+    Friend WithEvents LinkLabel5 As LinkLabel
+    Private WithEvents Label17 As Label
+    Friend WithEvents Guna2Button7 As Guna.UI2.WinForms.Guna2Button
+    Friend WithEvents Guna2Button8 As Guna.UI2.WinForms.Guna2Button
+    Friend WithEvents mydocpanel As Guna.UI2.WinForms.Guna2Panel
+    Private WithEvents Label18 As Label
+    Friend WithEvents LinkLabel6 As LinkLabel
+    Friend WithEvents uccontrolmain As FlowLayoutPanel
+    Friend WithEvents Guna2VScrollBar1 As Guna.UI2.WinForms.Guna2VScrollBar
+    Friend WithEvents Guna2VScrollBar2 As Guna.UI2.WinForms.Guna2VScrollBar
+    Friend WithEvents netTimer As Timer
+    Friend WithEvents ShowNetBanner As Panel
+    Private WithEvents Label19 As Label
+    Friend WithEvents slowpanel As Panel
+    Private WithEvents Label20 As Label
+    Public WithEvents t1 As Guna.UI2.WinForms.Guna2Panel
+    Public WithEvents t4 As Guna.UI2.WinForms.Guna2Panel
+    Public WithEvents t2 As Guna.UI2.WinForms.Guna2Panel
+    Private WithEvents Guna2Button10 As Guna.UI2.WinForms.Guna2Button
+    Friend WithEvents Guna2Button9 As Guna.UI2.WinForms.Guna2Button
+    Friend WithEvents Guna2Button11 As Guna.UI2.WinForms.Guna2Button
+    Friend WithEvents Guna2Button12 As Guna.UI2.WinForms.Guna2Button
+    Public WithEvents t3 As Guna.UI2.WinForms.Guna2Panel
+End Class

@@ -1,0 +1,29 @@
+Public Class Okvalid
+    ''' <summary>
+    ''' Only stored here. Nothing in this class reads it.
+    ''' </summary>
+    Public Property HealthBookId As Integer
+    Private Sub Okvalid_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+
+    End Sub
+
+    ''' <summary>
+    ''' Held only as label text. Any string is accepted and none is parsed.
+    ''' </summary>
+    Public Property ValidatedDate As String
+        Get
+            Return lblDate.Text
+        End Get
+        Set(value As String)
+            lblDate.Text = value
+        End Set
+    End Property
+
+    Private Sub komentari_Click(sender As Object, e As EventArgs) Handles komentari.Click
+
+    End Sub
+
+    Private Sub btnDelete_Click(sender As Object, e As EventArgs) Handles btnDelete.Click
+
+    End Sub
+End Class

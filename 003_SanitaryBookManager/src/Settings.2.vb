@@ -1,0 +1,270 @@
+Imports System.Text.Json
+Imports System.Net.Http
+Imports System.Globalization
+Imports System.ServiceProcess
+Imports System.Threading
+Imports MySql.Data.MySqlClient
+Imports System.Security.Cryptography
+Imports System.IO
+
+Partial Public Class Settings
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents Label21 As Label
+    Public WithEvents Label22 As Label
+    Public WithEvents Label23 As Label
+    Public WithEvents Label24 As Label
+    Public WithEvents Guna2Button7 As Guna.UI2.WinForms.Guna2Button
+    Public WithEvents tab4 As Guna.UI2.WinForms.Guna2Panel
+    Public WithEvents tab1 As Guna.UI2.WinForms.Guna2Panel
+    Private WithEvents label13da As Label
+    Public WithEvents Label25 As Label
+    Public WithEvents Label26 As Label
+    Public WithEvents chcforupdate As Guna.UI2.WinForms.Guna2Button
+    Public WithEvents Label27 As Label
+    Public WithEvents Guna2Button1 As Guna.UI2.WinForms.Guna2Button
+    Public WithEvents Label30 As Label
+
+    Public Property version As String
+    Public Property url As String
+    Public Property sha256 As String
+    Public Property changelog As String
+    Public Property mandatory As Boolean
+
+    Private Sub edit_back_Click(sender As Object, e As EventArgs) Handles edit_back.Click
+        Dashboard.Opacity = 100
+        Dashboard.Show()
+        Me.Close()
+    End Sub
+    Public Function GetConnectionString() As String
+        ' In local mode each value comes from the registry and falls back to the default given
+        ' here. For example, a missing port gives 3306 and a missing password gives an empty one.
+        If IsLocalDatabase Then
+            Dim server = RegistrySecureSettings.ReadStringSecure("DbServer", "127.0.0.1")
+            Dim port = RegistrySecureSettings.ReadIntSecure("DbPort", 3306)
+            Dim dbname = RegistrySecureSettings.ReadStringSecure("DbName", "demo_records_db")
+            Dim user = RegistrySecureSettings.ReadStringSecure("DbUser", "root")
+            Dim pass = RegistrySecureSettings.ReadStringSecure("DbPassword", "")
+            Dim ssl = RegistrySecureSettings.ReadStringSecure("SslMode", "None")
+
+            Return $"Server={server};Port={port};Database={dbname};Uid={user};Pwd={pass};SslMode={ssl};AllowPublicKeyRetrieval=True;"
+        Else
+            Return "Server=203.0.113.10;Port=3306;Database=demo_records_db;Uid=app_user;Pwd=YOUR_DB_PASSWORD;SslMode=None;AllowPublicKeyRetrieval=True;"
+        End If
+    End Function
+    Private Sub Settings_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        LoadServiceCheckboxStatus()
+        LoadCompanySettings()
+
+        ' The remote-logout block can be edited only in shared-server mode.
+        If IsLocalDatabase Then
+            cbBlockRemote.Enabled = False
+        Else
+            cbBlockRemote.Enabled = True
+        End If
+        Dim connString = "Server=203.0.113.10;Database=demo_records_db;User ID=app_user;Password=YOUR_DB_PASSWORD;SslMode=none;AllowPublicKeyRetrieval=True;"
+
+        Try
+            ' Any connection or query failure is reported, and loading then continues with the
+            ' remaining settings.
+            Using conn As New MySqlConnection(connString)
+                conn.Open()
+                Using cmd As New MySqlCommand("SELECT block_remote_logout FROM users WHERE id = @uid", conn)
+                    cmd.Parameters.AddWithValue("@uid", LoggedInUserID)
+                    Dim result = cmd.ExecuteScalar()
+
+                    ' ExecuteScalar gives Nothing when no row matches the user and DBNull when the
+                    ' column is NULL. In both cases the checkbox keeps its designer state.
+                    If result IsNot Nothing AndAlso Not result Is DBNull.Value Then
+                        ' The flag is raised only while the stored value is copied into the
+                        ' checkbox and is lowered straight after. This lets change handling tell a
+                        ' load from a user click.
+                        isLoadingRemoteBlock = True
+                        ' A numeric column converts as nonzero to True and 0 to False.
+                        cbBlockRemote.Checked = Convert.ToBoolean(result)
+                        isLoadingRemoteBlock = False
+                    End If
+                End Using
+            End Using
+        Catch ex As Exception
+            MessageBox.Show("Error reading remote block setting: " & ex.Message)
+        End Try
+
+        ' The update checkbox and the manual check button both follow the saved update preference.
+        If My.Settings.update = True Then
+            Guna2CheckBox3.Checked = True
+            chcforupdate.Enabled = True
+        Else
+            Guna2CheckBox3.Checked = False
+            chcforupdate.Enabled = False
+        End If
+
+        Label13.Text = "Application version: 1.1.5.24"
+        Label15.Text = "Last update: 14.07.2026"
+
+        ReloadSmtpUiFromRegistry()
+        Dim enabled As Boolean
+        Dim host, user, pass As String
+        Dim port As Integer
+        Dim ssl As Boolean
+        MailConfig.LoadSmtpSettings(enabled, host, port, user, pass, ssl)
+        ' The stored flag is the inverse of this checkbox, so enabled = True leaves "use local
+        ' SMTP" unchecked.
+        chkUseLocalSmtp.Checked = Not enabled
+        txtSmtpHost.Text = host
+        txtSmtpPort.Text = port.ToString()
+        txtSmtpUser.Text = user
+        txtSmtpPass.Text = pass
+        chkSmtpSsl.Checked = ssl
+        ToggleMailInputs(chkUseLocalSmtp.Checked)
+        status_cmb.SelectedIndex = 0
+        txtCustomMessage.Text = My.Settings.CustomSanitaryMessage
+        ' Shows the current length against 500, e.g. a 42-character message gives "42/500".
+        lblCharCount.Text = $"{txtCustomMessage.Text.Length}/500"
+        subtext.Text = My.Settings.CustomSanitaryMessage1
+        lblCharCount1.Text = $"{subtext.Text.Length}/20"
+        txtCompanyName.Text = My.Settings.CompanyName
+        Dim imgPath As String = My.Settings.CompanyLogoPath
+        ' The logo is loaded only when a path is stored and the file still exists. Otherwise the
+        ' preview keeps its designer image.
+        If Not String.IsNullOrEmpty(imgPath) AndAlso File.Exists(imgPath) Then
+            picLogoPreview.Image = Image.FromFile(imgPath)
+        End If
+        ' Runs last, so its choice of which inputs are editable overrides the earlier toggle.
+        ApplySmtpUiState()
+    End Sub
+    Private Sub SetClientInputsState(enable As Boolean)
+        txtSmtpHost.Enabled = enable
+        txtSmtpPort.Enabled = enable
+        txtSmtpUser.Enabled = enable
+        txtSmtpPass.Enabled = enable
+        chkSmtpSsl.Enabled = enable
+        btntestsend.Enabled = enable
+        edit_save.Enabled = enable
+        txtSmtpHost.ReadOnly = Not enable
+        txtSmtpPort.ReadOnly = Not enable
+        txtSmtpUser.ReadOnly = Not enable
+        txtSmtpPass.ReadOnly = Not enable
+    End Sub
+    Private Sub ApplySmtpUiState()
+        Dim localEnabled As Boolean = chkUseLocalSmtp.Checked
+
+        SetClientInputsState(localEnabled)
+
+        ' Set after SetClientInputsState so that saving and test sending stay available whichever
+        ' mode is chosen.
+        edit_save.Enabled = True
+        btntestsend.Enabled = True
+    End Sub
+    ''' <summary>
+    ''' Checks are skipped entirely when the local checkbox is ticked. Otherwise the host and user
+    ''' must not be blank and the port must parse to a positive integer. The password may be empty.
+    ''' Focus moves to the first field that fails.
+    ''' </summary>
+    Private Function ValidateClientSmtpInputs() As Boolean
+        If chkUseLocalSmtp.Checked Then
+            Return True
+        End If
+        If String.IsNullOrWhiteSpace(txtSmtpHost.Text) Then
+            MessageBox.Show("Enter SMTP Host (client mode).", "Error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            txtSmtpHost.Focus()
+            Return False
+        End If
+        Dim port As Integer
+        If Not Integer.TryParse(txtSmtpPort.Text, port) OrElse port <= 0 Then
+            MessageBox.Show("Enter valid SMTP Port (client mode).", "Error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            txtSmtpPort.Focus()
+            Return False
+        End If
+        If String.IsNullOrWhiteSpace(txtSmtpUser.Text) Then
+            MessageBox.Show("Enter SMTP Username (client mode).", "Error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            txtSmtpUser.Focus()
+            Return False
+        End If
+        Return True
+    End Function
+    ''' <summary>
+    ''' Built once when the form is created, so it reflects IsLocalDatabase at that moment and does
+    ''' not follow later changes to it.
+    ''' </summary>
+    Private ReadOnly cs As String = GetConnectionString()
+    Private isLoadingRemoteBlock As Boolean = False
+    Private _loadingServiceSettings As Boolean = False
+    Private Sub ToggleSmtpInputs(enable As Boolean)
+        txtSmtpHost.Enabled = enable
+        txtSmtpPort.Enabled = enable
+        txtSmtpUser.Enabled = enable
+        txtSmtpPass.Enabled = enable
+    End Sub
+    ''' <summary>
+    ''' The UI culture must be set before InitializeComponent so that localized resources load in
+    ''' the saved language. Any value other than "en", including an empty one, gives "sr".
+    ''' </summary>
+    Public Sub New()
+        Dim savedLang As String = My.Settings.Language
+
+        If savedLang = "en" Then
+            Thread.CurrentThread.CurrentUICulture = New CultureInfo("en")
+        Else
+            Thread.CurrentThread.CurrentUICulture = New CultureInfo("sr")
+        End If
+
+        InitializeComponent()
+    End Sub
+    Private Sub txtCustomMessage_TextChanged(sender As Object, e As EventArgs)
+        Dim left As Integer = txtCustomMessage.Text.Length
+        lblCharCount.Text = $"{left}/500"
+
+        My.Settings.CustomSanitaryMessage = txtCustomMessage.Text
+        My.Settings.Save()
+    End Sub
+
+    Private Sub Guna2Button2_Click(sender As Object, e As EventArgs) Handles Guna2Button2.Click
+        Me.Close()
+    End Sub
+
+    Private Sub Guna2Button1_Click(sender As Object, e As EventArgs)
+        mailmessage.Visible = True
+    End Sub
+
+    Private Sub Guna2Button3_Click(sender As Object, e As EventArgs) Handles Guna2Button3.Click
+        mailmessage.Visible = False
+    End Sub
+
+    ''' <summary>
+    ''' Every keystroke writes the message to the user settings on disk.
+    ''' </summary>
+    Private Sub txtCustomMessage_TextChanged_1(sender As Object, e As EventArgs) Handles txtCustomMessage.TextChanged
+        Dim left As Integer = txtCustomMessage.Text.Length
+        lblCharCount.Text = $"{left}/500"
+
+        My.Settings.CustomSanitaryMessage = txtCustomMessage.Text
+        My.Settings.Save()
+    End Sub
+
+    Private Sub subtext_TextChanged(sender As Object, e As EventArgs) Handles subtext.TextChanged, txtCompanyName.TextChanged
+    End Sub
+    Private Sub btnBrowseLogo_Click(sender As Object, e As EventArgs) Handles btnBrowseLogo.Click
+        Using ofd As New OpenFileDialog()
+            ofd.Title = "Select logo"
+            ofd.Filter = "Image Files|*.jpg;*.jpeg;*.png;*.bmp;*.gif"
+            If ofd.ShowDialog() = DialogResult.OK Then
+                Dim fi As New FileInfo(ofd.FileName)
+                ' 5 * 1024 * 1024 = 5,242,880 bytes. A file of exactly that size is accepted.
+                If fi.Length > 5 * 1024 * 1024 Then
+                    MessageBox.Show("Image must be smaller than 5 MB.", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                    Return
+                End If
+
+                ' The bytes are held in memory and the preview is built from them rather than from
+                ' the file path.
+                selectedImageBytes = File.ReadAllBytes(ofd.FileName)
+                Using ms As New MemoryStream(selectedImageBytes)
+                    picLogoPreview.Image = Image.FromStream(ms)
+                End Using
+                picLogoPreview.SizeMode = PictureBoxSizeMode.Zoom
+            End If
+        End Using
+
+    End Sub
+End Class

@@ -1,0 +1,187 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class UCRecord
+    Inherits System.Windows.Forms.UserControl
+
+    'UserControl overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(UCRecord))
+        Me.lblDate = New System.Windows.Forms.Label()
+        Me.lblTitle = New System.Windows.Forms.Label()
+        Me.lblStatus = New System.Windows.Forms.Label()
+        Me.lblPriority = New System.Windows.Forms.Label()
+        Me.btnMore = New Guna.UI2.WinForms.Guna2Button()
+        Me.lblfile = New System.Windows.Forms.Label()
+        Me.lblNotes = New System.Windows.Forms.Label()
+        Me.lblOperater = New System.Windows.Forms.Label()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.Panel1 = New System.Windows.Forms.Panel()
+        Me.SuspendLayout()
+        '
+        'lblDate
+        '
+        Me.lblDate.BackColor = System.Drawing.Color.Transparent
+        Me.lblDate.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.lblDate.ForeColor = System.Drawing.SystemColors.ControlDarkDark
+        Me.lblDate.Location = New System.Drawing.Point(218, 25)
+        Me.lblDate.Name = "lblDate"
+        Me.lblDate.Size = New System.Drawing.Size(105, 28)
+        Me.lblDate.TabIndex = 128
+        Me.lblDate.Text = "File attached"
+        Me.lblDate.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lblTitle
+        '
+        Me.lblTitle.BackColor = System.Drawing.Color.Transparent
+        Me.lblTitle.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.lblTitle.ForeColor = System.Drawing.SystemColors.ControlDarkDark
+        Me.lblTitle.Location = New System.Drawing.Point(23, 25)
+        Me.lblTitle.Name = "lblTitle"
+        Me.lblTitle.Size = New System.Drawing.Size(189, 28)
+        Me.lblTitle.TabIndex = 129
+        Me.lblTitle.Text = "Priority"
+        Me.lblTitle.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lblStatus
+        '
+        Me.lblStatus.BackColor = System.Drawing.Color.Transparent
+        Me.lblStatus.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.lblStatus.ForeColor = System.Drawing.SystemColors.ControlDarkDark
+        Me.lblStatus.Location = New System.Drawing.Point(338, 25)
+        Me.lblStatus.Name = "lblStatus"
+        Me.lblStatus.Size = New System.Drawing.Size(105, 28)
+        Me.lblStatus.TabIndex = 128
+        Me.lblStatus.Text = "File attached"
+        Me.lblStatus.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lblPriority
+        '
+        Me.lblPriority.BackColor = System.Drawing.Color.Transparent
+        Me.lblPriority.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.lblPriority.ForeColor = System.Drawing.SystemColors.ControlDarkDark
+        Me.lblPriority.Location = New System.Drawing.Point(462, 25)
+        Me.lblPriority.Name = "lblPriority"
+        Me.lblPriority.Size = New System.Drawing.Size(105, 28)
+        Me.lblPriority.TabIndex = 128
+        Me.lblPriority.Text = "File attached"
+        Me.lblPriority.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'btnMore
+        '
+        Me.btnMore.BorderRadius = 5
+        Me.btnMore.DisabledState.BorderColor = System.Drawing.Color.DarkGray
+        Me.btnMore.DisabledState.CustomBorderColor = System.Drawing.Color.DarkGray
+        Me.btnMore.DisabledState.FillColor = System.Drawing.Color.FromArgb(CType(CType(169, Byte), Integer), CType(CType(169, Byte), Integer), CType(CType(169, Byte), Integer))
+        Me.btnMore.DisabledState.ForeColor = System.Drawing.Color.FromArgb(CType(CType(141, Byte), Integer), CType(CType(141, Byte), Integer), CType(CType(141, Byte), Integer))
+        Me.btnMore.FillColor = System.Drawing.Color.Gray
+        Me.btnMore.Font = New System.Drawing.Font("Segoe UI", 9.0!)
+        Me.btnMore.ForeColor = System.Drawing.Color.White
+        Me.btnMore.Image = CType(resources.GetObject("btnMore.Image"), System.Drawing.Image)
+        Me.btnMore.Location = New System.Drawing.Point(732, 25)
+        Me.btnMore.Name = "btnMore"
+        Me.btnMore.Size = New System.Drawing.Size(90, 30)
+        Me.btnMore.TabIndex = 150
+        Me.btnMore.Text = "Open"
+        '
+        'lblfile
+        '
+        Me.lblfile.BackColor = System.Drawing.Color.Transparent
+        Me.lblfile.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.lblfile.ForeColor = System.Drawing.SystemColors.ControlDarkDark
+        Me.lblfile.Location = New System.Drawing.Point(573, 25)
+        Me.lblfile.Name = "lblfile"
+        Me.lblfile.Size = New System.Drawing.Size(105, 28)
+        Me.lblfile.TabIndex = 128
+        Me.lblfile.Text = "File attached"
+        Me.lblfile.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lblNotes
+        '
+        Me.lblNotes.BackColor = System.Drawing.Color.Transparent
+        Me.lblNotes.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.lblNotes.ForeColor = System.Drawing.SystemColors.ControlDarkDark
+        Me.lblNotes.Location = New System.Drawing.Point(555, 50)
+        Me.lblNotes.Name = "lblNotes"
+        Me.lblNotes.Size = New System.Drawing.Size(105, 28)
+        Me.lblNotes.TabIndex = 128
+        Me.lblNotes.Text = "File attached"
+        Me.lblNotes.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lblOperater
+        '
+        Me.lblOperater.BackColor = System.Drawing.Color.Transparent
+        Me.lblOperater.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.lblOperater.ForeColor = System.Drawing.SystemColors.ControlDarkDark
+        Me.lblOperater.Location = New System.Drawing.Point(444, 50)
+        Me.lblOperater.Name = "lblOperater"
+        Me.lblOperater.Size = New System.Drawing.Size(105, 28)
+        Me.lblOperater.TabIndex = 128
+        Me.lblOperater.Text = "File attached"
+        Me.lblOperater.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'Label1
+        '
+        Me.Label1.BackColor = System.Drawing.Color.Transparent
+        Me.Label1.Font = New System.Drawing.Font("Segoe UI", 21.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.Label1.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
+        Me.Label1.Location = New System.Drawing.Point(20, 0)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(213, 78)
+        Me.Label1.TabIndex = 128
+        Me.Label1.Text = "File attached"
+        Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'Panel1
+        '
+        Me.Panel1.Location = New System.Drawing.Point(0, 0)
+        Me.Panel1.Name = "Panel1"
+        Me.Panel1.Size = New System.Drawing.Size(867, 78)
+        Me.Panel1.TabIndex = 151
+        '
+        'UCRecord
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.Controls.Add(Me.Panel1)
+        Me.Controls.Add(Me.btnMore)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.lblOperater)
+        Me.Controls.Add(Me.lblNotes)
+        Me.Controls.Add(Me.lblfile)
+        Me.Controls.Add(Me.lblPriority)
+        Me.Controls.Add(Me.lblStatus)
+        Me.Controls.Add(Me.lblDate)
+        Me.Controls.Add(Me.lblTitle)
+        Me.Name = "UCRecord"
+        Me.Size = New System.Drawing.Size(842, 78)
+        Me.ResumeLayout(False)
+
+    End Sub
+    Public WithEvents lblDate As Label
+    Public WithEvents lblTitle As Label
+    Public WithEvents lblStatus As Label
+    Public WithEvents lblPriority As Label
+    Friend WithEvents btnMore As Guna.UI2.WinForms.Guna2Button
+    Public WithEvents lblfile As Label
+    Public WithEvents lblNotes As Label
+    Public WithEvents lblOperater As Label
+    Public WithEvents Label1 As Label
+    Friend WithEvents Panel1 As Panel
+End Class

@@ -1,0 +1,83 @@
+Public Class UC_ClinicalFindingRow
+    Public Event DeleteRequested(sender As Object, e As EventArgs)
+    Public Sub New()
+
+        ' This call is required by the designer.
+        InitializeComponent()
+
+        ' Add any initialization after the InitializeComponent() call.
+        cmbClinicalFinding.Items.Clear()
+        cmbClinicalFinding.Items.Add("Not established")
+        cmbClinicalFinding.Items.Add("Established")
+        cmbClinicalFinding.Items.Add("Pending")
+
+        ' A new row starts at "Not established", so ClinicalFinding is never empty before the user
+        ' picks.
+        cmbClinicalFinding.SelectedIndex = 0
+    End Sub
+
+    ' Property to get/set disease name
+    Public Property DiseaseName As String
+        Get
+            ' Getters trim, so a value read back can differ from the one set.
+            Return txtDisease.Text.Trim()
+        End Get
+        Set(value As String)
+            txtDisease.Text = value
+        End Set
+    End Property
+
+    ' Property to get/set clinical finding
+    Public Property ClinicalFinding As String
+        Get
+            Return cmbClinicalFinding.Text.Trim()
+        End Get
+        Set(value As String)
+            ' FindStringExact ignores case, so "established" still selects the "Established" item.
+            Dim index As Integer = cmbClinicalFinding.FindStringExact(value)
+            If index >= 0 Then
+                cmbClinicalFinding.SelectedIndex = index
+            Else
+                ' Value is not in the list: set the text directly
+                cmbClinicalFinding.Text = value
+            End If
+        End Set
+    End Property
+
+    ' Property to get/set notes
+    Public Property NotesValue As String
+        Get
+            Return txtClinicalNotes.Text.Trim()
+        End Get
+        Set(value As String)
+            txtClinicalNotes.Text = value
+        End Set
+    End Property
+
+    Private Sub btnDelete_Click(sender As Object, e As EventArgs) Handles btnDelete.Click
+        ' The row does not remove itself; the parent must handle this and remove the sender.
+        RaiseEvent DeleteRequested(Me, EventArgs.Empty)
+    End Sub
+
+    Private Sub Guna2Panel3_Paint(sender As Object, e As PaintEventArgs) Handles Guna2Panel3.Paint
+
+    End Sub
+
+    Private Sub UC_ClinicalFindingRow_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+
+    End Sub
+
+    Public Sub SetReadOnlyMode()
+        ' Disable editing but keep the same appearance
+        txtDisease.ReadOnly = True
+        txtClinicalNotes.ReadOnly = True
+
+        ' Disable combo box
+        cmbClinicalFinding.Enabled = False
+        ' Hiding the button stops DeleteRequested from being raised; nothing here undoes read-only
+        ' mode.
+        btnDelete.Visible = False
+    End Sub
+
+
+End Class
