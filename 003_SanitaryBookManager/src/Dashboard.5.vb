@@ -6,7 +6,6 @@ Imports MySql.Data.MySqlClient
 Partial Public Class Dashboard
     Inherits System.Windows.Forms.Form
 
-    Public Property DashboardRef As Dashboard
     Private Sub Guna2Button9_Click(sender As Object, e As EventArgs) Handles Guna2Button9.Click
         Dim sfd As New SaveFileDialog()
         sfd.Filter = "PDF files (*.pdf)|*.pdf"

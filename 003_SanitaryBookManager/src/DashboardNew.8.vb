@@ -12,15 +12,6 @@ Imports System.IO.Compression
 Partial Public Class DashboardNew
     Inherits Form
 
-    Partial Private Class PdfSanitaryBookRow
-        Public Property FullName As String
-        Public Property StartDate As String
-        Public Property EndDate As String
-        Public Property Email As String
-        Public Property StatusKey As String
-        Public Property StatusText As String
-    End Class
-
     ''' <summary>
     ''' Page event for report PDFs. Each page gets a full-page background fill, then a footer rule
     ''' with the organization name on the left and the page number on the right.

@@ -17,12 +17,6 @@ Partial Public Class WaterAnalisisNew
     Private WithEvents Label71 As Label
     Private WithEvents Label54 As Label
 
-    Public Property EditMode As Boolean
-    Public Property EditId As Integer
-
-    Public Property CurrentDocumentType As String
-    Public Property DocumentType As String
-
     ' --------------------------------------------------
     ' SAVE (INSERT)
     ' --------------------------------------------------

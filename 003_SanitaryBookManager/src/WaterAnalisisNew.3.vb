@@ -5,9 +5,6 @@ Partial Public Class WaterAnalisisNew
 
     ' za slučaj da form prima dodatne info (npr. koju vrstu dokumenta pokušavamo dodati)
 
-    Public Property EditId As Integer
-    Public Property CurrentDocumentType As String
-
     ''' <summary>
     ''' Fills the water-analysis fields from the row whose id is EditId. If no row matches, the
     ''' controls keep their current values.
