@@ -262,17 +262,12 @@ VALUES
         panelToShow.BringToFront()
     End Sub
 
-    Private Sub WaterAnalisisNew_Load(sender As Object, e As EventArgs)
+    Private Sub WaterAnalisisNew_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         operatortxt.Text = LoggedInDisplayName
 
         hdatetimepicker.Value = DateTime.Now
         dtSample.Value = DateTime.Now
         recort_datapicker.Value = DateTime.Now
-
-        ' Existing data is loaded only when edit mode is set and EditId is a positive id.
-        If EditMode AndAlso EditId > 0 Then
-            LoadForEdit()
-        End If
 
         dtSample.Value = Date.Today
 
@@ -310,6 +305,11 @@ VALUES
         hdatetimepicker.Value = DateTime.Now
         dtSample.Value = DateTime.Now
         dtValidUntil.Value = DateTime.Now
+
+        ' Existing data is loaded only when edit mode is set and EditId is a positive id.
+        If EditMode AndAlso EditId > 0 Then
+            LoadForEdit()
+        End If
 
     End Sub
 
