@@ -94,7 +94,7 @@ Partial Public Class Dashboard
         lblUserName.Text = LoggedInFullName
 
         ' Učitaj sve zaposlenike u ListBox
-        If My.Settings.IsDatabaseLocal Then
+        If My.Settings.ad Then
             Module1.IsLocalDatabase = True
             LoadEmployeesLocal()
             ' Prikaz broja subjekata
