@@ -63,4 +63,16 @@ Partial Class Form1
     Friend WithEvents txtAdRequiredGroup As Guna.UI2.WinForms.Guna2TextBox
     Friend WithEvents txtAdServicePass As Guna.UI2.WinForms.Guna2TextBox
     Friend WithEvents Guna2Button3 As Guna.UI2.WinForms.Guna2Button
+    Private components As System.ComponentModel.IContainer
+    Friend WithEvents bck_btn1 As Guna.UI2.WinForms.Guna2Button
+    Friend WithEvents setdatabase_btn As Guna.UI2.WinForms.Guna2Button
+    Private WithEvents Label25 As Label
+    Friend WithEvents Guna2Button5 As Guna.UI2.WinForms.Guna2Button
+    Friend WithEvents txt_firstname As Guna.UI2.WinForms.Guna2TextBox
+    Friend WithEvents txt_lastname As Guna.UI2.WinForms.Guna2TextBox
+    Friend WithEvents txt_email As Guna.UI2.WinForms.Guna2TextBox
+    Friend WithEvents txt_password As Guna.UI2.WinForms.Guna2TextBox
+    Friend WithEvents txt_confirm_pwd As Guna.UI2.WinForms.Guna2TextBox
+    Friend WithEvents txtPasswordnew As Guna.UI2.WinForms.Guna2TextBox
+    Friend WithEvents cmbmail As Guna.UI2.WinForms.Guna2TextBox
 End Class
