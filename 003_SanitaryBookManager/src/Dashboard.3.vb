@@ -176,7 +176,7 @@ Partial Public Class Dashboard
     ' Export functions
     Private Sub ExportFlowPanelToPdf(path As String)
         ' Create document in A4 size
-        Dim doc As New Document(PageSize.A4, 40, 40, 40, 40)
+        Dim doc As New Document(iTextSharp.text.PageSize.A4, 40, 40, 40, 40)
         ' FileMode.Create overwrites an existing file at the chosen path.
         Dim writer As PdfWriter = PdfWriter.GetInstance(doc, New FileStream(path, FileMode.Create))
         doc.Open()
@@ -198,7 +198,7 @@ Partial Public Class Dashboard
         Dim headers As String() = {"Full name", "Start date", "End date", "Email"}
         For Each headerText As String In headers
             Dim cell As New PdfPCell(New Phrase(headerText, headerFont))
-            cell.BackgroundColor = BaseColor.LIGHT_GRAY
+            cell.BackgroundColor = BaseColor.LightGray
             cell.HorizontalAlignment = Element.ALIGN_CENTER
             cell.Padding = 5
             table.AddCell(cell)

@@ -40,7 +40,7 @@ Partial Public Class Dashboard
             Dim headers() As String = {"Full name", "Start date", "End date", "Email"}
             For Each col In headers
                 Dim header As New iTextSharp.text.pdf.PdfPCell(New iTextSharp.text.Phrase(col, headerFont))
-                header.BackgroundColor = BaseColor.LIGHT_GRAY
+                header.BackgroundColor = BaseColor.LightGray
                 header.HorizontalAlignment = iTextSharp.text.pdf.PdfPCell.ALIGN_CENTER
                 header.Padding = 5
                 pdfTable.AddCell(header)

@@ -544,7 +544,7 @@ Partial Public Class DashboardNew
         ' headers must stay in the same order as the four AddCell calls per control below.
         For Each text As String In {"Full name", "Start date", "End date", "Email"}
             Dim cell As New PdfPCell(New Phrase(text, headerFont))
-            cell.BackgroundColor = BaseColor.LIGHT_GRAY
+            cell.BackgroundColor = BaseColor.LightGray
             cell.HorizontalAlignment = Element.ALIGN_CENTER
             cell.Padding = 5
             pdfTable.AddCell(cell)

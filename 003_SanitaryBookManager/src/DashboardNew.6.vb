@@ -81,7 +81,7 @@ Partial Public Class DashboardNew
             Dim filePath As String = pdfJob.FileName
 
             Try
-                Dim pdfDoc As New Document(PageSize.A4, 40, 40, 40, 40)
+                Dim pdfDoc As New Document(iTextSharp.text.PageSize.A4, 40, 40, 40, 40)
                 ' FileMode.Create overwrites an existing file at the chosen path without asking.
                 Dim writer = PdfWriter.GetInstance(pdfDoc, New FileStream(filePath, FileMode.Create))
                 pdfDoc.Open()
@@ -104,7 +104,7 @@ Partial Public Class DashboardNew
                 ' row, four per row.
                 For Each h In headers
                     Dim cell As New PdfPCell(New Phrase(h, headFont)) With {
-                        .BackgroundColor = BaseColor.LIGHT_GRAY,
+                        .BackgroundColor = BaseColor.LightGray,
                         .HorizontalAlignment = Element.ALIGN_CENTER,
                         .Padding = 5
                     }
@@ -149,7 +149,7 @@ Partial Public Class DashboardNew
             Dim filePath As String = pdfJob.FileName
 
             Try
-                Dim pdfDoc As New Document(PageSize.A4, 40, 40, 40, 40)
+                Dim pdfDoc As New Document(iTextSharp.text.PageSize.A4, 40, 40, 40, 40)
                 Dim writer = PdfWriter.GetInstance(pdfDoc, New FileStream(filePath, FileMode.Create))
                 pdfDoc.Open()
 
@@ -167,7 +167,7 @@ Partial Public Class DashboardNew
                 Dim headers As String() = {"Full name", "Start date", "End date", "Email"}
                 For Each h In headers
                     Dim cell As New PdfPCell(New Phrase(h, headFont)) With {
-                        .BackgroundColor = BaseColor.LIGHT_GRAY,
+                        .BackgroundColor = BaseColor.LightGray,
                         .HorizontalAlignment = Element.ALIGN_CENTER,
                         .Padding = 5
                     }
@@ -207,7 +207,7 @@ Partial Public Class DashboardNew
             Dim filePath As String = pdfJob.FileName
 
             Try
-                Dim pdfDoc As New Document(PageSize.A4, 40, 40, 40, 40)
+                Dim pdfDoc As New Document(iTextSharp.text.PageSize.A4, 40, 40, 40, 40)
                 Dim writer = PdfWriter.GetInstance(pdfDoc, New FileStream(filePath, FileMode.Create))
                 pdfDoc.Open()
 
@@ -228,7 +228,7 @@ Partial Public Class DashboardNew
                 Dim headers As String() = {"Full name", "Start date", "End date", "Status", "Email"}
                 For Each h In headers
                     Dim cell As New PdfPCell(New Phrase(h, headFont)) With {
-                    .BackgroundColor = BaseColor.LIGHT_GRAY,
+                    .BackgroundColor = BaseColor.LightGray,
                     .HorizontalAlignment = Element.ALIGN_CENTER,
                     .Padding = 5
                 }

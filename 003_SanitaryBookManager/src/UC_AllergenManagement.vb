@@ -1496,22 +1496,22 @@ Public Class UC_AllergenManagement
                     pdfDoc.Open()
 
                     Dim titleFont As New iTextSharp.text.Font(
-                    iTextSharp.text.Font.FontFamily.HELVETICA,
+                    iTextSharp.text.Font.HELVETICA,
                     16,
                     iTextSharp.text.Font.BOLD)
 
                     Dim textFont As New iTextSharp.text.Font(
-                    iTextSharp.text.Font.FontFamily.HELVETICA,
+                    iTextSharp.text.Font.HELVETICA,
                     8,
                     iTextSharp.text.Font.NORMAL)
 
                     Dim headerFont As New iTextSharp.text.Font(
-                    iTextSharp.text.Font.FontFamily.HELVETICA,
+                    iTextSharp.text.Font.HELVETICA,
                     8,
                     iTextSharp.text.Font.BOLD)
 
                     Dim cellFont As New iTextSharp.text.Font(
-                    iTextSharp.text.Font.FontFamily.HELVETICA,
+                    iTextSharp.text.Font.HELVETICA,
                     7,
                     iTextSharp.text.Font.NORMAL)
 

@@ -359,10 +359,10 @@ Partial Public Class UC_Cleaning
                     PdfWriter.GetInstance(doc, pdfStream)
                     doc.Open()
 
-                    Dim titleFont = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 16, iTextSharp.text.Font.BOLD)
-                    Dim headerFont = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 8, iTextSharp.text.Font.NORMAL)
-                    Dim headerBold = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 8, iTextSharp.text.Font.BOLD)
-                    Dim cellFont = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 7, iTextSharp.text.Font.NORMAL)
+                    Dim titleFont = New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 16, iTextSharp.text.Font.BOLD)
+                    Dim headerFont = New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 8, iTextSharp.text.Font.NORMAL)
+                    Dim headerBold = New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 8, iTextSharp.text.Font.BOLD)
+                    Dim cellFont = New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 7, iTextSharp.text.Font.NORMAL)
 
                     Dim titleParagraph As New Paragraph(title, titleFont) With {.Alignment = Element.ALIGN_CENTER,
                                                                                 .SpacingAfter = 8

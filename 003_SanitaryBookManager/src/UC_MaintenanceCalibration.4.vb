@@ -745,22 +745,22 @@ Partial Public Class UC_MaintenanceCalibration
                     doc.Open()
 
                     Dim titleFont As New iTextSharp.text.Font(
-                    iTextSharp.text.Font.FontFamily.HELVETICA,
+                    iTextSharp.text.Font.HELVETICA,
                     16,
                     iTextSharp.text.Font.BOLD)
 
                     Dim subFont As New iTextSharp.text.Font(
-                    iTextSharp.text.Font.FontFamily.HELVETICA,
+                    iTextSharp.text.Font.HELVETICA,
                     8,
                     iTextSharp.text.Font.NORMAL)
 
                     Dim headerFont As New iTextSharp.text.Font(
-                    iTextSharp.text.Font.FontFamily.HELVETICA,
+                    iTextSharp.text.Font.HELVETICA,
                     8,
                     iTextSharp.text.Font.BOLD)
 
                     Dim cellFont As New iTextSharp.text.Font(
-                    iTextSharp.text.Font.FontFamily.HELVETICA,
+                    iTextSharp.text.Font.HELVETICA,
                     7,
                     iTextSharp.text.Font.NORMAL)
 
