@@ -40,7 +40,7 @@ Public Class Add_Employee
     ''' Local mode reads each value through RegistrySecureSettings with a fallback default.
     ''' Otherwise a fixed remote connection string is returned.
     ''' </summary>
-    Public Function GetConnectionString() As String
+    Public Function GetFormConnectionString() As String
         If IsLocalDatabase Then
             Dim server As String = RegistrySecureSettings.ReadStringSecure("DbServer", "127.0.0.1")
             Dim port As Integer = RegistrySecureSettings.ReadIntSecure("DbPort", 3306)
@@ -50,7 +50,7 @@ Public Class Add_Employee
             Dim sslMode As String = RegistrySecureSettings.ReadStringSecure("SslMode", "None")
             Return String.Format("Server={0};Port={1};Database={2};Uid={3};Pwd={4};SslMode={5};AllowPublicKeyRetrieval=True;", server, port, database, user, password, sslMode)
         Else
-            Return "Server=203.0.113.10;Port=3306;Database=obvevan_healty_book;Uid=obvevan_admin;Pwd=<DB_PASSWORD>;SslMode=None;AllowPublicKeyRetrieval=True;"
+            Return "Server=" & My.Settings.GlobalServer & ";Port=3306;Database=obvevan_healty_book;Uid=obvevan_admin;Pwd=<DB_PASSWORD>;SslMode=None;AllowPublicKeyRetrieval=True;"
         End If
     End Function
 
@@ -150,7 +150,7 @@ Public Class Add_Employee
     End Sub
 
     Private Sub insert_btn_Click(sender As Object, e As EventArgs)
-        Dim DbServer As String = RegistrySecureSettings.ReadStringSecure("DbServer", "203.0.113.10")
+        Dim DbServer As String = RegistrySecureSettings.ReadStringSecure("DbServer", My.Settings.GlobalServer)
         Dim DbPort As Integer = RegistrySecureSettings.ReadIntSecure("DbPort", 3306)
         Dim DbName As String = RegistrySecureSettings.ReadStringSecure("DbName", "obvevan_healty_book")
         Dim DbUser As String = RegistrySecureSettings.ReadStringSecure("DbUser", "obvevan_admin")

@@ -26,7 +26,7 @@ Partial Public Class Dashboard
     ''' fixed remote string that requires SSL is used. AllowPublicKeyRetrieval lets the MySQL
     ''' connector fetch the server's RSA key when logging in without SSL.
     ''' </summary>
-    Public Function GetConnectionString() As String
+    Public Function GetFormConnectionString() As String
 
         If IsLocalDatabase Then
             Dim dbServer As String = RegistrySecureSettings.ReadStringSecure("DbServer", "127.0.0.1")
@@ -38,7 +38,7 @@ Partial Public Class Dashboard
 
             Return $"Server={dbServer};Port={dbPort};Database={dbName};Uid={dbUser};Pwd={dbPassword};SslMode={sslMode};AllowPublicKeyRetrieval=True;"
         Else
-            Return $"Server=203.0.113.10;Port=3306;Database=obvevan_healty_book;Uid=obvevan_admin;Pwd=YOUR_DB_PASSWORD;SslMode=Required;AllowPublicKeyRetrieval=True;"
+            Return $"Server={My.Settings.GlobalServer};Port=3306;Database=obvevan_healty_book;Uid=obvevan_admin;Pwd=YOUR_DB_PASSWORD;SslMode=Required;AllowPublicKeyRetrieval=True;"
         End If
     End Function
     ''' <summary>
@@ -64,7 +64,7 @@ Partial Public Class Dashboard
     Private Sub LoadEmployeesLocal()
         database_load.Controls.Clear()
         linkLabel2da.Visible = True
-        Dim dbServer As String = RegistrySecureSettings.ReadStringSecure("DbServer", "203.0.113.10")
+        Dim dbServer As String = RegistrySecureSettings.ReadStringSecure("DbServer", My.Settings.GlobalServer)
         Dim dbPort As Integer = RegistrySecureSettings.ReadIntSecure("DbPort", 3306)
         Dim dbName As String = RegistrySecureSettings.ReadStringSecure("DbName", "obvevan_healty_book")
         Dim dbUser As String = RegistrySecureSettings.ReadStringSecure("DbUser", "obvevan_admin")
@@ -216,7 +216,7 @@ Partial Public Class Dashboard
     ''' </summary>
     Private Sub LoadFailedSanitary(hbId As Integer)
 
-        Dim dbServer As String = RegistrySecureSettings.ReadStringSecure("DbServer", "203.0.113.10")
+        Dim dbServer As String = RegistrySecureSettings.ReadStringSecure("DbServer", My.Settings.GlobalServer)
         Dim dbPort As Integer = RegistrySecureSettings.ReadIntSecure("DbPort", 3306)
         Dim dbName As String = RegistrySecureSettings.ReadStringSecure("DbName", "obvevan_healty_book")
         Dim dbUser As String = RegistrySecureSettings.ReadStringSecure("DbUser", "obvevan_admin")

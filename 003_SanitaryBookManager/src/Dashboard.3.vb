@@ -20,7 +20,7 @@ Partial Public Class Dashboard
         ' 🔹 MySQL veza
 
 
-        Dim serverAddress As String = RegistrySecureSettings.ReadStringSecure("DbServer", "203.0.113.10")
+        Dim serverAddress As String = RegistrySecureSettings.ReadStringSecure("DbServer", My.Settings.GlobalServer)
         Dim port As Integer = RegistrySecureSettings.ReadIntSecure("DbPort", 3306)
         Dim dbName As String = RegistrySecureSettings.ReadStringSecure("DbName", "obvevan_healty_book")
         Dim dbUser As String = RegistrySecureSettings.ReadStringSecure("DbUser", "obvevan_admin")
@@ -267,7 +267,7 @@ Partial Public Class Dashboard
     Private Sub LoadPictureFromDatabase(fullName As String)
 
 
-        Dim serverAddress As String = RegistrySecureSettings.ReadStringSecure("DbServer", "203.0.113.10")
+        Dim serverAddress As String = RegistrySecureSettings.ReadStringSecure("DbServer", My.Settings.GlobalServer)
         Dim port As Integer = RegistrySecureSettings.ReadIntSecure("DbPort", 3306)
         Dim dbName As String = RegistrySecureSettings.ReadStringSecure("DbName", "obvevan_healty_book")
         Dim dbUser As String = RegistrySecureSettings.ReadStringSecure("DbUser", "obvevan_admin")
@@ -429,7 +429,7 @@ Partial Public Class Dashboard
 
     Private Sub LoadPictureForEdit(picBox As PictureBox, fullName As String)
 
-        Dim serverAddress As String = RegistrySecureSettings.ReadStringSecure("DbServer", "203.0.113.10")
+        Dim serverAddress As String = RegistrySecureSettings.ReadStringSecure("DbServer", My.Settings.GlobalServer)
         Dim port As Integer = RegistrySecureSettings.ReadIntSecure("DbPort", 3306)
         Dim dbName As String = RegistrySecureSettings.ReadStringSecure("DbName", "obvevan_healty_book")
         Dim dbUser As String = RegistrySecureSettings.ReadStringSecure("DbUser", "obvevan_admin")

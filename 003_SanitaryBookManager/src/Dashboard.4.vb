@@ -244,7 +244,7 @@ Partial Public Class Dashboard
     ''' forms are closed, and the application restarts.
     ''' </summary>
     Private Sub guna2Button7_Click(sender As Object, e As EventArgs) Handles guna2Button7.Click
-        Dim server As String = RegistrySecureSettings.ReadStringSecure("DbServer", "203.0.113.10")
+        Dim server As String = RegistrySecureSettings.ReadStringSecure("DbServer", My.Settings.GlobalServer)
         Dim port As Integer = RegistrySecureSettings.ReadIntSecure("DbPort", 3306)
         Dim database As String = RegistrySecureSettings.ReadStringSecure("DbName", "obvevan_healty_book")
         Dim username As String = RegistrySecureSettings.ReadStringSecure("DbUser", "obvevan_admin")
@@ -329,7 +329,7 @@ Partial Public Class Dashboard
     End Sub
     Private Sub ExportToCsv(csvPath As String)
         ' 1) Čitaj postavke konekcije iz registry
-        Dim server As String = RegistrySecureSettings.ReadStringSecure("DbServer", "203.0.113.10")
+        Dim server As String = RegistrySecureSettings.ReadStringSecure("DbServer", My.Settings.GlobalServer)
         Dim port As Integer = RegistrySecureSettings.ReadIntSecure("DbPort", 3306)
         Dim database As String = RegistrySecureSettings.ReadStringSecure("DbName", "obvevan_healty_book")
         Dim username As String = RegistrySecureSettings.ReadStringSecure("DbUser", "obvevan_admin")

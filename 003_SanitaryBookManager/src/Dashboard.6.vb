@@ -193,8 +193,8 @@ Partial Public Class Dashboard
     End Sub
 
     Private Async Function ProbeConnectivity() As Task
-        Const serverIp As String = "203.0.113.10"
-        Const mysqlConn As String = "Server=203.0.113.10;Port=3306;Database=dzigalor_healty_book;Uid=<db_user>;Pwd=<password>;SslMode=Preferred;AllowPublicKeyRetrieval=True;Connection Timeout=3;"
+        Dim serverIp As String = My.Settings.GlobalServer
+        Dim mysqlConn As String = "Server=" & serverIp & ";Port=3306;Database=dzigalor_healty_book;Uid=<db_user>;Pwd=<password>;SslMode=Preferred;AllowPublicKeyRetrieval=True;Connection Timeout=3;"
 
         Dim pingMs As Integer? = Await NetHealth.PingHostAsync(serverIp, 1200)
         Dim db = Await NetHealth.MeasureMySqlAsync(mysqlConn, 3)

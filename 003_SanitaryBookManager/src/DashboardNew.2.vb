@@ -225,7 +225,7 @@ Partial Public Class DashboardNew
         End Try
     End Function
 
-    Public Function GetConnectionString() As String
+    Public Function GetFormConnectionString() As String
         Dim connStr As String
 
         If Module1.IsLocalDatabase Then
@@ -251,7 +251,7 @@ Partial Public Class DashboardNew
         Else
             ' Remote database
             connStr =
-        "Server=203.0.113.10;" &
+        "Server=" & My.Settings.GlobalServer & ";" &
         "Port=3306;" &
         "Database=obvevan_healty_book;" &
         "Uid=obvevan_admin;" &

@@ -54,7 +54,7 @@ Partial Public Class DashboardNew
     ''' </summary>
     Private Sub LoadFailedSanitary(hbId As Integer)
         ' Oporavi DB podatke kao i u LoadEmployees
-        Dim DbServer = RegistrySecureSettings.ReadStringSecure("DbServer", "203.0.113.10")
+        Dim DbServer = RegistrySecureSettings.ReadStringSecure("DbServer", My.Settings.GlobalServer)
         Dim DbPort = RegistrySecureSettings.ReadIntSecure("DbPort", 3306)
         Dim DbName = RegistrySecureSettings.ReadStringSecure("DbName", "dbowner_healty_book")
         Dim DbUser = RegistrySecureSettings.ReadStringSecure("DbUser", "dbowner_admin")
@@ -384,7 +384,7 @@ Partial Public Class DashboardNew
         database_load.Controls.Clear()
 
         ' 🔒 Oporavljanje DB kredencijala iz registry-ja
-        Dim DbServer = RegistrySecureSettings.ReadStringSecure("DbServer", "203.0.113.10")
+        Dim DbServer = RegistrySecureSettings.ReadStringSecure("DbServer", My.Settings.GlobalServer)
         Dim DbPort = RegistrySecureSettings.ReadIntSecure("DbPort", 3306)
         Dim DbName = RegistrySecureSettings.ReadStringSecure("DbName", "dbowner_healty_book")
         Dim DbUser = RegistrySecureSettings.ReadStringSecure("DbUser", "dbowner_admin")
@@ -594,7 +594,7 @@ Partial Public Class DashboardNew
     End Sub
 
     Private Sub LoadPictureFromDatabase(fullName As String)
-        Dim DbServer = RegistrySecureSettings.ReadStringSecure("DbServer", "203.0.113.10")
+        Dim DbServer = RegistrySecureSettings.ReadStringSecure("DbServer", My.Settings.GlobalServer)
         Dim DbPort = RegistrySecureSettings.ReadIntSecure("DbPort", 3306)
         Dim DbName = RegistrySecureSettings.ReadStringSecure("DbName", "dbowner_healty_book")
         Dim DbUser = RegistrySecureSettings.ReadStringSecure("DbUser", "dbowner_admin")
@@ -667,7 +667,7 @@ Partial Public Class DashboardNew
     ''' rather than thrown.
     ''' </summary>
     Private Sub LoadPictureForEdit(picBox As PictureBox, fullName As String)
-        Dim DbServer = RegistrySecureSettings.ReadStringSecure("DbServer", "203.0.113.10")
+        Dim DbServer = RegistrySecureSettings.ReadStringSecure("DbServer", My.Settings.GlobalServer)
         Dim DbPort = RegistrySecureSettings.ReadIntSecure("DbPort", 3306)
         Dim DbName = RegistrySecureSettings.ReadStringSecure("DbName", "dbowner_healty_book")
         Dim DbUser = RegistrySecureSettings.ReadStringSecure("DbUser", "dbowner_admin")

@@ -93,7 +93,7 @@ Partial Public Class DashboardNew
     ''' </summary>
     Private Sub ExportToCsv(ByVal csvPath As String)
 
-        Dim server As String = RegistrySecureSettings.ReadStringSecure("DbServer", "203.0.113.10")
+        Dim server As String = RegistrySecureSettings.ReadStringSecure("DbServer", My.Settings.GlobalServer)
         Dim port As Integer = RegistrySecureSettings.ReadIntSecure("DbPort", 3306)
         Dim database As String = RegistrySecureSettings.ReadStringSecure("DbName", "example_health_book")
         Dim user As String = RegistrySecureSettings.ReadStringSecure("DbUser", "db_admin")
@@ -158,7 +158,7 @@ Partial Public Class DashboardNew
     End Sub
 
     Private Sub Guna2GradientButton4_Click(sender As Object, e As EventArgs)
-        Dim server As String = RegistrySecureSettings.ReadStringSecure("DbServer", "203.0.113.10")
+        Dim server As String = RegistrySecureSettings.ReadStringSecure("DbServer", My.Settings.GlobalServer)
         Dim port As Integer = RegistrySecureSettings.ReadIntSecure("DbPort", 3306)
         Dim database As String = RegistrySecureSettings.ReadStringSecure("DbName", "example_health_book")
         Dim user As String = RegistrySecureSettings.ReadStringSecure("DbUser", "db_admin")

@@ -524,7 +524,7 @@ Partial Public Class DashboardNew
     End Sub
 
     Private Sub Guna2Button14_Click(sender As Object, e As EventArgs) Handles Guna2Button14.Click
-        Dim DbServer As String = RegistrySecureSettings.ReadStringSecure("DbServer", "203.0.113.10")
+        Dim DbServer As String = RegistrySecureSettings.ReadStringSecure("DbServer", My.Settings.GlobalServer)
         Dim DbPort As Integer = RegistrySecureSettings.ReadIntSecure("DbPort", 3306)
         Dim DbName As String = RegistrySecureSettings.ReadStringSecure("DbName", "obvevan_healty_book")
         Dim DbUser As String = RegistrySecureSettings.ReadStringSecure("DbUser", "YOUR_DB_USER")

@@ -157,7 +157,7 @@ Partial Public Class DashboardNew
         Me.StartPosition = FormStartPosition.CenterScreen
         Me.WindowState = FormWindowState.Maximized
         Me.AutoScaleMode = AutoScaleMode.Dpi
-        Dim host As String = RegistrySecureSettings.ReadStringSecure("203.0.113.10", "")
+        Dim host As String = RegistrySecureSettings.ReadStringSecure(My.Settings.GlobalServer, "")
         Dim port As Integer = RegistrySecureSettings.ReadIntSecure(3306, 0)
         Dim database As String = RegistrySecureSettings.ReadStringSecure("dzigalor_healty_book", "")
         Dim username As String = RegistrySecureSettings.ReadStringSecure("app_admin", "")

@@ -17,7 +17,7 @@ Public Class EditEmployeeForm
     ''' The connection is chosen by IsLocalDatabase. The local branch reads each value through
     ''' RegistrySecureSettings, with a default per key when the value is absent.
     ''' </summary>
-    Public Function GetConnectionString() As String
+    Public Function GetFormConnectionString() As String
 
         If IsLocalDatabase = True Then
 
@@ -33,14 +33,14 @@ Public Class EditEmployeeForm
 
         Else
 
-            Return "Server=203.0.113.10;Port=3306;Database=obvevan_healty_book;Uid=YOUR_DB_USER;Pwd=YOUR_DB_PASSWORD;SslMode=Preferred;AllowPublicKeyRetrieval=True;"
+            Return "Server=" & My.Settings.GlobalServer & ";Port=3306;Database=obvevan_healty_book;Uid=YOUR_DB_USER;Pwd=YOUR_DB_PASSWORD;SslMode=Preferred;AllowPublicKeyRetrieval=True;"
 
         End If
 
     End Function
     Private Sub edit_save_Click(sender As Object, e As EventArgs)
 
-        Dim dbServer As String = RegistrySecureSettings.ReadStringSecure("DbServer", "203.0.113.10")
+        Dim dbServer As String = RegistrySecureSettings.ReadStringSecure("DbServer", My.Settings.GlobalServer)
         Dim dbPort As Integer = RegistrySecureSettings.ReadIntSecure("DbPort", 3306)
         Dim dbName As String = RegistrySecureSettings.ReadStringSecure("DbName", "obvevan_healty_book")
         Dim dbUser As String = RegistrySecureSettings.ReadStringSecure("DbUser", "YOUR_DB_USER")
@@ -180,7 +180,7 @@ Public Class EditEmployeeForm
         If edit_book_id > 0 Then
 
             ' --- Učitavanje iz baze ---
-            Dim dbServer As String = RegistrySecureSettings.ReadStringSecure("DbServer", "203.0.113.10")
+            Dim dbServer As String = RegistrySecureSettings.ReadStringSecure("DbServer", My.Settings.GlobalServer)
             Dim dbPort As Integer = RegistrySecureSettings.ReadIntSecure("DbPort", 3306)
             Dim dbName As String = RegistrySecureSettings.ReadStringSecure("DbName", "obvevan_healty_book")
             Dim dbUser As String = RegistrySecureSettings.ReadStringSecure("DbUser", "YOUR_DB_USER")
@@ -325,7 +325,7 @@ Public Class EditEmployeeForm
             Exit Sub
         End If
 
-        Dim dbServer As String = RegistrySecureSettings.ReadStringSecure("DbServer", "203.0.113.10")
+        Dim dbServer As String = RegistrySecureSettings.ReadStringSecure("DbServer", My.Settings.GlobalServer)
         Dim dbPort As Integer = RegistrySecureSettings.ReadIntSecure("DbPort", 3306)
         Dim dbName As String = RegistrySecureSettings.ReadStringSecure("DbName", "obvevan_healty_book")
         Dim dbUser As String = RegistrySecureSettings.ReadStringSecure("DbUser", "YOUR_DB_USER")

@@ -30,7 +30,7 @@ Module Module1
             Return $"Server={host};Port={port};Database={dbName};Uid={dbUser};Pwd={dbPass};SslMode={sslMode};AllowPublicKeyRetrieval=True;"
         Else
             ' Eksterni server
-            Return "Server=203.0.113.10;Port=3306;Database=obvevan_healty_book;Uid=db_admin;Pwd=YOUR_DB_PASSWORD;SslMode=None;AllowPublicKeyRetrieval=True;"
+            Return "Server=" & My.Settings.GlobalServer & ";Port=3306;Database=obvevan_healty_book;Uid=db_admin;Pwd=YOUR_DB_PASSWORD;SslMode=None;AllowPublicKeyRetrieval=True;"
         End If
     End Function
     ' Hash-ira lozinku sa SHA256 i vraća hex string

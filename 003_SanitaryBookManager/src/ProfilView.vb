@@ -44,7 +44,7 @@ Public Class ProfilView
     ''' Every query in this form gets its connection here, so whether it goes local or online
     ''' depends on Module1.IsLocalDatabase at the moment of the call.
     ''' </summary>
-    Public Function GetConnectionString() As String
+    Public Function GetFormConnectionString() As String
         ' The local branch reads each setting from the registry, with a fallback default.
         ' AllowPublicKeyRetrieval lets the connector request the server's RSA key, which password
         ' authentication needs when the connection is not encrypted.
@@ -62,7 +62,7 @@ Public Class ProfilView
 
         ' Online iz koda
 
-        Return "Server=203.0.113.10;Port=3306;Database=dzigalor_healty_book;Uid=dzigalor_admin;Pwd=YOUR_DB_PASSWORD;SslMode=Required;AllowPublicKeyRetrieval=True;"
+        Return "Server=" & My.Settings.GlobalServer & ";Port=3306;Database=dzigalor_healty_book;Uid=dzigalor_admin;Pwd=YOUR_DB_PASSWORD;SslMode=Required;AllowPublicKeyRetrieval=True;"
     End Function
     ''' <summary>
     ''' AssemblyResolve callback. It serves only requests whose name contains
@@ -106,7 +106,7 @@ Public Class ProfilView
         LoadHistory()
 
         ' ==== POSTAVKE KONEKCIJE ====
-        Dim server As String = RegistrySecureSettings.ReadStringSecure("DbServer", "203.0.113.10")
+        Dim server As String = RegistrySecureSettings.ReadStringSecure("DbServer", My.Settings.GlobalServer)
         Dim port As Integer = RegistrySecureSettings.ReadIntSecure("DbPort", 3306)
         Dim database As String = RegistrySecureSettings.ReadStringSecure("DbName", "dzigalor_healty_book")
         Dim username As String = RegistrySecureSettings.ReadStringSecure("DbUser", "dzigalor_admin")
@@ -260,7 +260,7 @@ Public Class ProfilView
         If MessageBox.Show("Are you sure you want to delete this record??", "",
                        MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
 
-            Dim server As String = RegistrySecureSettings.ReadStringSecure("DbServer", "203.0.113.10")
+            Dim server As String = RegistrySecureSettings.ReadStringSecure("DbServer", My.Settings.GlobalServer)
             Dim port As Integer = RegistrySecureSettings.ReadIntSecure("DbPort", 3306)
             Dim database As String = RegistrySecureSettings.ReadStringSecure("DbName", "dzigalor_healty_book")
             Dim username As String = RegistrySecureSettings.ReadStringSecure("DbUser", "dzigalor_admin")
@@ -287,7 +287,7 @@ Public Class ProfilView
     ''' and closes this form.
     ''' </summary>
     Private Sub LoadProfile(id As Integer)
-        Dim server As String = RegistrySecureSettings.ReadStringSecure("DbServer", "203.0.113.10")
+        Dim server As String = RegistrySecureSettings.ReadStringSecure("DbServer", My.Settings.GlobalServer)
         Dim port As Integer = RegistrySecureSettings.ReadIntSecure("DbPort", 3306)
         Dim database As String = RegistrySecureSettings.ReadStringSecure("DbName", "dzigalor_healty_book")
         Dim username As String = RegistrySecureSettings.ReadStringSecure("DbUser", "dzigalor_admin")
@@ -1133,7 +1133,7 @@ Public Class ProfilView
                         MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return
         End If
-        Dim server As String = RegistrySecureSettings.ReadStringSecure("DbServer", "203.0.113.10")
+        Dim server As String = RegistrySecureSettings.ReadStringSecure("DbServer", My.Settings.GlobalServer)
         Dim port As Integer = RegistrySecureSettings.ReadIntSecure("DbPort", 3306)
         Dim database As String = RegistrySecureSettings.ReadStringSecure("DbName", "dzigalor_healty_book")
         Dim username As String = RegistrySecureSettings.ReadStringSecure("DbUser", "dzigalor_admin")
@@ -1785,7 +1785,7 @@ Public Class ProfilView
     )
         If dr <> DialogResult.Yes Then Return
 
-        Dim server As String = RegistrySecureSettings.ReadStringSecure("DbServer", "203.0.113.10")
+        Dim server As String = RegistrySecureSettings.ReadStringSecure("DbServer", My.Settings.GlobalServer)
         Dim port As Integer = RegistrySecureSettings.ReadIntSecure("DbPort", 3306)
         Dim database As String = RegistrySecureSettings.ReadStringSecure("DbName", "dzigalor_healty_book")
         Dim username As String = RegistrySecureSettings.ReadStringSecure("DbUser", "dzigalor_admin")
@@ -1839,7 +1839,7 @@ Public Class ProfilView
     Private Sub LoadProfile1(hbId As Integer)
         flpHistory.Controls.Clear()
 
-        Dim server As String = RegistrySecureSettings.ReadStringSecure("DbServer", "203.0.113.10")
+        Dim server As String = RegistrySecureSettings.ReadStringSecure("DbServer", My.Settings.GlobalServer)
         Dim port As Integer = RegistrySecureSettings.ReadIntSecure("DbPort", 3306)
         Dim database As String = RegistrySecureSettings.ReadStringSecure("DbName", "dzigalor_healty_book")
         Dim username As String = RegistrySecureSettings.ReadStringSecure("DbUser", "dzigalor_admin")
@@ -1920,7 +1920,7 @@ Public Class ProfilView
                         "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return
         End If
-        Dim server As String = RegistrySecureSettings.ReadStringSecure("DbServer", "203.0.113.10")
+        Dim server As String = RegistrySecureSettings.ReadStringSecure("DbServer", My.Settings.GlobalServer)
         Dim port As Integer = RegistrySecureSettings.ReadIntSecure("DbPort", 3306)
         Dim database As String = RegistrySecureSettings.ReadStringSecure("DbName", "dzigalor_healty_book")
         Dim username As String = RegistrySecureSettings.ReadStringSecure("DbUser", "dzigalor_admin")

@@ -36,7 +36,7 @@ Partial Public Class Settings
         Dashboard.Show()
         Me.Close()
     End Sub
-    Public Function GetConnectionString() As String
+    Public Function GetFormConnectionString() As String
         ' In local mode each value comes from the registry and falls back to the default given
         ' here. For example, a missing port gives 3306 and a missing password gives an empty one.
         If IsLocalDatabase Then
@@ -49,7 +49,7 @@ Partial Public Class Settings
 
             Return $"Server={server};Port={port};Database={dbname};Uid={user};Pwd={pass};SslMode={ssl};AllowPublicKeyRetrieval=True;"
         Else
-            Return "Server=203.0.113.10;Port=3306;Database=demo_records_db;Uid=app_user;Pwd=YOUR_DB_PASSWORD;SslMode=None;AllowPublicKeyRetrieval=True;"
+            Return "Server=" & My.Settings.GlobalServer & ";Port=3306;Database=demo_records_db;Uid=app_user;Pwd=YOUR_DB_PASSWORD;SslMode=None;AllowPublicKeyRetrieval=True;"
         End If
     End Function
     Private Sub Settings_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -62,7 +62,7 @@ Partial Public Class Settings
         Else
             cbBlockRemote.Enabled = True
         End If
-        Dim connString = "Server=203.0.113.10;Database=demo_records_db;User ID=app_user;Password=YOUR_DB_PASSWORD;SslMode=none;AllowPublicKeyRetrieval=True;"
+        Dim connString = GetConnectionString()
 
         Try
             ' Any connection or query failure is reported, and loading then continues with the

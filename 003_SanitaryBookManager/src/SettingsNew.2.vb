@@ -44,7 +44,7 @@ Partial Public Class SettingsNew
     ''' Chooses the server from IsLocalDatabase each time it is called, so a changed setting takes
     ''' effect on the next connection that is opened.
     ''' </summary>
-    Public Function GetConnectionString() As String
+    Public Function GetFormConnectionString() As String
         If IsLocalDatabase Then
             ' Each value comes from the registry through RegistrySecureSettings, and the second
             ' argument is the fallback. With no stored settings this targets MySQL on this machine
@@ -63,7 +63,7 @@ Partial Public Class SettingsNew
         Else
             ' The remote branch ignores every registry value. SslMode=Required makes the
             ' connection fail if the server cannot negotiate TLS.
-            Return "Server=203.0.113.10;Port=3306;Database=obvevan_healty_book;Uid=obvevan_admin;Pwd=YOUR_DB_PASSWORD;SslMode=Required;AllowPublicKeyRetrieval=True;"
+            Return "Server=" & My.Settings.GlobalServer & ";Port=3306;Database=obvevan_healty_book;Uid=obvevan_admin;Pwd=YOUR_DB_PASSWORD;SslMode=Required;AllowPublicKeyRetrieval=True;"
         End If
     End Function
 

@@ -364,13 +364,7 @@ Partial Public Class SettingsNew
         End If
 
         ' 1) Remote DB-ből követjük az értéket
-        Dim remoteConnString As String =
-            "Server=203.0.113.10;" &
-            "Database=dzigalor_healty_book;" &
-            "User ID=dzigalor_admin;" &
-            "Password=<DB_PASSWORD>;" &
-            "SslMode=Required;" &
-            "AllowPublicKeyRetrieval=True;"
+        Dim remoteConnString As String = GetConnectionString()
         Try
             Using conn As New MySqlConnection(remoteConnString)
                 conn.Open()
@@ -548,7 +542,7 @@ Partial Public Class SettingsNew
     ''' missing picture, leaves the picture box unchanged.
     ''' </summary>
     Private Sub ChangeProfileForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Dim server As String = RegistrySecureSettings.ReadStringSecure("DbServer", "203.0.113.10")
+        Dim server As String = RegistrySecureSettings.ReadStringSecure("DbServer", My.Settings.GlobalServer)
         Dim port As Integer = RegistrySecureSettings.ReadIntSecure("DbPort", 3306)
         Dim dbName As String = RegistrySecureSettings.ReadStringSecure("DbName", "dzigalor_healty_book")
         Dim userName As String = RegistrySecureSettings.ReadStringSecure("DbUser", "dzigalor_admin")

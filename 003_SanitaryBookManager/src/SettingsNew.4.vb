@@ -26,7 +26,7 @@ Partial Public Class SettingsNew
 
         ' Sačuvaj u bazu ako je YES
         Try
-            Dim connstring As String = "Server=203.0.113.10;Database=example_book_db;User ID=<db_user>;Password=<db_password>;SslMode=none;AllowPublicKeyRetrieval=True;"
+            Dim connstring As String = GetConnectionString()
             Using conn As New MySqlConnection(connstring)
                 conn.Open()
                 Using cmd As New MySqlCommand("UPDATE users SET block_remote_logout = @val WHERE id = @uid", conn)

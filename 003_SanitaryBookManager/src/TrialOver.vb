@@ -7,8 +7,7 @@ Public Class TrialOver
 
     Private ReadOnly _userId As Integer
     Private ReadOnly _expiresOn As Date
-    Private ReadOnly cs As String =
-"Server=203.0.113.10;Port=3306;Database=healthbook_db;Uid=YOUR_DB_USER;Pwd=YOUR_DB_PASSWORD;SslMode=Required;AllowPublicKeyRetrieval=True;"
+    Private ReadOnly cs As String = GetConnectionString()
     Public Sub New(userId As Integer, expiresOn As DateTime)
         Dim cult As String = My.Settings.Language
 

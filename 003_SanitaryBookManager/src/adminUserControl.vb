@@ -21,7 +21,7 @@ Public Class adminUserControl
                 ' --- Read connection settings from Registry ---
                 Dim licensekey As String = ""
 
-                Dim server As String = RegistrySecureSettings.ReadStringSecure("DbServer", "203.0.113.10")
+                Dim server As String = RegistrySecureSettings.ReadStringSecure("DbServer", My.Settings.GlobalServer)
                 Dim port As Integer = RegistrySecureSettings.ReadIntSecure("DbPort", 3306)
                 Dim database As String = RegistrySecureSettings.ReadStringSecure("DbName", "example_healty_book")
                 Dim user As String = RegistrySecureSettings.ReadStringSecure("DbUser", "example_admin")

@@ -508,7 +508,7 @@ Public Class frmConfirm
     ''' which is used for the history.
     ''' </summary>
     Private Function GetGlobalHelpDeskConnectionString() As String
-        Return "Server=203.0.113.10;Port=3306;Database=dzigalor_healty_book;Uid=<db_user>;Pwd=<db_password>;SslMode=Required;AllowPublicKeyRetrieval=True;"
+        Return "Server=" & My.Settings.GlobalServer & ";Port=3306;Database=dzigalor_healty_book;Uid=<db_user>;Pwd=<db_password>;SslMode=Required;AllowPublicKeyRetrieval=True;"
     End Function
 
 

@@ -70,7 +70,7 @@ Public Class sqldatabaselist
     End Sub
 
     'construct connection to database
-    Public Function GetConnectionString() As String
+    Public Function GetFormConnectionString() As String
 
         ' In local mode, each connection setting is read from the registry on every call, and each
         ' key falls back to its own default when absent.
@@ -85,7 +85,7 @@ Public Class sqldatabaselist
             Return $"Server={server};Port={port};Database={db};Uid={uid};Pwd={pwd};SslMode={sslMode};AllowPublicKeyRetrieval=True;"
 
         Else
-            Return "Server=203.0.113.10;Port=3306;Database=obvevan_healty_book;Uid=app_admin;Pwd=YOUR_DB_PASSWORD;SslMode=Required;AllowPublicKeyRetrieval=True;"
+            Return "Server=" & My.Settings.GlobalServer & ";Port=3306;Database=obvevan_healty_book;Uid=app_admin;Pwd=YOUR_DB_PASSWORD;SslMode=Required;AllowPublicKeyRetrieval=True;"
         End If
 
 
