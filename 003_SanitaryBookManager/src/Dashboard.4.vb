@@ -590,6 +590,14 @@ Partial Public Class Dashboard
 
     End Sub
     ''' <summary>
+    ''' Global counterpart of RefreshLocalFromSession: LoadEmployees reloads the group's list,
+    ''' stats, count and page size.
+    ''' </summary>
+    Private Sub RefreshGlobal()
+        LoadEmployees()
+    End Sub
+
+    ''' <summary>
     ''' The panel is cleared before the connection is checked. If the connection string is empty or
     ''' any step fails, the list stays empty. Only rows with user_id = 0 are loaded. Ascending
     ''' end_date puts the soonest expiries first, and MySQL sorts NULL dates before all others.

@@ -372,4 +372,97 @@ Partial Public Class Dashboard
 
     End Sub
 
+    ''' <summary>
+    ''' Group-scoped twin of UpdateDashboardStatsLocal: the same counts over the books of the
+    ''' logged-in user's group, the rows the global list shows.
+    ''' </summary>
+    Private Sub UpdateDashboardStats()
+        UpdateDashboardStatsLocal("user_id IN (SELECT id FROM users WHERE group_id = @gid)")
+    End Sub
+
+    Private Sub UpdateDashboardStatsLocal(Optional scope As String = "user_id = 0")
+        Dim connStr As String = GetConnectionString()
+        Try
+            Using conn As New MySqlConnection(connStr)
+                Dim totalBooks As Integer
+                conn.Open()
+                Dim validBooks, expiredBooks, invalidBooks As Integer
+
+                ' Every count is limited to the scope, user_id = 0 unless a caller passes another.
+                Using cmdTotal As New MySqlCommand("SELECT COUNT(*) FROM health_books WHERE " & scope & ";", conn)
+                    cmdTotal.Parameters.AddWithValue("@gid", LoggedInGroupID)
+                    totalBooks = CInt(cmdTotal.ExecuteScalar())
+                End Using
+
+                ' Valid needs both status 'Valid' and an end date that is not past. An expired
+                ' book is counted by date alone, so it can also count as Invalid, and the three
+                ' figures need not add up to the total.
+                Using cmdValid As New MySqlCommand("SELECT COUNT(*) FROM health_books 
+                  WHERE " & scope & " AND status = 'Valid' AND end_date >= CURDATE();", conn)
+                    cmdValid.Parameters.AddWithValue("@gid", LoggedInGroupID)
+                    validBooks = CInt(cmdValid.ExecuteScalar())
+                End Using
+
+                Using cmdExpired As New MySqlCommand("SELECT COUNT(*) FROM health_books 
+                  WHERE " & scope & " AND end_date < CURDATE();", conn)
+                    cmdExpired.Parameters.AddWithValue("@gid", LoggedInGroupID)
+                    expiredBooks = CInt(cmdExpired.ExecuteScalar())
+                End Using
+
+                Using cmdInvalid As New MySqlCommand("SELECT COUNT(*) FROM health_books 
+                  WHERE " & scope & " AND status = 'Invalid';", conn)
+                    cmdInvalid.Parameters.AddWithValue("@gid", LoggedInGroupID)
+                    invalidBooks = CInt(cmdInvalid.ExecuteScalar())
+                End Using
+
+                ' Each percentage is rounded against the total, for example 7 of 20 gives 35. A
+                ' total of 0 shows 0% instead of dividing by zero.
+                Dim getPercent = Function(value As Integer) If(totalBooks = 0, 0, CInt(Math.Round(value * 100.0 / totalBooks)))
+
+                lblTotalBooks.Text = totalBooks.ToString()
+                lblValidBooks.Text = String.Format("{0} ({1}%)", validBooks, getPercent(validBooks))
+                lblExpiredBooks.Text = String.Format("{0} ({1}%)", expiredBooks, getPercent(expiredBooks))
+                lblkliconose.Text = String.Format("{0} ({1}%)", invalidBooks, getPercent(invalidBooks))
+
+                ' The maximum is kept at 1 or more, and each value is capped at the maximum, so an
+                ' empty table or overlapping counts never push a bar out of range.
+                prgValidBooks.Maximum = Math.Max(totalBooks, 1)
+                prgValidBooks.Value = Math.Min(validBooks, prgValidBooks.Maximum)
+
+                prgExpiredBooks.Maximum = Math.Max(totalBooks, 1)
+                prgExpiredBooks.Value = Math.Min(expiredBooks, prgExpiredBooks.Maximum)
+
+                prgInvalidBooks.Maximum = Math.Max(totalBooks, 1)
+                prgInvalidBooks.Value = Math.Min(invalidBooks, prgInvalidBooks.Maximum)
+            End Using
+        Catch ex As Exception
+            MessageBox.Show("Error: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+    End Sub
+
+    Private Function BytesToImage(bytes As Byte()) As Image
+        ' A NULL or empty picture column gives no image instead of a Bitmap exception.
+        If bytes Is Nothing OrElse bytes.Length = 0 Then
+            Return Nothing
+        End If
+
+        Using ms As New MemoryStream(bytes)
+            Return New Bitmap(ms)
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' Dashboard has no banner panel: the status line (Label14) shows the warning until a later
+    ''' probe finds the connection good again.
+    ''' </summary>
+    Private Sub ShowNetBanner(msg As String)
+        Label14.Text = msg
+        Label14.ForeColor = Color.Firebrick
+    End Sub
+
+    Private Sub HideNetBanner()
+        Label14.Text = If(Module1.IsLocalDatabase, "     Connected on you org. server", "     Connected with dravevex database")
+        Label14.ForeColor = SystemColors.ControlDarkDark
+    End Sub
+
 End Class

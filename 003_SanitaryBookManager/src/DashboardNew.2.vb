@@ -283,6 +283,10 @@ Partial Public Class DashboardNew
         End Using
     End Function
 
+    <DllImport("user32.dll")>
+    Private Shared Function ShowScrollBar(hWnd As IntPtr, wBar As Integer, bShow As Boolean) As Boolean
+    End Function
+
     Private Sub SrediScrollBarove()
         ' Enable AutoScroll
         database_load.AutoScroll = True
@@ -317,7 +321,15 @@ Partial Public Class DashboardNew
         Guna2VScrollBar2.Visible = False
     End Sub
 
-    Private Sub UpdateDashboardStatsLocal()
+    ''' <summary>
+    ''' Group-scoped twin of UpdateDashboardStatsLocal: the same counts over the books of the
+    ''' logged-in user's group, the rows the global list shows.
+    ''' </summary>
+    Private Sub UpdateDashboardStats()
+        UpdateDashboardStatsLocal("user_id IN (SELECT id FROM users WHERE group_id = @gid)")
+    End Sub
+
+    Private Sub UpdateDashboardStatsLocal(Optional scope As String = "user_id = 0")
         Dim connStr As String = GetConnectionString()
         Try
             Using conn As New MySqlConnection(connStr)
@@ -325,8 +337,9 @@ Partial Public Class DashboardNew
                 conn.Open()
                 Dim validBooks, expiredBooks, invalidBooks As Integer
 
-                ' Every count is limited to user_id = 0.
-                Using cmdTotal As New MySqlCommand("SELECT COUNT(*) FROM health_books WHERE user_id = 0;", conn)
+                ' Every count is limited to the scope, user_id = 0 unless a caller passes another.
+                Using cmdTotal As New MySqlCommand("SELECT COUNT(*) FROM health_books WHERE " & scope & ";", conn)
+                    cmdTotal.Parameters.AddWithValue("@gid", LoggedInGroupID)
                     totalBooks = CInt(cmdTotal.ExecuteScalar())
                 End Using
 
@@ -334,17 +347,20 @@ Partial Public Class DashboardNew
                 ' book is counted by date alone, so it can also count as Invalid, and the three
                 ' figures need not add up to the total.
                 Using cmdValid As New MySqlCommand("SELECT COUNT(*) FROM health_books 
-                  WHERE user_id = 0 AND status = 'Valid' AND end_date >= CURDATE();", conn)
+                  WHERE " & scope & " AND status = 'Valid' AND end_date >= CURDATE();", conn)
+                    cmdValid.Parameters.AddWithValue("@gid", LoggedInGroupID)
                     validBooks = CInt(cmdValid.ExecuteScalar())
                 End Using
 
                 Using cmdExpired As New MySqlCommand("SELECT COUNT(*) FROM health_books 
-                  WHERE user_id = 0 AND end_date < CURDATE();", conn)
+                  WHERE " & scope & " AND end_date < CURDATE();", conn)
+                    cmdExpired.Parameters.AddWithValue("@gid", LoggedInGroupID)
                     expiredBooks = CInt(cmdExpired.ExecuteScalar())
                 End Using
 
                 Using cmdInvalid As New MySqlCommand("SELECT COUNT(*) FROM health_books 
-                  WHERE user_id = 0 AND status = 'Invalid';", conn)
+                  WHERE " & scope & " AND status = 'Invalid';", conn)
+                    cmdInvalid.Parameters.AddWithValue("@gid", LoggedInGroupID)
                     invalidBooks = CInt(cmdInvalid.ExecuteScalar())
                 End Using
 

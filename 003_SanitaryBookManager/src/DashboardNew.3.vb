@@ -701,4 +701,110 @@ Partial Public Class DashboardNew
     Private Sub update_btn_Click(sender As Object, e As EventArgs)
         OpenEditForm()
     End Sub
+
+    ''' <summary>
+    ''' Returns ends from today to 30 days ahead inclusive, using the server's date, ordered soonest
+    ''' first. On error it shows a message and returns the rows read so far, which may be an empty
+    ''' list but is never Nothing.
+    ''' </summary>
+    Private Function GetUsersExpiringIn30Days() As List(Of ExpiringUser)
+        Dim list As New List(Of ExpiringUser)
+        Dim connStr As String = GetConnectionString()
+
+        Try
+            Using conn As New MySqlConnection(connStr)
+                conn.Open()
+
+                ' Kada je trial uključen, UI čita lokalne health_books (user_id=0).
+                ' Inače čita global health_books spojen s users po group_id.
+                Dim useLocal As Boolean = False
+                ' Any exception while reading the setting falls back to the group query.
+                Try
+                    useLocal = Module2.UseLocalHealthBooks
+                Catch
+                    useLocal = False
+                End Try
+
+                Dim sql As String
+                If useLocal Then
+                    ' The local query has no group filter and takes every row with user_id = 0.
+                    sql = "SELECT first_name, last_name, end_date, user_email
+                   FROM health_books
+                  WHERE user_id = 0
+                    AND DATEDIFF(end_date, CURDATE()) BETWEEN 0 AND 30
+                  ORDER BY end_date ASC;"
+                Else
+                    sql = "SELECT hb.first_name, hb.last_name, hb.end_date, hb.user_email
+                   FROM health_books hb
+                   JOIN users u ON hb.user_id = u.id
+                  WHERE u.group_id = @gid
+                    AND DATEDIFF(hb.end_date, CURDATE()) BETWEEN 0 AND 30
+                  ORDER BY hb.end_date ASC;"
+                End If
+
+                Using cmd As New MySqlCommand(sql, conn)
+                    ' Only the group query has the @gid placeholder.
+                    If Not useLocal Then
+                        cmd.Parameters.AddWithValue("@gid", Module1.LoggedInGroupID)
+                    End If
+
+                    Using rdr = cmd.ExecuteReader()
+                        While rdr.Read()
+                            list.Add(New ExpiringUser With {
+                        .FirstName = rdr("first_name").ToString(),
+                        .LastName = rdr("last_name").ToString(),
+                        .EndDate = Convert.ToDateTime(rdr("end_date")),
+                        .Email = rdr("user_email").ToString()
+                    })
+                        End While
+                    End Using
+                End Using
+            End Using
+        Catch ex As Exception
+            MessageBox.Show("Error: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+
+        Return list
+    End Function
+
+    ''' <summary>
+    ''' The report always goes to the same file in the startup folder, and FileMode.Create
+    ''' overwrites it each run. The function returns the path on success, or Nothing after showing a
+    ''' message. Opening the file fails if another process still holds it open.
+    ''' </summary>
+    Private Function CreateExpirationPDF(users As List(Of ExpiringUser)) As String
+        Try
+            Dim filePath As String = IO.Path.Combine(Application.StartupPath, "Expiring_Users_Report.pdf")
+
+            Dim doc As New iTextSharp.text.Document()
+            ' The writer is bound to the stream. doc.Close closes the writer and, through it, the
+            ' FileStream.
+            iTextSharp.text.pdf.PdfWriter.GetInstance(doc, New FileStream(filePath, FileMode.Create))
+
+            doc.Open()
+
+            If My.Settings.Language = "sr" Then
+                doc.Add(New iTextSharp.text.Paragraph("List of users with upcoming sanitary booklet expirations:"))
+            Else
+                doc.Add(New iTextSharp.text.Paragraph("List of users with upcoming sanitary booklet expirations:"))
+            End If
+
+
+            ' A paragraph holding one space acts as a blank spacer line between the title and the
+            ' list.
+            doc.Add(New iTextSharp.text.Paragraph(" "))
+
+            For Each u In users
+                doc.Add(New iTextSharp.text.Paragraph($"{u.FirstName} {u.LastName} - expires: {u.EndDate:yyyy-MM-dd}"))
+            Next
+
+            doc.Close()
+
+            Return filePath
+        Catch
+            MsgBox("Another process is running, please restart application.", MsgBoxStyle.Exclamation, "Mail report warning")
+        End Try
+
+        Return Nothing
+    End Function
 End Class

@@ -8,6 +8,12 @@ Partial Public Class DashboardNew
     Friend WithEvents Guna2Button1 As Guna.UI2.WinForms.Guna2Button
 
     Private databaseExpandedHeight As Integer
+    ' While the e-mail log is shown, the list ends just above it.
+    Private ReadOnly Property databaseHeightWithEmailLog As Integer
+        Get
+            Return Math.Max(0, log_list.PointToScreen(Point.Empty).Y - database_load.PointToScreen(Point.Empty).Y - 10)
+        End Get
+    End Property
     Private meni As String
     ''' <summary>
     ''' Switches to the "expiring within 30 days" view. Rows are shown or hidden one by one below,
@@ -253,6 +259,29 @@ Partial Public Class DashboardNew
 
     Private Sub Guna2Button5_Click(sender As Object, e As EventArgs) Handles Guna2Button5.Click
         SortEmployeesAlphabetically()
+    End Sub
+
+    Private Sub SortEmployeesAlphabetically()
+        Dim userControls As New List(Of sqldatabaselist)
+
+        ' Uzmi sve sqldatabaselist kontrole koje postoje
+        For Each ctrl As Control In database_load.Controls
+            If TypeOf ctrl Is sqldatabaselist Then
+                userControls.Add(DirectCast(ctrl, sqldatabaselist))
+            End If
+        Next
+
+        ' Sortiraj po puno ime (fullname.Text)
+        userControls = userControls.OrderBy(Function(x) x.fullname.Text).ToList()
+
+        ' Očisti FlowLayoutPanel
+        database_load.Controls.Clear()
+
+        ' Dodaj nazad u sortiranom redoslijedu
+        For Each uc As sqldatabaselist In userControls
+            database_load.Controls.Add(uc)
+        Next
+        ApplyPagination()
     End Sub
 
     Private Sub ResizeDatabaseItems()

@@ -267,4 +267,42 @@ Partial Public Class DashboardNew
         AddHandler netTimer.Tick, Async Sub() Await ProbeConnectivity()
         netTimer.Start()
     End Sub
+
+    Private Async Function ProbeConnectivity() As Task
+        Dim serverIp As String = My.Settings.GlobalServer
+        Dim mysqlConn As String = "Server=" & serverIp & ";Port=3306;Database=dzigalor_healty_book;Uid=<db_user>;Pwd=<password>;SslMode=Preferred;AllowPublicKeyRetrieval=True;Connection Timeout=3;"
+
+        Dim pingMs As Integer? = Await NetHealth.PingHostAsync(serverIp, 1200)
+        Dim db = Await NetHealth.MeasureMySqlAsync(mysqlConn, 3)
+
+        Const warnPing As Integer = 900
+        Const warnDb As Integer = 2000
+
+        ' The checks run from worst to mildest and the first match shows its banner and returns.
+        ' Item1 is the success flag, Item2 the measured milliseconds and Item3 the detail text.
+        ' For example, a 2500 ms query gives "very slow", a 1000 ms query gives "slow", and a 500
+        ' ms query with an 850 ms ping also gives "slow".
+        ' ShowNetBanner is the no-connection panel here (Label19); slowpanel (Label20) takes both slow cases.
+        If Not db.Item1 Then
+            HideNetBanner()
+            Label19.Text = $"      No stable connection to the server (attempt {db.Item2} ms). Details: {db.Item3}"
+            ShowNetBanner.Visible = True
+            Return
+        End If
+        If db.Item2 >= warnDb Then
+            HideNetBanner()
+            Label20.Text = $"      Connection to the server is very slow ({db.Item2} ms). Some functions may be delayed."
+            slowpanel.Visible = True
+            Return
+        End If
+        ' The ping only matters when the database time is under 900 ms. A missing ping reply never
+        ' raises a banner by itself.
+        If db.Item2 >= warnPing OrElse (pingMs.HasValue AndAlso pingMs.Value > 800) Then
+            HideNetBanner()
+            Label20.Text = $"      Connection to the server is slow ({db.Item2} ms)."
+            slowpanel.Visible = True
+            Return
+        End If
+        HideNetBanner()
+    End Function
 End Class

@@ -267,4 +267,138 @@ Partial Public Class Settings
         End Using
 
     End Sub
+
+    ''' <summary>
+    ''' Shows the checkbox as on when SBMService is Running or StartPending. Any failure, such as
+    ''' the service not being installed or access being denied, shows it as off.
+    ''' </summary>
+    Private Sub LoadServiceCheckboxStatus()
+        _loadingServiceSettings = True
+        Try
+            Try
+                Using sc As New ServiceController("SBMService")
+                    sc.Refresh()
+                    chkUseAutoSendMail.Checked = (sc.Status = ServiceControllerStatus.Running OrElse sc.Status = ServiceControllerStatus.StartPending)
+                End Using
+            Catch
+                chkUseAutoSendMail.Checked = False
+            End Try
+        Finally
+            ' Finally resets the flag even if setting Checked throws, so later user clicks are
+            ' still handled.
+            _loadingServiceSettings = False
+        End Try
+    End Sub
+
+    Private Sub LoadCompanySettings()
+        Dim connStr As String = GetConnectionString()
+
+        Try
+            Using conn As New MySqlConnection(connStr)
+                conn.Open()
+
+                Dim sql As String =
+                "SELECT company_name, company_logo
+                 FROM company_settings
+                 WHERE user_id = @user_id
+                 LIMIT 1"
+
+                Using cmd As New MySqlCommand(sql, conn)
+                    cmd.Parameters.AddWithValue("@user_id", LoggedInUserID)
+
+                    Using rd As MySqlDataReader = cmd.ExecuteReader()
+                        If rd.Read() Then
+
+                            Dim companyName As String = ""
+                            If Not IsDBNull(rd("company_name")) Then
+                                companyName = rd("company_name").ToString().Trim()
+                            End If
+
+                            txtCompanyName.Text = companyName
+
+                            If Not IsDBNull(rd("company_logo")) Then
+                                selectedImageBytes = CType(rd("company_logo"), Byte())
+
+                                Using ms As New MemoryStream(selectedImageBytes)
+                                    picLogoPreview.Image = Image.FromStream(ms)
+                                End Using
+
+                                picLogoPreview.SizeMode = PictureBoxSizeMode.Zoom
+                            Else
+                                selectedImageBytes = Nothing
+                                picLogoPreview.Image = Nothing
+                            End If
+
+                        Else
+                            ' Nema redova u bazi – sve prazno
+                            txtCompanyName.Text = ""
+                            selectedImageBytes = Nothing
+                            picLogoPreview.Image = Nothing
+                        End If
+                    End Using
+                End Using
+            End Using
+
+        Catch ex As Exception
+            MessageBox.Show("Load ERROR: " & ex.Message)
+        End Try
+    End Sub
+
+    ' Állapot-visszatöltés, hogy ugyanazzal nyíljon, ahogy elmentetted
+    Private Sub ReloadSmtpUiFromRegistry()
+        Dim useCustom As Boolean, host As String = Nothing, port As Integer, user As String = Nothing, pass As String = Nothing, ssl As Boolean
+        MailConfig.LoadSmtpSettings(useCustom, host, port, user, pass, ssl)
+
+        chkUseLocalSmtp.Checked = Not useCustom
+        txtSmtpHost.Text = host
+        txtSmtpPort.Text = port.ToString()
+        txtSmtpUser.Text = user
+        txtSmtpPass.Text = pass
+        chkSmtpSsl.Checked = ssl
+
+        ' admin_mail is overwritten with the host text on every reload.
+        My.Settings.admin_mail = txtSmtpHost.Text
+        My.Settings.Save()
+        ToggleMailInputs(chkUseLocalSmtp.Checked)
+        ApplySmtpUiState()
+    End Sub
+
+    ' Gyors engedélyezés/tiltás egy helyen (több helyen fogadom)
+    Private Sub ToggleMailInputs(enabled As Boolean)
+        txtSmtpHost.Enabled = enabled
+        txtSmtpPort.Enabled = enabled
+        chkSmtpSsl.Enabled = enabled
+        txtSmtpUser.Enabled = enabled
+        txtSmtpPass.Enabled = enabled
+        txtFromAddress.Enabled = enabled
+    End Sub
+
+    ''' <summary>
+    ''' Versions compare by number, so "1.2.10" is newer than "1.2.9", unlike a string comparison. A
+    ''' null or malformed version returns False.
+    ''' </summary>
+    Private Function IsNewerThanCurrent(remoteVer As String) As Boolean
+        Try
+            Dim cur As New Version(My.Application.Info.Version.ToString())
+            Dim remoteVersion As New Version(remoteVer)
+            Return remoteVersion > cur
+        Catch
+            Return False
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Returns the file's SHA-256 as 64 lowercase hex characters, reading the whole file. A missing
+    ''' file throws.
+    ''' </summary>
+    Private Function Sha256Hex(path As String) As String
+        Using sha As Security.Cryptography.SHA256 = Security.Cryptography.SHA256.Create()
+            Using stream As IO.FileStream = IO.File.OpenRead(path)
+                Dim hash = sha.ComputeHash(stream)
+                Dim sb As New System.Text.StringBuilder(hash.Length * 2)
+                For Each b In hash : sb.Append(b.ToString("x2")) : Next
+                Return sb.ToString()
+            End Using
+        End Using
+    End Function
 End Class
