@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class UCRecord
+Partial Class UCHACCP_control
     Inherits System.Windows.Forms.UserControl
 
     'UserControl overrides dispose to clean up the component list.
@@ -22,7 +22,7 @@ Partial Class UCRecord
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(UCRecord))
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(UCHACCP_control))
         Me.lblDate = New System.Windows.Forms.Label()
         Me.lblTitle = New System.Windows.Forms.Label()
         Me.lblStatus = New System.Windows.Forms.Label()
@@ -155,7 +155,7 @@ Partial Class UCRecord
         Me.Panel1.Size = New System.Drawing.Size(867, 78)
         Me.Panel1.TabIndex = 151
         '
-        'UCRecord
+        'UCHACCP_control
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
@@ -169,7 +169,7 @@ Partial Class UCRecord
         Me.Controls.Add(Me.lblStatus)
         Me.Controls.Add(Me.lblDate)
         Me.Controls.Add(Me.lblTitle)
-        Me.Name = "UCRecord"
+        Me.Name = "UCHACCP_control"
         Me.Size = New System.Drawing.Size(842, 78)
         Me.ResumeLayout(False)
 

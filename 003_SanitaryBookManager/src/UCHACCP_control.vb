@@ -1,4 +1,4 @@
-Public Class UCRecord
+Public Class UCHACCP_control
 
     Public Property RecordId As Integer
     Public Property DocType As String
@@ -8,13 +8,13 @@ Public Class UCRecord
 
     Public Property DocumentType As String
 
-    Private Sub UCRecord_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub UCHACCP_control_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
     End Sub
 
     Private Sub btnMore_Click(sender As Object, e As EventArgs) Handles btnMore.Click
-        ' Sends GroupKey and DocType as the host last set them; both stay Nothing until assigned.
-        RaiseEvent OpenArchive(GroupKey, DocType)
+        ' Sends GroupKey and DocumentType as the host last set them; both stay Nothing until assigned.
+        RaiseEvent OpenArchive(GroupKey, DocumentType)
     End Sub
 
     Private Sub lblOperater_Click(sender As Object, e As EventArgs) Handles lblOperater.Click, Label1.Click
