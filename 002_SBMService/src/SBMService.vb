@@ -17,6 +17,15 @@ Public Class SBMService
     Protected Overrides Sub OnStart(ByVal args() As String)
         WriteLog("SBMService started.")
 
+        ' Written by the main program's first run (EncryptServiceConfigFirstTime), which stops the service itself.
+        Dim encryptFlag As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "SBMService", "encrypt_only.flag")
+        If IO.File.Exists(encryptFlag) Then
+            ServiceConfig.ProtectAppSettingsIfNeeded()
+            IO.File.Delete(encryptFlag)
+            WriteLog("appSettings protected.")
+            Exit Sub
+        End If
+
         Try
             Dim configFile As String = AppDomain.CurrentDomain.SetupInformation.ConfigurationFile
             WriteLog("Config used: " & configFile)
@@ -67,6 +76,13 @@ Public Class SBMService
             If String.IsNullOrWhiteSpace(apiToken) Then
                 WriteLog("Automatic check stopped: API token is missing.")
                 Exit Sub
+            End If
+
+            Dim ownerUserId As Integer? = GetServiceOwnerUserId()
+            If ownerUserId.HasValue Then
+                HealthBookNotificationWorker.Run(ownerUserId.Value, Sub(m) WriteUserLog(ownerUserId.Value, m))
+            Else
+                WriteLog("No enabled sbm_service_binding for " & Environment.MachineName)
             End If
 
             Dim runApiUrl As String = ServiceConfig.GetSetting("RunApiUrl")
