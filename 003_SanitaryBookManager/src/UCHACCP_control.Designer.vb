@@ -23,8 +23,8 @@ Partial Class UCHACCP_control
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(UCHACCP_control))
-        Me.lblDate = New System.Windows.Forms.Label()
-        Me.lblTitle = New System.Windows.Forms.Label()
+        Me.lblRecordDate = New System.Windows.Forms.Label()
+        Me.lblDocName = New System.Windows.Forms.Label()
         Me.lblStatus = New System.Windows.Forms.Label()
         Me.lblPriority = New System.Windows.Forms.Label()
         Me.btnMore = New Guna.UI2.WinForms.Guna2Button()
@@ -32,43 +32,45 @@ Partial Class UCHACCP_control
         Me.lblNotes = New System.Windows.Forms.Label()
         Me.lblOperater = New System.Windows.Forms.Label()
         Me.Label1 = New System.Windows.Forms.Label()
-        Me.Panel1 = New System.Windows.Forms.Panel()
+        Me.Guna2Panel1 = New Guna.UI2.WinForms.Guna2Panel()
+        Me.Guna2Panel1.SuspendLayout()
         Me.SuspendLayout()
         '
-        'lblDate
+        'lblRecordDate
         '
-        Me.lblDate.BackColor = System.Drawing.Color.Transparent
-        Me.lblDate.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.lblDate.ForeColor = System.Drawing.SystemColors.ControlDarkDark
-        Me.lblDate.Location = New System.Drawing.Point(218, 25)
-        Me.lblDate.Name = "lblDate"
-        Me.lblDate.Size = New System.Drawing.Size(105, 28)
-        Me.lblDate.TabIndex = 128
-        Me.lblDate.Text = "File attached"
-        Me.lblDate.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.lblRecordDate.BackColor = System.Drawing.Color.Transparent
+        Me.lblRecordDate.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.lblRecordDate.ForeColor = System.Drawing.SystemColors.ControlDarkDark
+        Me.lblRecordDate.Location = New System.Drawing.Point(282, 16)
+        Me.lblRecordDate.Name = "lblRecordDate"
+        Me.lblRecordDate.Size = New System.Drawing.Size(145, 28)
+        Me.lblRecordDate.TabIndex = 128
+        Me.lblRecordDate.Text = "Record date"
+        Me.lblRecordDate.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
-        'lblTitle
+        'lblDocName
         '
-        Me.lblTitle.BackColor = System.Drawing.Color.Transparent
-        Me.lblTitle.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.lblTitle.ForeColor = System.Drawing.SystemColors.ControlDarkDark
-        Me.lblTitle.Location = New System.Drawing.Point(23, 25)
-        Me.lblTitle.Name = "lblTitle"
-        Me.lblTitle.Size = New System.Drawing.Size(189, 28)
-        Me.lblTitle.TabIndex = 129
-        Me.lblTitle.Text = "Priority"
-        Me.lblTitle.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.lblDocName.AutoEllipsis = True
+        Me.lblDocName.BackColor = System.Drawing.Color.Transparent
+        Me.lblDocName.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.lblDocName.ForeColor = System.Drawing.SystemColors.ControlDarkDark
+        Me.lblDocName.Location = New System.Drawing.Point(13, 16)
+        Me.lblDocName.Name = "lblDocName"
+        Me.lblDocName.Size = New System.Drawing.Size(260, 28)
+        Me.lblDocName.TabIndex = 128
+        Me.lblDocName.Text = "Document name"
+        Me.lblDocName.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'lblStatus
         '
         Me.lblStatus.BackColor = System.Drawing.Color.Transparent
         Me.lblStatus.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
         Me.lblStatus.ForeColor = System.Drawing.SystemColors.ControlDarkDark
-        Me.lblStatus.Location = New System.Drawing.Point(338, 25)
+        Me.lblStatus.Location = New System.Drawing.Point(706, 16)
         Me.lblStatus.Name = "lblStatus"
-        Me.lblStatus.Size = New System.Drawing.Size(105, 28)
+        Me.lblStatus.Size = New System.Drawing.Size(180, 28)
         Me.lblStatus.TabIndex = 128
-        Me.lblStatus.Text = "File attached"
+        Me.lblStatus.Text = "Status"
         Me.lblStatus.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'lblPriority
@@ -76,11 +78,11 @@ Partial Class UCHACCP_control
         Me.lblPriority.BackColor = System.Drawing.Color.Transparent
         Me.lblPriority.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
         Me.lblPriority.ForeColor = System.Drawing.SystemColors.ControlDarkDark
-        Me.lblPriority.Location = New System.Drawing.Point(462, 25)
+        Me.lblPriority.Location = New System.Drawing.Point(435, 16)
         Me.lblPriority.Name = "lblPriority"
-        Me.lblPriority.Size = New System.Drawing.Size(105, 28)
+        Me.lblPriority.Size = New System.Drawing.Size(130, 28)
         Me.lblPriority.TabIndex = 128
-        Me.lblPriority.Text = "File attached"
+        Me.lblPriority.Text = "Priority"
         Me.lblPriority.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'btnMore
@@ -94,7 +96,7 @@ Partial Class UCHACCP_control
         Me.btnMore.Font = New System.Drawing.Font("Segoe UI", 9.0!)
         Me.btnMore.ForeColor = System.Drawing.Color.White
         Me.btnMore.Image = CType(resources.GetObject("btnMore.Image"), System.Drawing.Image)
-        Me.btnMore.Location = New System.Drawing.Point(732, 25)
+        Me.btnMore.Location = New System.Drawing.Point(1037, 15)
         Me.btnMore.Name = "btnMore"
         Me.btnMore.Size = New System.Drawing.Size(90, 30)
         Me.btnMore.TabIndex = 150
@@ -102,12 +104,13 @@ Partial Class UCHACCP_control
         '
         'lblfile
         '
+        Me.lblfile.AutoEllipsis = True
         Me.lblfile.BackColor = System.Drawing.Color.Transparent
         Me.lblfile.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
         Me.lblfile.ForeColor = System.Drawing.SystemColors.ControlDarkDark
-        Me.lblfile.Location = New System.Drawing.Point(573, 25)
+        Me.lblfile.Location = New System.Drawing.Point(570, 16)
         Me.lblfile.Name = "lblfile"
-        Me.lblfile.Size = New System.Drawing.Size(105, 28)
+        Me.lblfile.Size = New System.Drawing.Size(130, 28)
         Me.lblfile.TabIndex = 128
         Me.lblfile.Text = "File attached"
         Me.lblfile.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -123,17 +126,19 @@ Partial Class UCHACCP_control
         Me.lblNotes.TabIndex = 128
         Me.lblNotes.Text = "File attached"
         Me.lblNotes.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.lblNotes.Visible = False
         '
         'lblOperater
         '
+        Me.lblOperater.AutoEllipsis = True
         Me.lblOperater.BackColor = System.Drawing.Color.Transparent
         Me.lblOperater.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
         Me.lblOperater.ForeColor = System.Drawing.SystemColors.ControlDarkDark
-        Me.lblOperater.Location = New System.Drawing.Point(444, 50)
+        Me.lblOperater.Location = New System.Drawing.Point(895, 16)
         Me.lblOperater.Name = "lblOperater"
-        Me.lblOperater.Size = New System.Drawing.Size(105, 28)
+        Me.lblOperater.Size = New System.Drawing.Size(135, 28)
         Me.lblOperater.TabIndex = 128
-        Me.lblOperater.Text = "File attached"
+        Me.lblOperater.Text = ""
         Me.lblOperater.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'Label1
@@ -147,35 +152,43 @@ Partial Class UCHACCP_control
         Me.Label1.TabIndex = 128
         Me.Label1.Text = "File attached"
         Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.Label1.Visible = False
         '
-        'Panel1
+        'Guna2Panel1
         '
-        Me.Panel1.Location = New System.Drawing.Point(0, 0)
-        Me.Panel1.Name = "Panel1"
-        Me.Panel1.Size = New System.Drawing.Size(867, 78)
-        Me.Panel1.TabIndex = 151
+        Me.Guna2Panel1.BackColor = System.Drawing.Color.Transparent
+        Me.Guna2Panel1.BorderColor = System.Drawing.Color.LightGray
+        Me.Guna2Panel1.BorderRadius = 10
+        Me.Guna2Panel1.BorderThickness = 1
+        Me.Guna2Panel1.Controls.Add(Me.btnMore)
+        Me.Guna2Panel1.Controls.Add(Me.Label1)
+        Me.Guna2Panel1.Controls.Add(Me.lblOperater)
+        Me.Guna2Panel1.Controls.Add(Me.lblNotes)
+        Me.Guna2Panel1.Controls.Add(Me.lblfile)
+        Me.Guna2Panel1.Controls.Add(Me.lblPriority)
+        Me.Guna2Panel1.Controls.Add(Me.lblStatus)
+        Me.Guna2Panel1.Controls.Add(Me.lblRecordDate)
+        Me.Guna2Panel1.Controls.Add(Me.lblDocName)
+        Me.Guna2Panel1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.Guna2Panel1.Location = New System.Drawing.Point(0, 0)
+        Me.Guna2Panel1.Name = "Guna2Panel1"
+        Me.Guna2Panel1.Size = New System.Drawing.Size(1150, 60)
+        Me.Guna2Panel1.TabIndex = 151
         '
         'UCHACCP_control
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.Controls.Add(Me.Panel1)
-        Me.Controls.Add(Me.btnMore)
-        Me.Controls.Add(Me.Label1)
-        Me.Controls.Add(Me.lblOperater)
-        Me.Controls.Add(Me.lblNotes)
-        Me.Controls.Add(Me.lblfile)
-        Me.Controls.Add(Me.lblPriority)
-        Me.Controls.Add(Me.lblStatus)
-        Me.Controls.Add(Me.lblDate)
-        Me.Controls.Add(Me.lblTitle)
+        Me.BackColor = System.Drawing.Color.White
+        Me.Controls.Add(Me.Guna2Panel1)
         Me.Name = "UCHACCP_control"
-        Me.Size = New System.Drawing.Size(842, 78)
+        Me.Size = New System.Drawing.Size(1150, 60)
+        Me.Guna2Panel1.ResumeLayout(False)
         Me.ResumeLayout(False)
 
     End Sub
-    Public WithEvents lblDate As Label
-    Public WithEvents lblTitle As Label
+    Public WithEvents lblRecordDate As Label
+    Public WithEvents lblDocName As Label
     Public WithEvents lblStatus As Label
     Public WithEvents lblPriority As Label
     Friend WithEvents btnMore As Guna.UI2.WinForms.Guna2Button
@@ -183,5 +196,5 @@ Partial Class UCHACCP_control
     Public WithEvents lblNotes As Label
     Public WithEvents lblOperater As Label
     Public WithEvents Label1 As Label
-    Friend WithEvents Panel1 As Panel
+    Friend WithEvents Guna2Panel1 As Guna.UI2.WinForms.Guna2Panel
 End Class
