@@ -263,6 +263,82 @@ Partial Public Class SanitaryExaminationForm
 
 
     ''' <summary>
+    ''' One microbiology row; the examination id goes into Tag for cmbMicrobiologyFilter and the
+    ''' examination date into the name, since the row has no date column.
+    ''' </summary>
+    Private Sub AddMicrobiologyRowFromDatabase(examinationName As String, protocol As String, result As String, examId As Integer, examDate As Date)
+        Dim row As New UC_MicrobiologyRow() With {
+            .ExaminationName = examinationName & " - " & examDate.ToString("dd.MM.yyyy."),
+            .ProtocolNumber = protocol,
+            .ResultValue = result,
+            .Tag = examId
+        }
+
+        ' same width as the clinical rows
+        row.Width = flpMicrobiology.ClientSize.Width - 5
+        row.Margin = New Padding(0, 0, 0, 3)
+
+        flpMicrobiology.Controls.Add(row)
+    End Sub
+
+    ''' <summary>
+    ''' Reloads everything shown for HealthBookId: the examination lists (item 0 of the microbiology
+    ''' filter shows all rows), the medical assessment lists and the microbiology rows. Errors are
+    ''' shown, not thrown; the microbiology rows fill in after the first await.
+    ''' </summary>
+    Private Async Sub loadresult()
+        Try
+            cmbExamination.Items.Clear()
+            cmbMicrobiologyFilter.Items.Clear()
+            cmbMicrobiologyFilter.Items.Add("All examinations")
+
+            Using conn As New MySqlConnection(GetConnectionString())
+                conn.Open()
+
+                Using cmd As New MySqlCommand(
+                    "SELECT id, examination_date, protocol_number
+                     FROM sanitary_examinations
+                     WHERE health_book_id = @hb
+                     ORDER BY examination_date DESC, id DESC;", conn)
+                    cmd.Parameters.AddWithValue("@hb", HealthBookId)
+
+                    Using reader As MySqlDataReader = cmd.ExecuteReader()
+                        While reader.Read()
+                            Dim item As New ExaminationItem() With {
+                                .Id = Convert.ToInt32(reader("id")),
+                                .DisplayText =
+                                    Convert.ToDateTime(reader("examination_date")).ToString("dd.MM.yyyy.") &
+                                    " - Protocol " &
+                                    reader("protocol_number").ToString()
+                            }
+
+                            cmbExamination.Items.Add(item)
+                            cmbMicrobiologyFilter.Items.Add(item)
+                        End While
+                    End Using
+                End Using
+            End Using
+
+            cmbMicrobiologyFilter.SelectedIndex = 0
+            ' Selecting the newest examination loads its clinical findings.
+            If cmbExamination.Items.Count > 0 Then
+                cmbExamination.SelectedIndex = 0
+            End If
+
+            LoadMedicalExaminations()
+            LoadFitnessStatus()
+        Catch ex As Exception
+            MessageBox.Show(
+            "Error loading examinations:" & Environment.NewLine & ex.Message,
+            "Error",
+            MessageBoxButtons.OK,
+            MessageBoxIcon.Error)
+        End Try
+
+        Await LoadMicrobiologyRows()
+    End Sub
+
+    ''' <summary>
     ''' Null, empty or whitespace becomes "No result"; anything else is trimmed.
     ''' </summary>
     Private Function GetResultForText(result As String) As String

@@ -20,6 +20,15 @@ Partial Public Class SanitaryExaminationForm
     Private tab1Loaded As Boolean = False
     Private isLoading As Boolean = False
 
+    Public Property HealthBookId As Integer
+        Get
+            Return _HealthBookId
+        End Get
+        Set(value As Integer)
+            _HealthBookId = value
+        End Set
+    End Property
+
     ''' <summary>
     ''' The control fields above stay Nothing until InitializeComponent runs, so any setup that
     ''' touches them must come after this call.

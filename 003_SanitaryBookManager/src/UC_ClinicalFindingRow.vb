@@ -1,3 +1,5 @@
+Imports MySql.Data.MySqlClient
+
 Public Class UC_ClinicalFindingRow
     Public Event DeleteRequested(sender As Object, e As EventArgs)
     Public Sub New()
@@ -65,6 +67,32 @@ Public Class UC_ClinicalFindingRow
 
     Private Sub UC_ClinicalFindingRow_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
+    End Sub
+
+    ''' <summary>
+    ''' Delete handler for a saved row (Tag holds sanitary_clinical_findings.id): after a Yes the
+    ''' record is deleted and the row removes itself. A row without Tag is only removed.
+    ''' </summary>
+    Public Sub ClickedItem(sender As Object, e As EventArgs)
+        If MessageBox.Show("Are you sure you want to delete this clinical finding?", "Confirm delete",
+                           MessageBoxButtons.YesNo, MessageBoxIcon.Warning) <> DialogResult.Yes Then Exit Sub
+
+        Try
+            If Tag IsNot Nothing Then
+                Using conn As New MySqlConnection(GetConnectionString())
+                    conn.Open()
+                    Using cmd As New MySqlCommand("DELETE FROM sanitary_clinical_findings WHERE id = @id", conn)
+                        cmd.Parameters.AddWithValue("@id", CInt(Tag))
+                        cmd.ExecuteNonQuery()
+                    End Using
+                End Using
+            End If
+
+            Me.Parent.Controls.Remove(Me)
+            Me.Dispose()
+        Catch ex As Exception
+            MessageBox.Show("Delete error: " & ex.Message)
+        End Try
     End Sub
 
     Public Sub SetReadOnlyMode()
