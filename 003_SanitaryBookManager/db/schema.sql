@@ -191,8 +191,11 @@ CREATE TABLE IF NOT EXISTS sbm_service_binding (
     registration_hash CHAR(64) NULL,
     registration_used TINYINT(1) NOT NULL DEFAULT 0,
     is_enabled TINYINT(1) NOT NULL DEFAULT 0,
-    updated_at DATETIME NULL
+    updated_at DATETIME NULL,
+    api_token_hash CHAR(64) NULL
 );
+-- The token column of the service's web API (stubs/SbmApi), also on a database made before it.
+ALTER TABLE sbm_service_binding ADD COLUMN IF NOT EXISTS api_token_hash CHAR(64) NULL;
 
 CREATE TABLE IF NOT EXISTS health_book_admin_recipients (
     id INT AUTO_INCREMENT PRIMARY KEY,
