@@ -53,8 +53,10 @@ Public Class ServiceController
         Dim psi As New ProcessStartInfo("mono-service", "-l:" & LockFile() & " -d:" & Path.GetDirectoryName(image) & " " & image) With {
             .UseShellExecute = False
         }
-        ' The service's own paths are Windows paths, as everywhere in this program.
-        psi.EnvironmentVariables("MONO_IOMAP") = "all"
+        ' Windows starts a service in the machine's environment, not the caller's. The caller's
+        ' MONO_IOMAP would also break the service's log folder C:\SBMService\Logs: the mapping keeps
+        ' the drive letter, so the folder is created but never found.
+        psi.EnvironmentVariables.Remove("MONO_IOMAP")
 
         Using proc As Process = Process.Start(psi)
             proc.WaitForExit()
