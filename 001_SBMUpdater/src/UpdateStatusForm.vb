@@ -24,7 +24,7 @@ Friend Class UpdateStatusForm
         lblStatus.Font = New Font("Segoe UI", 9.5F)
         lblStatus.AutoSize = False
         lblStatus.Location = New Point(24, 61)
-        lblStatus.Size = New Size(420, 26)
+        lblStatus.Size = New Size(420, 38)
 
         progress.Minimum = 0
         progress.Maximum = 100
