@@ -171,7 +171,7 @@ Partial Public Class DashboardNew
         End Try
     End Sub
 
-    Private Sub cmbPageSize_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cmbPageSize_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPageSize.SelectedIndexChanged
         If cmbPageSize.SelectedItem Is Nothing Then Exit Sub
 
         Dim selectedText As String = cmbPageSize.SelectedItem.ToString()
@@ -190,6 +190,12 @@ Partial Public Class DashboardNew
         End If
 
         ' The page resets to 1 because the old page number may not exist at the new size.
+        currentPage = 1
+        ApplyPagination()
+    End Sub
+
+    Private Sub search_txt_TextChanged(sender As Object, e As EventArgs) Handles search_txt.TextChanged
+        currentSearchText = search_txt.Text
         currentPage = 1
         ApplyPagination()
     End Sub
@@ -264,7 +270,7 @@ Partial Public Class DashboardNew
     End Function
 
 
-    Private Sub database_load_SizeChanged(sender As Object, e As EventArgs)
+    Private Sub database_load_SizeChanged(sender As Object, e As EventArgs) Handles database_load.SizeChanged
         For Each ctrl As Control In database_load.Controls
             ' Rows get a fixed height of 86. SrediScrollBarove runs next and sets the width again,
             ' so its width is the one that ends up applied.

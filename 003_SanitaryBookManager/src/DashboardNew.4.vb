@@ -19,7 +19,7 @@ Partial Public Class DashboardNew
     ''' Switches to the "expiring within 30 days" view. Rows are shown or hidden one by one below,
     ''' so the filter relies on each row's end-date text being readable as a date.
     ''' </summary>
-    Private Sub label3da_Click(sender As Object, e As EventArgs)
+    Private Sub label3da_Click(sender As Object, e As EventArgs) Handles label3da.Click
         refreshbutton.Visible = False
         Guna2Button1.Visible = False
         btnsendalert.Location = New Point(288, 155)
@@ -239,11 +239,11 @@ Partial Public Class DashboardNew
 
     End Sub
 
-    Private Sub Guna2Button1_Click(sender As Object, e As EventArgs)
+    Private Sub Guna2Button1_Click(sender As Object, e As EventArgs) Handles Guna2Button1.Click
         Add_Employee.Show(Me)
     End Sub
 
-    Private Sub btnPreviousPage_Click(sender As Object, e As EventArgs)
+    Private Sub btnPreviousPage_Click(sender As Object, e As EventArgs) Handles btnPreviousPage.Click
         ' Page numbers never go below 1 here.
         If currentPage > 1 Then
             currentPage -= 1
@@ -251,7 +251,7 @@ Partial Public Class DashboardNew
             SrediScrollBarove()
         End If
     End Sub
-    Private Sub btnNextPage_Click(sender As Object, e As EventArgs)
+    Private Sub btnNextPage_Click(sender As Object, e As EventArgs) Handles btnNextPage.Click
         currentPage += 1
         ApplyPagination()
         SrediScrollBarove()
@@ -386,7 +386,7 @@ Partial Public Class DashboardNew
 
         Guna2VScrollBar1.Visible = True
     End Sub
-    Private Sub tab4a_Click(sender As Object, e As EventArgs)
+    Private Sub tab4a_Click(sender As Object, e As EventArgs) Handles tab4a.Click
         tab1.Visible = False
         tab2.Visible = False
         tab3.Visible = False
@@ -427,7 +427,7 @@ Partial Public Class DashboardNew
         Guna2VScrollBar1.Visible = True
     End Sub
 
-    Private Sub Label3_Click(sender As Object, e As EventArgs)
+    Private Sub Label3_Click(sender As Object, e As EventArgs) Handles Label3.Click
         mydocpanel.Visible = True
         mytaskpanel.Visible = True
         TreeView1.Visible = True

@@ -356,7 +356,7 @@ Partial Public Class DashboardNew
     End Sub
 
 
-    Private Sub Guna2Button2_Click(sender As Object, e As EventArgs)
+    Private Sub Guna2Button2_Click(sender As Object, e As EventArgs) Handles Guna2Button2.Click, LinkLabel3.LinkClicked
         Activation.Show(Me)
     End Sub
 

@@ -449,7 +449,7 @@ Partial Public Class DashboardNew
     End Function
 
 
-    Private Sub LinkLabel2_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabel2_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
         Guna2Button1.Visible = False
         btnsendalert.Location = New Point(288, 155)
         btnsendalert.Visible = True
@@ -586,7 +586,7 @@ Partial Public Class DashboardNew
 
     End Sub
 
-    Private Sub Guna2Button15_Click(sender As Object, e As EventArgs)
+    Private Sub Guna2Button15_Click(sender As Object, e As EventArgs) Handles Guna2Button15.Click
 
         ' An examination needs a selected entry, because its DatabaseId becomes the HealthBookId.
         If currentlySelected Is Nothing Then
@@ -663,6 +663,18 @@ Partial Public Class DashboardNew
         Guna2Button4.Location = New Point(164, 155)
         Guna2Button3.Location = New Point(23, 155)
 
+    End Sub
+
+    Private Sub label2da_Click(sender As Object, e As EventArgs) Handles label2da.Click
+        activeMemberFilter = MemberFilterMode.Expired
+        currentPage = 1
+        ApplyPagination()
+        tab1.Visible = False
+        tab2.Visible = True
+        tab3.Visible = False
+        tab4.Visible = False
+        t6.Visible = False
+        meni = "Expired"
     End Sub
 
 
@@ -780,7 +792,7 @@ Partial Public Class DashboardNew
     ''' Returns to the unfiltered list: resets the filter and page, then reloads from the active
     ''' store.
     ''' </summary>
-    Private Sub Guna2Button6_Click_1(sender As Object, e As EventArgs) Handles Guna2Button6.Click
+    Private Sub Guna2Button6_Click_1(sender As Object, e As EventArgs) Handles Guna2Button6.Click, Label23.Click
 
         refreshbutton.Visible = True
         btnsendalert.Visible = False
