@@ -87,6 +87,7 @@ Partial Class UCHACCP_control
         '
         'btnMore
         '
+        Me.btnMore.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.btnMore.BorderRadius = 5
         Me.btnMore.DisabledState.BorderColor = System.Drawing.Color.DarkGray
         Me.btnMore.DisabledState.CustomBorderColor = System.Drawing.Color.DarkGray
