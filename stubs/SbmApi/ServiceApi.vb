@@ -47,9 +47,12 @@ Public Module ServiceApi
                 Dim body As String
 
                 Try
-                    Dim form As NameValueCollection
+                    Dim form As New NameValueCollection()
                     Using reader As New StreamReader(context.Request.InputStream, Encoding.UTF8)
-                        form = Web.HttpUtility.ParseQueryString(reader.ReadToEnd())
+                        For Each pair As String In reader.ReadToEnd().Split("&"c)
+                            Dim parts() As String = pair.Split("="c)
+                            form(WebUtility.UrlDecode(parts(0))) = WebUtility.UrlDecode(If(parts.Length > 1, parts(1), ""))
+                        Next
                     End Using
 
                     Select Case context.Request.Url.AbsolutePath.TrimEnd("/"c).ToLowerInvariant()
