@@ -84,6 +84,7 @@ Public Module SBMServiceInstaller
         RunSc("description SBMService " & Q("Sanitary book expiry notification service."))
 
         PrepareRegistrationFolder()
+        EncryptServiceConfigFirstTime()
 
         Return True
     End Function
