@@ -6,6 +6,7 @@ Namespace Guna.UI2.WinForms
     Public Class Guna2BorderlessForm
         Inherits Component
 
+        Private _container As ContainerControl
         Private _form As Form
         Private _grab As Point?
 
@@ -19,17 +20,20 @@ Namespace Guna.UI2.WinForms
         Public Property DockIndicatorTransparencyValue As Double
         Public Property TransparentWhileDrag As Boolean
 
-        Public Property ContainerControl As Form
+        ' A user control is kept as a value: only a form is made borderless and draggable.
+        Public Property ContainerControl As ContainerControl
             Get
-                Return _form
+                Return _container
             End Get
-            Set(value As Form)
+            Set(container As ContainerControl)
                 If _form IsNot Nothing Then
                     RemoveHandler _form.MouseDown, AddressOf FormMouseDown
                     RemoveHandler _form.MouseMove, AddressOf FormMouseMove
                     RemoveHandler _form.MouseUp, AddressOf FormMouseUp
                 End If
-                _form = value
+                _container = container
+                _form = TryCast(container, Form)
+                Dim value = _form
                 If value Is Nothing Then Return
                 value.FormBorderStyle = FormBorderStyle.None
                 AddHandler value.MouseDown, AddressOf FormMouseDown
