@@ -68,7 +68,6 @@ Partial Class DashboardNew
         tab4 = New Guna.UI2.WinForms.Guna2Panel()
         Label3 = New Label()
         tab5 = New Guna.UI2.WinForms.Guna2Panel()
-        search_txt = New Guna.UI2.WinForms.Guna2TextBox()
         pnlMissingResultsAlert = New Guna.UI2.WinForms.Guna2Panel()
         PictureBox6 = New PictureBox()
         lblMissingResultsAlert = New Label()
@@ -79,6 +78,7 @@ Partial Class DashboardNew
         Guna2Button7 = New Guna.UI2.WinForms.Guna2Button()
         Guna2Button15 = New Guna.UI2.WinForms.Guna2Button()
         Guna2Button5 = New Guna.UI2.WinForms.Guna2Button()
+        search_txt = New Guna.UI2.WinForms.Guna2TextBox()
         Label13 = New Label()
         lblTotalBooks = New Label()
         lblValidBooks = New Label()
@@ -141,7 +141,7 @@ Partial Class DashboardNew
         Guna2Button6.FillColor = Color.FromArgb(CByte(255), CByte(128), CByte(0))
         Guna2Button6.Font = New Font("Segoe UI", 9F)
         Guna2Button6.ForeColor = Color.White
-        Guna2Button6.Location = New Point(810, 116)
+        Guna2Button6.Location = New Point(620, 116)
         Guna2Button6.Name = "Guna2Button6"
         Guna2Button6.Size = New Size(118, 32)
         Guna2Button6.TabIndex = 0
@@ -155,7 +155,7 @@ Partial Class DashboardNew
         Panel1.Controls.Add(Label23)
         Panel1.Location = New Point(20, 114)
         Panel1.Name = "Panel1"
-        Panel1.Size = New Size(910, 36)
+        Panel1.Size = New Size(720, 36)
         Panel1.TabIndex = 1
         Panel1.Visible = False
         ' 
@@ -167,16 +167,16 @@ Partial Class DashboardNew
         Label23.ForeColor = Color.Black
         Label23.Location = New Point(8, 7)
         Label23.Name = "Label23"
-        Label23.Size = New Size(760, 22)
+        Label23.Size = New Size(580, 22)
         Label23.TabIndex = 2
         ' 
         ' orgpanel1
         ' 
         orgpanel1.Anchor = AnchorStyles.Bottom Or AnchorStyles.Right
         orgpanel1.Controls.Add(Label22)
-        orgpanel1.Location = New Point(950, 700)
+        orgpanel1.Location = New Point(770, 700)
         orgpanel1.Name = "orgpanel1"
-        orgpanel1.Size = New Size(310, 60)
+        orgpanel1.Size = New Size(300, 60)
         orgpanel1.TabIndex = 3
         orgpanel1.Visible = False
         ' 
@@ -187,7 +187,7 @@ Partial Class DashboardNew
         Label22.ForeColor = SystemColors.ControlDarkDark
         Label22.Location = New Point(0, 4)
         Label22.Name = "Label22"
-        Label22.Size = New Size(310, 24)
+        Label22.Size = New Size(300, 24)
         Label22.TabIndex = 4
         Label22.Text = "Licence is linked to your organization"
         ' 
@@ -202,7 +202,7 @@ Partial Class DashboardNew
         mydocpanel.FillColor = Color.White
         mydocpanel.Location = New Point(20, 114)
         mydocpanel.Name = "mydocpanel"
-        mydocpanel.Size = New Size(1240, 581)
+        mydocpanel.Size = New Size(1050, 581)
         mydocpanel.TabIndex = 5
         mydocpanel.Visible = False
         ' 
@@ -224,9 +224,9 @@ Partial Class DashboardNew
         LinkLabel6.Font = New Font("Segoe UI", 12F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
         LinkLabel6.ForeColor = SystemColors.ControlDarkDark
         LinkLabel6.LinkColor = SystemColors.ControlDarkDark
-        LinkLabel6.Location = New Point(1070, 15)
+        LinkLabel6.Location = New Point(850, 14)
         LinkLabel6.Name = "LinkLabel6"
-        LinkLabel6.Size = New Size(160, 21)
+        LinkLabel6.Size = New Size(190, 24)
         LinkLabel6.TabIndex = 7
         LinkLabel6.TabStop = True
         LinkLabel6.Text = "Back to members"
@@ -250,7 +250,7 @@ Partial Class DashboardNew
         uccontrolmain.AutoScroll = True
         uccontrolmain.Location = New Point(300, 48)
         uccontrolmain.Name = "uccontrolmain"
-        uccontrolmain.Size = New Size(930, 525)
+        uccontrolmain.Size = New Size(740, 525)
         uccontrolmain.TabIndex = 9
         ' 
         ' mytaskpanel
@@ -264,7 +264,7 @@ Partial Class DashboardNew
         mytaskpanel.FillColor = Color.White
         mytaskpanel.Location = New Point(20, 205)
         mytaskpanel.Name = "mytaskpanel"
-        mytaskpanel.Size = New Size(910, 490)
+        mytaskpanel.Size = New Size(720, 490)
         mytaskpanel.TabIndex = 10
         mytaskpanel.Visible = False
         ' 
@@ -286,9 +286,9 @@ Partial Class DashboardNew
         LinkLabel5.Font = New Font("Segoe UI", 12F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
         LinkLabel5.ForeColor = SystemColors.ControlDarkDark
         LinkLabel5.LinkColor = SystemColors.ControlDarkDark
-        LinkLabel5.Location = New Point(600, 15)
+        LinkLabel5.Location = New Point(385, 14)
         LinkLabel5.Name = "LinkLabel5"
-        LinkLabel5.Size = New Size(160, 21)
+        LinkLabel5.Size = New Size(190, 24)
         LinkLabel5.TabIndex = 12
         LinkLabel5.TabStop = True
         LinkLabel5.Text = "Back to members"
@@ -305,7 +305,7 @@ Partial Class DashboardNew
         Guna2Button8.FillColor = Color.FromArgb(CByte(255), CByte(128), CByte(0))
         Guna2Button8.Font = New Font("Segoe UI", 9F)
         Guna2Button8.ForeColor = Color.White
-        Guna2Button8.Location = New Point(770, 6)
+        Guna2Button8.Location = New Point(580, 6)
         Guna2Button8.Name = "Guna2Button8"
         Guna2Button8.Size = New Size(128, 36)
         Guna2Button8.TabIndex = 13
@@ -317,7 +317,7 @@ Partial Class DashboardNew
         taskpanelfloat.AutoScroll = True
         taskpanelfloat.Location = New Point(0, 48)
         taskpanelfloat.Name = "taskpanelfloat"
-        taskpanelfloat.Size = New Size(910, 442)
+        taskpanelfloat.Size = New Size(720, 442)
         taskpanelfloat.TabIndex = 14
         ' 
         ' database_load
@@ -328,14 +328,14 @@ Partial Class DashboardNew
         database_load.FlowDirection = FlowDirection.TopDown
         database_load.Location = New Point(20, 205)
         database_load.Name = "database_load"
-        database_load.Size = New Size(892, 490)
+        database_load.Size = New Size(702, 490)
         database_load.TabIndex = 15
         database_load.WrapContents = False
         ' 
         ' Guna2VScrollBar1
         ' 
         Guna2VScrollBar1.Anchor = AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Right
-        Guna2VScrollBar1.Location = New Point(912, 205)
+        Guna2VScrollBar1.Location = New Point(722, 205)
         Guna2VScrollBar1.Name = "Guna2VScrollBar1"
         Guna2VScrollBar1.Size = New Size(18, 490)
         Guna2VScrollBar1.TabIndex = 16
@@ -356,7 +356,7 @@ Partial Class DashboardNew
         Guna2Panel7.FillColor = Color.White
         Guna2Panel7.Location = New Point(20, 505)
         Guna2Panel7.Name = "Guna2Panel7"
-        Guna2Panel7.Size = New Size(910, 190)
+        Guna2Panel7.Size = New Size(720, 190)
         Guna2Panel7.TabIndex = 17
         ' 
         ' log_list
@@ -370,7 +370,7 @@ Partial Class DashboardNew
         log_list.ItemHeight = 17
         log_list.Location = New Point(12, 8)
         log_list.Name = "log_list"
-        log_list.Size = New Size(828, 140)
+        log_list.Size = New Size(628, 140)
         log_list.TabIndex = 18
         ' 
         ' log_close_btn
@@ -384,7 +384,7 @@ Partial Class DashboardNew
         log_close_btn.FillColor = Color.Gainsboro
         log_close_btn.Font = New Font("Segoe UI", 9F)
         log_close_btn.ForeColor = Color.Black
-        log_close_btn.Location = New Point(850, 8)
+        log_close_btn.Location = New Point(648, 8)
         log_close_btn.Name = "log_close_btn"
         log_close_btn.Size = New Size(50, 30)
         log_close_btn.TabIndex = 19
@@ -402,7 +402,7 @@ Partial Class DashboardNew
         download_log.FillColor = Color.Gainsboro
         download_log.Font = New Font("Segoe UI", 9F)
         download_log.ForeColor = Color.Black
-        download_log.Location = New Point(850, 43)
+        download_log.Location = New Point(648, 43)
         download_log.Name = "download_log"
         download_log.Size = New Size(50, 30)
         download_log.TabIndex = 20
@@ -420,7 +420,7 @@ Partial Class DashboardNew
         clearlog.FillColor = Color.Gainsboro
         clearlog.Font = New Font("Segoe UI", 9F)
         clearlog.ForeColor = Color.Black
-        clearlog.Location = New Point(850, 78)
+        clearlog.Location = New Point(648, 78)
         clearlog.Name = "clearlog"
         clearlog.Size = New Size(50, 30)
         clearlog.TabIndex = 21
@@ -438,7 +438,7 @@ Partial Class DashboardNew
         sharelog.FillColor = Color.Gainsboro
         sharelog.Font = New Font("Segoe UI", 9F)
         sharelog.ForeColor = Color.Black
-        sharelog.Location = New Point(850, 113)
+        sharelog.Location = New Point(648, 113)
         sharelog.Name = "sharelog"
         sharelog.Size = New Size(50, 30)
         sharelog.TabIndex = 22
@@ -453,7 +453,7 @@ Partial Class DashboardNew
         Label14.ForeColor = SystemColors.ControlDarkDark
         Label14.Location = New Point(12, 158)
         Label14.Name = "Label14"
-        Label14.Size = New Size(200, 21)
+        Label14.Size = New Size(190, 21)
         Label14.TabIndex = 23
         Label14.Text = "Expiry report is sent to:"
         ' 
@@ -463,9 +463,9 @@ Partial Class DashboardNew
         Label15.BackColor = Color.Transparent
         Label15.Font = New Font("Segoe UI", 9.75F, FontStyle.Bold, GraphicsUnit.Point, CByte(238))
         Label15.ForeColor = Color.Black
-        Label15.Location = New Point(215, 158)
+        Label15.Location = New Point(205, 158)
         Label15.Name = "Label15"
-        Label15.Size = New Size(270, 21)
+        Label15.Size = New Size(240, 21)
         Label15.TabIndex = 24
         ' 
         ' LinkLabel4
@@ -475,9 +475,9 @@ Partial Class DashboardNew
         LinkLabel4.Font = New Font("Segoe UI", 9.75F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
         LinkLabel4.ForeColor = SystemColors.ControlDarkDark
         LinkLabel4.LinkColor = Color.FromArgb(CByte(255), CByte(128), CByte(0))
-        LinkLabel4.Location = New Point(490, 158)
+        LinkLabel4.Location = New Point(450, 158)
         LinkLabel4.Name = "LinkLabel4"
-        LinkLabel4.Size = New Size(70, 21)
+        LinkLabel4.Size = New Size(65, 21)
         LinkLabel4.TabIndex = 25
         LinkLabel4.TabStop = True
         LinkLabel4.Text = "Change"
@@ -493,9 +493,9 @@ Partial Class DashboardNew
         btnautosendemail.FillColor = Color.Gainsboro
         btnautosendemail.Font = New Font("Segoe UI", 9F)
         btnautosendemail.ForeColor = Color.Black
-        btnautosendemail.Location = New Point(700, 153)
+        btnautosendemail.Location = New Point(508, 153)
         btnautosendemail.Name = "btnautosendemail"
-        btnautosendemail.Size = New Size(200, 30)
+        btnautosendemail.Size = New Size(190, 30)
         btnautosendemail.TabIndex = 26
         btnautosendemail.Text = "Automatic e-mail sending"
         ' 
@@ -511,7 +511,7 @@ Partial Class DashboardNew
         Guna2Button9.ForeColor = Color.Black
         Guna2Button9.Location = New Point(20, 12)
         Guna2Button9.Name = "Guna2Button9"
-        Guna2Button9.Size = New Size(110, 40)
+        Guna2Button9.Size = New Size(95, 40)
         Guna2Button9.TabIndex = 27
         Guna2Button9.Text = "Members"
         ' 
@@ -521,7 +521,7 @@ Partial Class DashboardNew
         t1.FillColor = Color.FromArgb(CByte(255), CByte(128), CByte(0))
         t1.Location = New Point(20, 54)
         t1.Name = "t1"
-        t1.Size = New Size(110, 4)
+        t1.Size = New Size(95, 4)
         t1.TabIndex = 28
         ' 
         ' Guna2Button11
@@ -534,9 +534,9 @@ Partial Class DashboardNew
         Guna2Button11.FillColor = Color.Transparent
         Guna2Button11.Font = New Font("Segoe UI", 9.75F, FontStyle.Bold, GraphicsUnit.Point, CByte(238))
         Guna2Button11.ForeColor = Color.Black
-        Guna2Button11.Location = New Point(140, 12)
+        Guna2Button11.Location = New Point(120, 12)
         Guna2Button11.Name = "Guna2Button11"
-        Guna2Button11.Size = New Size(110, 40)
+        Guna2Button11.Size = New Size(95, 40)
         Guna2Button11.TabIndex = 29
         Guna2Button11.Text = "Results"
         ' 
@@ -544,9 +544,9 @@ Partial Class DashboardNew
         ' 
         t2.BorderRadius = 3
         t2.FillColor = Color.FromArgb(CByte(255), CByte(128), CByte(0))
-        t2.Location = New Point(140, 54)
+        t2.Location = New Point(120, 54)
         t2.Name = "t2"
-        t2.Size = New Size(110, 4)
+        t2.Size = New Size(95, 4)
         t2.TabIndex = 30
         t2.Visible = False
         ' 
@@ -560,9 +560,9 @@ Partial Class DashboardNew
         Guna2Button12.FillColor = Color.Transparent
         Guna2Button12.Font = New Font("Segoe UI", 9.75F, FontStyle.Bold, GraphicsUnit.Point, CByte(238))
         Guna2Button12.ForeColor = Color.Black
-        Guna2Button12.Location = New Point(260, 12)
+        Guna2Button12.Location = New Point(220, 12)
         Guna2Button12.Name = "Guna2Button12"
-        Guna2Button12.Size = New Size(110, 40)
+        Guna2Button12.Size = New Size(95, 40)
         Guna2Button12.TabIndex = 31
         Guna2Button12.Text = "Details"
         ' 
@@ -570,9 +570,9 @@ Partial Class DashboardNew
         ' 
         t3.BorderRadius = 3
         t3.FillColor = Color.FromArgb(CByte(255), CByte(128), CByte(0))
-        t3.Location = New Point(260, 54)
+        t3.Location = New Point(220, 54)
         t3.Name = "t3"
-        t3.Size = New Size(110, 4)
+        t3.Size = New Size(95, 4)
         t3.TabIndex = 32
         t3.Visible = False
         ' 
@@ -586,9 +586,9 @@ Partial Class DashboardNew
         Guna2Button13.FillColor = Color.Transparent
         Guna2Button13.Font = New Font("Segoe UI", 9.75F, FontStyle.Bold, GraphicsUnit.Point, CByte(238))
         Guna2Button13.ForeColor = Color.Black
-        Guna2Button13.Location = New Point(380, 12)
+        Guna2Button13.Location = New Point(320, 12)
         Guna2Button13.Name = "Guna2Button13"
-        Guna2Button13.Size = New Size(110, 40)
+        Guna2Button13.Size = New Size(95, 40)
         Guna2Button13.TabIndex = 33
         Guna2Button13.Text = "Settings"
         ' 
@@ -596,9 +596,9 @@ Partial Class DashboardNew
         ' 
         t4.BorderRadius = 3
         t4.FillColor = Color.FromArgb(CByte(255), CByte(128), CByte(0))
-        t4.Location = New Point(380, 54)
+        t4.Location = New Point(320, 54)
         t4.Name = "t4"
-        t4.Size = New Size(110, 4)
+        t4.Size = New Size(95, 4)
         t4.TabIndex = 34
         t4.Visible = False
         ' 
@@ -612,9 +612,9 @@ Partial Class DashboardNew
         Guna2Button14.FillColor = Color.Transparent
         Guna2Button14.Font = New Font("Segoe UI", 9.75F, FontStyle.Bold, GraphicsUnit.Point, CByte(238))
         Guna2Button14.ForeColor = Color.Black
-        Guna2Button14.Location = New Point(500, 12)
+        Guna2Button14.Location = New Point(420, 12)
         Guna2Button14.Name = "Guna2Button14"
-        Guna2Button14.Size = New Size(110, 40)
+        Guna2Button14.Size = New Size(95, 40)
         Guna2Button14.TabIndex = 35
         Guna2Button14.Text = "Logout"
         ' 
@@ -623,9 +623,9 @@ Partial Class DashboardNew
         ShowNetBanner.Anchor = AnchorStyles.Top Or AnchorStyles.Left Or AnchorStyles.Right
         ShowNetBanner.BackColor = Color.MistyRose
         ShowNetBanner.Controls.Add(Label19)
-        ShowNetBanner.Location = New Point(620, 6)
+        ShowNetBanner.Location = New Point(525, 6)
         ShowNetBanner.Name = "ShowNetBanner"
-        ShowNetBanner.Size = New Size(290, 50)
+        ShowNetBanner.Size = New Size(235, 50)
         ShowNetBanner.TabIndex = 36
         ShowNetBanner.Visible = False
         ' 
@@ -639,7 +639,7 @@ Partial Class DashboardNew
         Label19.ImageAlign = ContentAlignment.MiddleLeft
         Label19.Location = New Point(3, 3)
         Label19.Name = "Label19"
-        Label19.Size = New Size(284, 44)
+        Label19.Size = New Size(229, 44)
         Label19.TabIndex = 37
         Label19.TextAlign = ContentAlignment.MiddleLeft
         ' 
@@ -648,9 +648,9 @@ Partial Class DashboardNew
         slowpanel.Anchor = AnchorStyles.Top Or AnchorStyles.Left Or AnchorStyles.Right
         slowpanel.BackColor = Color.FromArgb(CByte(255), CByte(243), CByte(205))
         slowpanel.Controls.Add(Label20)
-        slowpanel.Location = New Point(620, 6)
+        slowpanel.Location = New Point(525, 6)
         slowpanel.Name = "slowpanel"
-        slowpanel.Size = New Size(290, 50)
+        slowpanel.Size = New Size(235, 50)
         slowpanel.TabIndex = 38
         slowpanel.Visible = False
         ' 
@@ -664,7 +664,7 @@ Partial Class DashboardNew
         Label20.ImageAlign = ContentAlignment.MiddleLeft
         Label20.Location = New Point(3, 3)
         Label20.Name = "Label20"
-        Label20.Size = New Size(284, 44)
+        Label20.Size = New Size(229, 44)
         Label20.TabIndex = 39
         Label20.TextAlign = ContentAlignment.MiddleLeft
         ' 
@@ -679,9 +679,9 @@ Partial Class DashboardNew
         Guna2Button10.FillColor = Color.Gainsboro
         Guna2Button10.Font = New Font("Segoe UI", 9F)
         Guna2Button10.ForeColor = Color.Black
-        Guna2Button10.Location = New Point(920, 13)
+        Guna2Button10.Location = New Point(770, 13)
         Guna2Button10.Name = "Guna2Button10"
-        Guna2Button10.Size = New Size(90, 34)
+        Guna2Button10.Size = New Size(80, 34)
         Guna2Button10.TabIndex = 40
         Guna2Button10.Text = "Feedback"
         ToolTip1.SetToolTip(Guna2Button10, "Dravevex Feedback")
@@ -692,9 +692,9 @@ Partial Class DashboardNew
         lblusername.BackColor = Color.Transparent
         lblusername.Font = New Font("Segoe UI Semibold", 12F, FontStyle.Bold, GraphicsUnit.Point, CByte(238))
         lblusername.ForeColor = SystemColors.ControlDarkDark
-        lblusername.Location = New Point(1020, 20)
+        lblusername.Location = New Point(855, 20)
         lblusername.Name = "lblusername"
-        lblusername.Size = New Size(190, 24)
+        lblusername.Size = New Size(165, 24)
         lblusername.TabIndex = 41
         lblusername.Text = "Unknown user"
         lblusername.TextAlign = ContentAlignment.MiddleRight
@@ -704,7 +704,7 @@ Partial Class DashboardNew
         pictureBoxProfile.Anchor = AnchorStyles.Top Or AnchorStyles.Right
         pictureBoxProfile.BackColor = Color.Transparent
         pictureBoxProfile.ImageRotate = 0F
-        pictureBoxProfile.Location = New Point(1216, 8)
+        pictureBoxProfile.Location = New Point(1026, 8)
         pictureBoxProfile.Name = "pictureBoxProfile"
         pictureBoxProfile.ShadowDecoration.Mode = Guna.UI2.WinForms.Enums.ShadowMode.Circle
         pictureBoxProfile.Size = New Size(44, 44)
@@ -853,26 +853,6 @@ Partial Class DashboardNew
         tab5.TabIndex = 54
         tab5.Visible = False
         ' 
-        ' search_txt
-        ' 
-        search_txt.Anchor = AnchorStyles.Top Or AnchorStyles.Right
-        search_txt.AutoRoundedCorners = True
-        search_txt.Cursor = Cursors.IBeam
-        search_txt.DefaultText = ""
-        search_txt.DisabledState.BorderColor = Color.FromArgb(CByte(208), CByte(208), CByte(208))
-        search_txt.DisabledState.FillColor = Color.FromArgb(CByte(226), CByte(226), CByte(226))
-        search_txt.DisabledState.ForeColor = Color.FromArgb(CByte(138), CByte(138), CByte(138))
-        search_txt.DisabledState.PlaceholderForeColor = Color.FromArgb(CByte(138), CByte(138), CByte(138))
-        search_txt.FocusedState.BorderColor = Color.FromArgb(CByte(94), CByte(148), CByte(255))
-        search_txt.Font = New Font("Segoe UI", 9F)
-        search_txt.HoverState.BorderColor = Color.FromArgb(CByte(94), CByte(148), CByte(255))
-        search_txt.IconLeft = Global.Sanitary_Book_Manager.My.Resources.Resources.icons8_search_26px
-        search_txt.Location = New Point(685, 70)
-        search_txt.Name = "search_txt"
-        search_txt.PlaceholderText = "Search name, e-mail or phone"
-        search_txt.Size = New Size(245, 36)
-        search_txt.TabIndex = 55
-        ' 
         ' pnlMissingResultsAlert
         ' 
         pnlMissingResultsAlert.Anchor = AnchorStyles.Top Or AnchorStyles.Left Or AnchorStyles.Right
@@ -884,8 +864,8 @@ Partial Class DashboardNew
         pnlMissingResultsAlert.FillColor = Color.FromArgb(CByte(255), CByte(247), CByte(237))
         pnlMissingResultsAlert.Location = New Point(20, 114)
         pnlMissingResultsAlert.Name = "pnlMissingResultsAlert"
-        pnlMissingResultsAlert.Size = New Size(910, 36)
-        pnlMissingResultsAlert.TabIndex = 56
+        pnlMissingResultsAlert.Size = New Size(720, 36)
+        pnlMissingResultsAlert.TabIndex = 55
         pnlMissingResultsAlert.Visible = False
         ' 
         ' PictureBox6
@@ -896,7 +876,7 @@ Partial Class DashboardNew
         PictureBox6.Name = "PictureBox6"
         PictureBox6.Size = New Size(24, 24)
         PictureBox6.SizeMode = PictureBoxSizeMode.Zoom
-        PictureBox6.TabIndex = 57
+        PictureBox6.TabIndex = 56
         PictureBox6.TabStop = False
         ' 
         ' lblMissingResultsAlert
@@ -907,8 +887,8 @@ Partial Class DashboardNew
         lblMissingResultsAlert.ForeColor = Color.FromArgb(CByte(64), CByte(64), CByte(64))
         lblMissingResultsAlert.Location = New Point(40, 7)
         lblMissingResultsAlert.Name = "lblMissingResultsAlert"
-        lblMissingResultsAlert.Size = New Size(860, 22)
-        lblMissingResultsAlert.TabIndex = 58
+        lblMissingResultsAlert.Size = New Size(670, 22)
+        lblMissingResultsAlert.TabIndex = 57
         ' 
         ' Guna2Button1
         ' 
@@ -923,7 +903,7 @@ Partial Class DashboardNew
         Guna2Button1.Location = New Point(23, 155)
         Guna2Button1.Name = "Guna2Button1"
         Guna2Button1.Size = New Size(100, 40)
-        Guna2Button1.TabIndex = 59
+        Guna2Button1.TabIndex = 58
         Guna2Button1.Text = "Add employee"
         ' 
         ' Guna2Button3
@@ -939,7 +919,7 @@ Partial Class DashboardNew
         Guna2Button3.Location = New Point(132, 155)
         Guna2Button3.Name = "Guna2Button3"
         Guna2Button3.Size = New Size(130, 40)
-        Guna2Button3.TabIndex = 60
+        Guna2Button3.TabIndex = 59
         Guna2Button3.Text = "Export PDF"
         ' 
         ' Guna2Button4
@@ -955,7 +935,7 @@ Partial Class DashboardNew
         Guna2Button4.Location = New Point(271, 155)
         Guna2Button4.Name = "Guna2Button4"
         Guna2Button4.Size = New Size(115, 40)
-        Guna2Button4.TabIndex = 61
+        Guna2Button4.TabIndex = 60
         Guna2Button4.Text = "Export CSV"
         ' 
         ' btnsendalert
@@ -971,7 +951,7 @@ Partial Class DashboardNew
         btnsendalert.Location = New Point(288, 155)
         btnsendalert.Name = "btnsendalert"
         btnsendalert.Size = New Size(160, 40)
-        btnsendalert.TabIndex = 62
+        btnsendalert.TabIndex = 61
         btnsendalert.Text = "Send expiry e-mails"
         btnsendalert.Visible = False
         ' 
@@ -988,7 +968,7 @@ Partial Class DashboardNew
         Guna2Button7.Location = New Point(288, 155)
         Guna2Button7.Name = "Guna2Button7"
         Guna2Button7.Size = New Size(160, 40)
-        Guna2Button7.TabIndex = 63
+        Guna2Button7.TabIndex = 62
         Guna2Button7.Text = "Send expiry e-mails"
         Guna2Button7.Visible = False
         ' 
@@ -1003,10 +983,10 @@ Partial Class DashboardNew
         Guna2Button15.FillColor = Color.Gainsboro
         Guna2Button15.Font = New Font("Segoe UI", 9F)
         Guna2Button15.ForeColor = Color.Black
-        Guna2Button15.Location = New Point(680, 155)
+        Guna2Button15.Location = New Point(490, 155)
         Guna2Button15.Name = "Guna2Button15"
         Guna2Button15.Size = New Size(120, 40)
-        Guna2Button15.TabIndex = 64
+        Guna2Button15.TabIndex = 63
         Guna2Button15.Text = "New examination"
         ToolTip1.SetToolTip(Guna2Button15, "New sanitary examination for the selected member")
         ' 
@@ -1021,12 +1001,32 @@ Partial Class DashboardNew
         Guna2Button5.FillColor = Color.Gainsboro
         Guna2Button5.Font = New Font("Segoe UI", 9F)
         Guna2Button5.ForeColor = Color.Black
-        Guna2Button5.Location = New Point(810, 155)
+        Guna2Button5.Location = New Point(620, 155)
         Guna2Button5.Name = "Guna2Button5"
         Guna2Button5.Size = New Size(120, 40)
-        Guna2Button5.TabIndex = 65
+        Guna2Button5.TabIndex = 64
         Guna2Button5.Text = "Sort A-Z"
         ToolTip1.SetToolTip(Guna2Button5, "Sort by name")
+        ' 
+        ' search_txt
+        ' 
+        search_txt.Anchor = AnchorStyles.Top Or AnchorStyles.Right
+        search_txt.AutoRoundedCorners = True
+        search_txt.Cursor = Cursors.IBeam
+        search_txt.DefaultText = ""
+        search_txt.DisabledState.BorderColor = Color.FromArgb(CByte(208), CByte(208), CByte(208))
+        search_txt.DisabledState.FillColor = Color.FromArgb(CByte(226), CByte(226), CByte(226))
+        search_txt.DisabledState.ForeColor = Color.FromArgb(CByte(138), CByte(138), CByte(138))
+        search_txt.DisabledState.PlaceholderForeColor = Color.FromArgb(CByte(138), CByte(138), CByte(138))
+        search_txt.FocusedState.BorderColor = Color.FromArgb(CByte(94), CByte(148), CByte(255))
+        search_txt.Font = New Font("Segoe UI", 9F)
+        search_txt.HoverState.BorderColor = Color.FromArgb(CByte(94), CByte(148), CByte(255))
+        search_txt.IconLeft = Global.Sanitary_Book_Manager.My.Resources.Resources.icons8_search_26px
+        search_txt.Location = New Point(770, 70)
+        search_txt.Name = "search_txt"
+        search_txt.PlaceholderText = "Search name, e-mail or phone"
+        search_txt.Size = New Size(300, 36)
+        search_txt.TabIndex = 65
         ' 
         ' Label13
         ' 
@@ -1034,9 +1034,9 @@ Partial Class DashboardNew
         Label13.BackColor = Color.Transparent
         Label13.Font = New Font("Segoe UI Semibold", 12F, FontStyle.Bold, GraphicsUnit.Point, CByte(238))
         Label13.ForeColor = SystemColors.ControlDarkDark
-        Label13.Location = New Point(950, 72)
+        Label13.Location = New Point(770, 114)
         Label13.Name = "Label13"
-        Label13.Size = New Size(310, 24)
+        Label13.Size = New Size(300, 24)
         Label13.TabIndex = 66
         Label13.Text = "Books: total, valid, expired, invalid"
         ' 
@@ -1046,9 +1046,9 @@ Partial Class DashboardNew
         lblTotalBooks.BackColor = Color.Transparent
         lblTotalBooks.Font = New Font("Segoe UI Semibold", 15.75F, FontStyle.Bold, GraphicsUnit.Point, CByte(238))
         lblTotalBooks.ForeColor = Color.Black
-        lblTotalBooks.Location = New Point(950, 98)
+        lblTotalBooks.Location = New Point(770, 140)
         lblTotalBooks.Name = "lblTotalBooks"
-        lblTotalBooks.Size = New Size(310, 30)
+        lblTotalBooks.Size = New Size(300, 30)
         lblTotalBooks.TabIndex = 67
         lblTotalBooks.Text = "0"
         ToolTip1.SetToolTip(lblTotalBooks, "Total books")
@@ -1059,7 +1059,7 @@ Partial Class DashboardNew
         lblValidBooks.BackColor = Color.Transparent
         lblValidBooks.Font = New Font("Segoe UI Semibold", 12F, FontStyle.Bold, GraphicsUnit.Point, CByte(238))
         lblValidBooks.ForeColor = Color.SeaGreen
-        lblValidBooks.Location = New Point(950, 132)
+        lblValidBooks.Location = New Point(770, 174)
         lblValidBooks.Name = "lblValidBooks"
         lblValidBooks.Size = New Size(120, 24)
         lblValidBooks.TabIndex = 68
@@ -1069,9 +1069,9 @@ Partial Class DashboardNew
         ' prgValidBooks
         ' 
         prgValidBooks.Anchor = AnchorStyles.Top Or AnchorStyles.Right
-        prgValidBooks.Location = New Point(1075, 139)
+        prgValidBooks.Location = New Point(895, 181)
         prgValidBooks.Name = "prgValidBooks"
-        prgValidBooks.Size = New Size(185, 10)
+        prgValidBooks.Size = New Size(175, 10)
         prgValidBooks.TabIndex = 69
         prgValidBooks.Text = "Guna2ProgressBar1"
         prgValidBooks.TextRenderingHint = Drawing.Text.TextRenderingHint.SystemDefault
@@ -1082,7 +1082,7 @@ Partial Class DashboardNew
         lblExpiredBooks.BackColor = Color.Transparent
         lblExpiredBooks.Font = New Font("Segoe UI Semibold", 12F, FontStyle.Bold, GraphicsUnit.Point, CByte(238))
         lblExpiredBooks.ForeColor = Color.FromArgb(CByte(255), CByte(128), CByte(0))
-        lblExpiredBooks.Location = New Point(950, 160)
+        lblExpiredBooks.Location = New Point(770, 202)
         lblExpiredBooks.Name = "lblExpiredBooks"
         lblExpiredBooks.Size = New Size(120, 24)
         lblExpiredBooks.TabIndex = 70
@@ -1092,9 +1092,9 @@ Partial Class DashboardNew
         ' prgExpiredBooks
         ' 
         prgExpiredBooks.Anchor = AnchorStyles.Top Or AnchorStyles.Right
-        prgExpiredBooks.Location = New Point(1075, 167)
+        prgExpiredBooks.Location = New Point(895, 209)
         prgExpiredBooks.Name = "prgExpiredBooks"
-        prgExpiredBooks.Size = New Size(185, 10)
+        prgExpiredBooks.Size = New Size(175, 10)
         prgExpiredBooks.TabIndex = 71
         prgExpiredBooks.Text = "Guna2ProgressBar1"
         prgExpiredBooks.TextRenderingHint = Drawing.Text.TextRenderingHint.SystemDefault
@@ -1105,7 +1105,7 @@ Partial Class DashboardNew
         lblkliconose.BackColor = Color.Transparent
         lblkliconose.Font = New Font("Segoe UI Semibold", 12F, FontStyle.Bold, GraphicsUnit.Point, CByte(238))
         lblkliconose.ForeColor = Color.Firebrick
-        lblkliconose.Location = New Point(950, 188)
+        lblkliconose.Location = New Point(770, 230)
         lblkliconose.Name = "lblkliconose"
         lblkliconose.Size = New Size(120, 24)
         lblkliconose.TabIndex = 72
@@ -1115,9 +1115,9 @@ Partial Class DashboardNew
         ' prgInvalidBooks
         ' 
         prgInvalidBooks.Anchor = AnchorStyles.Top Or AnchorStyles.Right
-        prgInvalidBooks.Location = New Point(1075, 195)
+        prgInvalidBooks.Location = New Point(895, 237)
         prgInvalidBooks.Name = "prgInvalidBooks"
-        prgInvalidBooks.Size = New Size(185, 10)
+        prgInvalidBooks.Size = New Size(175, 10)
         prgInvalidBooks.TabIndex = 73
         prgInvalidBooks.Text = "Guna2ProgressBar1"
         prgInvalidBooks.TextRenderingHint = Drawing.Text.TextRenderingHint.SystemDefault
@@ -1129,9 +1129,9 @@ Partial Class DashboardNew
         LinkLabel2.Font = New Font("Segoe UI", 12F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
         LinkLabel2.ForeColor = SystemColors.ControlDarkDark
         LinkLabel2.LinkColor = SystemColors.ControlDarkDark
-        LinkLabel2.Location = New Point(950, 222)
+        LinkLabel2.Location = New Point(770, 264)
         LinkLabel2.Name = "LinkLabel2"
-        LinkLabel2.Size = New Size(310, 21)
+        LinkLabel2.Size = New Size(300, 21)
         LinkLabel2.TabIndex = 74
         LinkLabel2.TabStop = True
         LinkLabel2.Text = "Expiring within 30 days"
@@ -1141,18 +1141,18 @@ Partial Class DashboardNew
         nextexpirepanel.Anchor = AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Right
         nextexpirepanel.AutoScroll = True
         nextexpirepanel.FlowDirection = FlowDirection.TopDown
-        nextexpirepanel.Location = New Point(950, 248)
+        nextexpirepanel.Location = New Point(770, 290)
         nextexpirepanel.Name = "nextexpirepanel"
-        nextexpirepanel.Size = New Size(295, 445)
+        nextexpirepanel.Size = New Size(285, 403)
         nextexpirepanel.TabIndex = 75
         nextexpirepanel.WrapContents = False
         ' 
         ' Guna2VScrollBar2
         ' 
         Guna2VScrollBar2.Anchor = AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Right
-        Guna2VScrollBar2.Location = New Point(1245, 248)
+        Guna2VScrollBar2.Location = New Point(1055, 290)
         Guna2VScrollBar2.Name = "Guna2VScrollBar2"
-        Guna2VScrollBar2.Size = New Size(15, 445)
+        Guna2VScrollBar2.Size = New Size(15, 403)
         Guna2VScrollBar2.TabIndex = 76
         ' 
         ' licencewarning
@@ -1160,7 +1160,7 @@ Partial Class DashboardNew
         licencewarning.Anchor = AnchorStyles.Bottom Or AnchorStyles.Right
         licencewarning.BackColor = Color.Transparent
         licencewarning.Image = Global.Sanitary_Book_Manager.My.Resources.Resources.ic_error
-        licencewarning.Location = New Point(950, 702)
+        licencewarning.Location = New Point(770, 702)
         licencewarning.Name = "licencewarning"
         licencewarning.Size = New Size(24, 24)
         licencewarning.SizeMode = PictureBoxSizeMode.Zoom
@@ -1174,9 +1174,9 @@ Partial Class DashboardNew
         Label29.BackColor = Color.Transparent
         Label29.Font = New Font("Segoe UI", 9.75F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
         Label29.ForeColor = Color.Black
-        Label29.Location = New Point(978, 704)
+        Label29.Location = New Point(798, 704)
         Label29.Name = "Label29"
-        Label29.Size = New Size(282, 21)
+        Label29.Size = New Size(272, 21)
         Label29.TabIndex = 78
         Label29.Text = "N/A"
         ToolTip1.SetToolTip(Label29, "Licence valid until")
@@ -1187,7 +1187,7 @@ Partial Class DashboardNew
         Label12.BackColor = Color.Transparent
         Label12.Font = New Font("Segoe UI", 9.75F, FontStyle.Bold, GraphicsUnit.Point, CByte(238))
         Label12.ForeColor = Color.Black
-        Label12.Location = New Point(950, 732)
+        Label12.Location = New Point(770, 732)
         Label12.Name = "Label12"
         Label12.Size = New Size(50, 21)
         Label12.TabIndex = 79
@@ -1201,9 +1201,9 @@ Partial Class DashboardNew
         LinkLabel3.Font = New Font("Segoe UI", 9.75F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
         LinkLabel3.ForeColor = SystemColors.ControlDarkDark
         LinkLabel3.LinkColor = Color.FromArgb(CByte(255), CByte(128), CByte(0))
-        LinkLabel3.Location = New Point(1000, 732)
+        LinkLabel3.Location = New Point(820, 732)
         LinkLabel3.Name = "LinkLabel3"
-        LinkLabel3.Size = New Size(120, 21)
+        LinkLabel3.Size = New Size(110, 21)
         LinkLabel3.TabIndex = 80
         LinkLabel3.TabStop = True
         LinkLabel3.Text = "View licence"
@@ -1219,7 +1219,7 @@ Partial Class DashboardNew
         Guna2Button2.FillColor = Color.FromArgb(CByte(255), CByte(128), CByte(0))
         Guna2Button2.Font = New Font("Segoe UI", 9F)
         Guna2Button2.ForeColor = Color.White
-        Guna2Button2.Location = New Point(1150, 727)
+        Guna2Button2.Location = New Point(960, 727)
         Guna2Button2.Name = "Guna2Button2"
         Guna2Button2.Size = New Size(110, 30)
         Guna2Button2.TabIndex = 81
@@ -1307,7 +1307,7 @@ Partial Class DashboardNew
         Label11.ForeColor = Color.Black
         Label11.Location = New Point(430, 708)
         Label11.Name = "Label11"
-        Label11.Size = New Size(330, 21)
+        Label11.Size = New Size(240, 21)
         Label11.TabIndex = 87
         Label11.Text = "A new version is available"
         Label11.Visible = False
@@ -1323,9 +1323,9 @@ Partial Class DashboardNew
         updatebtn.FillColor = Color.FromArgb(CByte(255), CByte(128), CByte(0))
         updatebtn.Font = New Font("Segoe UI", 9F)
         updatebtn.ForeColor = Color.White
-        updatebtn.Location = New Point(765, 703)
+        updatebtn.Location = New Point(675, 703)
         updatebtn.Name = "updatebtn"
-        updatebtn.Size = New Size(90, 30)
+        updatebtn.Size = New Size(80, 30)
         updatebtn.TabIndex = 88
         updatebtn.Text = "Update"
         updatebtn.Visible = False
@@ -1347,7 +1347,7 @@ Partial Class DashboardNew
         AutoScaleDimensions = New SizeF(6F, 13F)
         AutoScaleMode = AutoScaleMode.Font
         BackColor = Color.FromArgb(CByte(248), CByte(249), CByte(251))
-        ClientSize = New Size(1280, 760)
+        ClientSize = New Size(1090, 760)
         Controls.Add(Guna2Button6)
         Controls.Add(Panel1)
         Controls.Add(orgpanel1)
@@ -1382,7 +1382,6 @@ Partial Class DashboardNew
         Controls.Add(tab4)
         Controls.Add(Label3)
         Controls.Add(tab5)
-        Controls.Add(search_txt)
         Controls.Add(pnlMissingResultsAlert)
         Controls.Add(Guna2Button1)
         Controls.Add(Guna2Button3)
@@ -1391,6 +1390,7 @@ Partial Class DashboardNew
         Controls.Add(Guna2Button7)
         Controls.Add(Guna2Button15)
         Controls.Add(Guna2Button5)
+        Controls.Add(search_txt)
         Controls.Add(Label13)
         Controls.Add(lblTotalBooks)
         Controls.Add(lblValidBooks)
