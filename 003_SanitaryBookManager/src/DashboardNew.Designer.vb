@@ -714,7 +714,6 @@ Partial Class DashboardNew
         ' 
         ' refreshbutton
         ' 
-        refreshbutton.BorderRadius = 0
         refreshbutton.DisabledState.BorderColor = Color.DarkGray
         refreshbutton.DisabledState.CustomBorderColor = Color.DarkGray
         refreshbutton.DisabledState.FillColor = Color.FromArgb(CByte(169), CByte(169), CByte(169))
