@@ -289,8 +289,12 @@ Partial Public Class DashboardNew
         End Using
     End Function
 
-    <DllImport("user32.dll")>
+    ' Shows or hides a panel's scroll bar (0 = horizontal, 1 = vertical), as user32's ShowScrollBar does.
     Private Shared Function ShowScrollBar(hWnd As IntPtr, wBar As Integer, bShow As Boolean) As Boolean
+        Dim panel = TryCast(Control.FromHandle(hWnd), ScrollableControl)
+        If panel Is Nothing Then Return False
+        If wBar = 0 Then panel.HorizontalScroll.Visible = bShow Else panel.VerticalScroll.Visible = bShow
+        Return True
     End Function
 
     Private Sub SrediScrollBarove()
