@@ -265,6 +265,19 @@ Public Class UC_Traceability
             @file_blob
         )"
 
+                ' A record opened from the list is updated in place; its stored file stays unless
+                ' a new one was picked.
+                If _editId > 0 Then
+                    sql = "UPDATE haccp_traceability t " & If(IsLocalDatabase, "", "INNER JOIN users u ON u.id = t.user_id ") & "
+        SET t.record_date = @record_date, t.traceability_type = @type, t.product_material = @product,
+            t.lot_batch_no = @lot, t.supplier_source = @supplier, t.customer_destination = @destination,
+            t.quantity = @quantity, t.unit = @unit, t.expiry_date = @expiry, t.document_no = @document,
+            t.status = @status, t.notes = @notes, t.file_name = IFNULL(@file_name, t.file_name),
+            t.file_type = IFNULL(@file_type, t.file_type), t.file_size = IFNULL(@file_size, t.file_size),
+            t.file_blob = IFNULL(@file_blob, t.file_blob)
+        WHERE t.id = @id AND " & If(IsLocalDatabase, "t.user_id = 0", "(t.user_id = @uid OR u.group_id = @gid)")
+                End If
+
                 Using cmd As New MySql.Data.MySqlClient.MySqlCommand(
             sql,
             conn
@@ -274,6 +287,8 @@ Public Class UC_Traceability
                 "@uid",
                 userId
             )
+                    cmd.Parameters.AddWithValue("@id", _editId)
+                    cmd.Parameters.AddWithValue("@gid", LoggedInGroupID)
 
                     cmd.Parameters.AddWithValue(
                 "@record_date",
@@ -735,7 +750,9 @@ Public Class UC_Traceability
     End Sub
 
     Private Sub Guna2Button1_Click(sender As Object, e As EventArgs) Handles Guna2Button1.Click
+        ClearTraceabilityForm()
         insert_panel.Visible = True
+        insert_panel.BringToFront()
     End Sub
 
     ''' <summary>
