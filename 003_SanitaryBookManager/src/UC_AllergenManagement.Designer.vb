@@ -464,6 +464,7 @@ Partial Class UC_AllergenManagement
         Me.Guna2Button5.TabIndex = 118
         Me.Guna2Button5.Text = "Cleaning Records"
         Me.Guna2Button5.UseTransparentBackground = True
+        Me.Guna2Button5.Visible = False
         '
         'Label9
         '
