@@ -645,8 +645,9 @@ Partial Public Class UC_Cleaning
                 If IsLocalDatabase Then
 
                     sql =
-"SELECT r.*
+"SELECT r.*, p.area_equipment AS plan_area, p.frequency AS plan_frequency
                      FROM haccp_cleaning_records r
+                     LEFT JOIN haccp_cleaning_plan p ON p.id = r.cleaning_plan_id
                      WHERE r.id = @id
                        AND r.user_id = 0
                      LIMIT 1"
@@ -655,10 +656,11 @@ Partial Public Class UC_Cleaning
                     ' A record opens only when the same owner or group rules used for the list
                     ' allow it. A record outside that scope is reported as not found.
                     sql =
-"SELECT r.*
+"SELECT r.*, p.area_equipment AS plan_area, p.frequency AS plan_frequency
                      FROM haccp_cleaning_records r
                      INNER JOIN users u
                         ON u.id = r.user_id
+                     LEFT JOIN haccp_cleaning_plan p ON p.id = r.cleaning_plan_id
                      WHERE r.id = @id
                        AND (
                             r.user_id = @uid
@@ -696,6 +698,14 @@ Partial Public Class UC_Cleaning
                         If Not IsDBNull(dr("cleaning_date")) Then
                             dtpCleaningDate.Value = Convert.ToDateTime(dr("cleaning_date"))
                         End If
+
+                        ' The record's plan is shown as the only item, as the maintenance record view
+                        ' does; the area and agent boxes are filled after it, from the record.
+                        cmbCleaningPlan.DataSource = Nothing
+                        cmbCleaningPlan.Items.Clear()
+                        cmbCleaningPlan.Items.Add(If(IsDBNull(dr("plan_area")), "Historical Cleaning Plan",
+                                                     dr("plan_area").ToString() & " - " & dr("plan_frequency").ToString()))
+                        cmbCleaningPlan.SelectedIndex = 0
 
                         txtAreaEquipmentRecord.Text =
                 If(IsDBNull(dr("area_equipment")), "", dr("area_equipment").ToString())
