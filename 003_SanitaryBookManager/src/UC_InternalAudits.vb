@@ -130,7 +130,7 @@ Public Class UC_InternalAudits
                          INNER JOIN users u
                             ON u.id = a.user_id
 
-                         WHERE u.group_id = @gid
+                         WHERE (a.user_id = @uid OR u.group_id = @gid)
 
                            AND a.audit_date >= @dfrom
                            AND a.audit_date < @dto
@@ -157,8 +157,9 @@ Public Class UC_InternalAudits
 
                 Using cmd As New MySqlCommand(sql, conn)
 
-                    ' @gid is added only for the group query, the only one that uses it.
+                    ' @uid and @gid are added only for the group query, the only one that uses them.
                     If Not IsLocalDatabase Then
+                        cmd.Parameters.AddWithValue("@uid", LoggedInUserID)
                         cmd.Parameters.AddWithValue("@gid", LoggedInGroupID)
                     End If
 
