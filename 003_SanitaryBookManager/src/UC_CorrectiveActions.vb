@@ -152,7 +152,7 @@ Public Class UC_CorrectiveActions
         _searchTimer.Start()
     End Sub
 
-    Private Sub Guna2DataGridView1_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles Guna2DataGridView1.CellContentDoubleClick
+    Private Sub Guna2DataGridView1_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles Guna2DataGridView1.CellDoubleClick
         If e.RowIndex < 0 Then Exit Sub
 
         ' Relies on the grid having an "id" column, which comes from ca.id in both queries.
