@@ -241,7 +241,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label1.BackColor = Color.Transparent
         Label1.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label1.ForeColor = SystemColors.ActiveCaptionText
         Label1.Location = New Point(40, 84)
         Label1.Name = "Label1"
         Label1.Size = New Size(165, 28)
@@ -272,7 +271,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label2.BackColor = Color.Transparent
         Label2.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label2.ForeColor = SystemColors.ActiveCaptionText
         Label2.Location = New Point(40, 130)
         Label2.Name = "Label2"
         Label2.Size = New Size(165, 28)
@@ -298,7 +296,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label3.BackColor = Color.Transparent
         Label3.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label3.ForeColor = SystemColors.ActiveCaptionText
         Label3.Location = New Point(40, 176)
         Label3.Name = "Label3"
         Label3.Size = New Size(165, 28)
@@ -317,7 +314,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label4.BackColor = Color.Transparent
         Label4.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label4.ForeColor = SystemColors.ActiveCaptionText
         Label4.Location = New Point(40, 222)
         Label4.Name = "Label4"
         Label4.Size = New Size(165, 28)
@@ -343,7 +339,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label5.BackColor = Color.Transparent
         Label5.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label5.ForeColor = SystemColors.ActiveCaptionText
         Label5.Location = New Point(40, 268)
         Label5.Name = "Label5"
         Label5.Size = New Size(165, 28)
@@ -375,7 +370,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label6.BackColor = Color.Transparent
         Label6.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label6.ForeColor = SystemColors.ActiveCaptionText
         Label6.Location = New Point(40, 314)
         Label6.Name = "Label6"
         Label6.Size = New Size(165, 28)
@@ -407,7 +401,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label7.BackColor = Color.Transparent
         Label7.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label7.ForeColor = SystemColors.ActiveCaptionText
         Label7.Location = New Point(40, 360)
         Label7.Name = "Label7"
         Label7.Size = New Size(165, 28)
@@ -436,7 +429,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label10.BackColor = Color.Transparent
         Label10.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label10.ForeColor = SystemColors.ActiveCaptionText
         Label10.Location = New Point(40, 406)
         Label10.Name = "Label10"
         Label10.Size = New Size(165, 28)
@@ -467,7 +459,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label11.BackColor = Color.Transparent
         Label11.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label11.ForeColor = SystemColors.ActiveCaptionText
         Label11.Location = New Point(40, 452)
         Label11.Name = "Label11"
         Label11.Size = New Size(165, 28)
@@ -498,7 +489,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label12.BackColor = Color.Transparent
         Label12.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label12.ForeColor = SystemColors.ActiveCaptionText
         Label12.Location = New Point(40, 498)
         Label12.Name = "Label12"
         Label12.Size = New Size(165, 28)
@@ -636,7 +626,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label13.BackColor = Color.Transparent
         Label13.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label13.ForeColor = SystemColors.ActiveCaptionText
         Label13.Location = New Point(40, 120)
         Label13.Name = "Label13"
         Label13.Size = New Size(165, 28)
@@ -667,7 +656,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label14.BackColor = Color.Transparent
         Label14.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label14.ForeColor = SystemColors.ActiveCaptionText
         Label14.Location = New Point(40, 166)
         Label14.Name = "Label14"
         Label14.Size = New Size(165, 28)
@@ -693,7 +681,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label15.BackColor = Color.Transparent
         Label15.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label15.ForeColor = SystemColors.ActiveCaptionText
         Label15.Location = New Point(40, 212)
         Label15.Name = "Label15"
         Label15.Size = New Size(165, 28)
@@ -722,7 +709,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label16.BackColor = Color.Transparent
         Label16.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label16.ForeColor = SystemColors.ActiveCaptionText
         Label16.Location = New Point(40, 258)
         Label16.Name = "Label16"
         Label16.Size = New Size(165, 28)
@@ -753,7 +739,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label21.BackColor = Color.Transparent
         Label21.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label21.ForeColor = SystemColors.ActiveCaptionText
         Label21.Location = New Point(40, 304)
         Label21.Name = "Label21"
         Label21.Size = New Size(165, 28)
@@ -784,7 +769,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label22.BackColor = Color.Transparent
         Label22.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label22.ForeColor = SystemColors.ActiveCaptionText
         Label22.Location = New Point(40, 350)
         Label22.Name = "Label22"
         Label22.Size = New Size(165, 28)
@@ -922,7 +906,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label17.BackColor = Color.Transparent
         Label17.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label17.ForeColor = SystemColors.ActiveCaptionText
         Label17.Location = New Point(40, 120)
         Label17.Name = "Label17"
         Label17.Size = New Size(165, 28)
@@ -953,7 +936,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label18.BackColor = Color.Transparent
         Label18.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label18.ForeColor = SystemColors.ActiveCaptionText
         Label18.Location = New Point(40, 166)
         Label18.Name = "Label18"
         Label18.Size = New Size(165, 28)
@@ -979,7 +961,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label19.BackColor = Color.Transparent
         Label19.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label19.ForeColor = SystemColors.ActiveCaptionText
         Label19.Location = New Point(40, 212)
         Label19.Name = "Label19"
         Label19.Size = New Size(165, 28)
@@ -1008,7 +989,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label20.BackColor = Color.Transparent
         Label20.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label20.ForeColor = SystemColors.ActiveCaptionText
         Label20.Location = New Point(40, 258)
         Label20.Name = "Label20"
         Label20.Size = New Size(165, 28)
@@ -1039,7 +1019,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label23.BackColor = Color.Transparent
         Label23.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label23.ForeColor = SystemColors.ActiveCaptionText
         Label23.Location = New Point(40, 304)
         Label23.Name = "Label23"
         Label23.Size = New Size(165, 28)
@@ -1070,7 +1049,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label24.BackColor = Color.Transparent
         Label24.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label24.ForeColor = SystemColors.ActiveCaptionText
         Label24.Location = New Point(40, 350)
         Label24.Name = "Label24"
         Label24.Size = New Size(165, 28)
@@ -1213,7 +1191,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label26.BackColor = Color.Transparent
         Label26.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label26.ForeColor = SystemColors.ActiveCaptionText
         Label26.Location = New Point(40, 120)
         Label26.Name = "Label26"
         Label26.Size = New Size(165, 28)
@@ -1244,7 +1221,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label27.BackColor = Color.Transparent
         Label27.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label27.ForeColor = SystemColors.ActiveCaptionText
         Label27.Location = New Point(40, 166)
         Label27.Name = "Label27"
         Label27.Size = New Size(165, 28)
@@ -1275,7 +1251,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label28.BackColor = Color.Transparent
         Label28.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label28.ForeColor = SystemColors.ActiveCaptionText
         Label28.Location = New Point(40, 212)
         Label28.Name = "Label28"
         Label28.Size = New Size(165, 28)
@@ -1306,7 +1281,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label29.BackColor = Color.Transparent
         Label29.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label29.ForeColor = SystemColors.ActiveCaptionText
         Label29.Location = New Point(40, 258)
         Label29.Name = "Label29"
         Label29.Size = New Size(165, 28)
@@ -1346,7 +1320,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label30.BackColor = Color.Transparent
         Label30.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label30.ForeColor = SystemColors.ActiveCaptionText
         Label30.Location = New Point(40, 304)
         Label30.Name = "Label30"
         Label30.Size = New Size(165, 28)
@@ -1374,7 +1347,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label31.BackColor = Color.Transparent
         Label31.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label31.ForeColor = SystemColors.ActiveCaptionText
         Label31.Location = New Point(40, 350)
         Label31.Name = "Label31"
         Label31.Size = New Size(165, 28)
@@ -1405,7 +1377,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label33.BackColor = Color.Transparent
         Label33.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label33.ForeColor = SystemColors.ActiveCaptionText
         Label33.Location = New Point(40, 396)
         Label33.Name = "Label33"
         Label33.Size = New Size(165, 28)
@@ -1436,7 +1407,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label34.BackColor = Color.Transparent
         Label34.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label34.ForeColor = SystemColors.ActiveCaptionText
         Label34.Location = New Point(40, 442)
         Label34.Name = "Label34"
         Label34.Size = New Size(165, 28)
@@ -1583,7 +1553,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label36.BackColor = Color.Transparent
         Label36.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label36.ForeColor = SystemColors.ActiveCaptionText
         Label36.Location = New Point(40, 120)
         Label36.Name = "Label36"
         Label36.Size = New Size(165, 28)
@@ -1614,7 +1583,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label37.BackColor = Color.Transparent
         Label37.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label37.ForeColor = SystemColors.ActiveCaptionText
         Label37.Location = New Point(40, 166)
         Label37.Name = "Label37"
         Label37.Size = New Size(165, 28)
@@ -1645,7 +1613,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label38.BackColor = Color.Transparent
         Label38.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label38.ForeColor = SystemColors.ActiveCaptionText
         Label38.Location = New Point(40, 212)
         Label38.Name = "Label38"
         Label38.Size = New Size(165, 28)
@@ -1676,7 +1643,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label39.BackColor = Color.Transparent
         Label39.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label39.ForeColor = SystemColors.ActiveCaptionText
         Label39.Location = New Point(40, 258)
         Label39.Name = "Label39"
         Label39.Size = New Size(165, 28)
@@ -1702,7 +1668,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label40.BackColor = Color.Transparent
         Label40.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label40.ForeColor = SystemColors.ActiveCaptionText
         Label40.Location = New Point(40, 304)
         Label40.Name = "Label40"
         Label40.Size = New Size(165, 28)
@@ -1728,7 +1693,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label41.BackColor = Color.Transparent
         Label41.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label41.ForeColor = SystemColors.ActiveCaptionText
         Label41.Location = New Point(40, 350)
         Label41.Name = "Label41"
         Label41.Size = New Size(165, 28)
@@ -1760,7 +1724,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label45.BackColor = Color.Transparent
         Label45.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label45.ForeColor = SystemColors.ActiveCaptionText
         Label45.Location = New Point(340, 350)
         Label45.Name = "Label45"
         Label45.Size = New Size(60, 28)
@@ -1772,7 +1735,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label42.BackColor = Color.Transparent
         Label42.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label42.ForeColor = SystemColors.ActiveCaptionText
         Label42.Location = New Point(40, 396)
         Label42.Name = "Label42"
         Label42.Size = New Size(165, 28)
@@ -1800,7 +1762,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label43.BackColor = Color.Transparent
         Label43.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label43.ForeColor = SystemColors.ActiveCaptionText
         Label43.Location = New Point(40, 442)
         Label43.Name = "Label43"
         Label43.Size = New Size(165, 28)
@@ -1831,7 +1792,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label44.BackColor = Color.Transparent
         Label44.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label44.ForeColor = SystemColors.ActiveCaptionText
         Label44.Location = New Point(40, 488)
         Label44.Name = "Label44"
         Label44.Size = New Size(165, 28)
@@ -1989,7 +1949,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label48.BackColor = Color.Transparent
         Label48.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label48.ForeColor = SystemColors.ActiveCaptionText
         Label48.Location = New Point(40, 120)
         Label48.Name = "Label48"
         Label48.Size = New Size(165, 28)
@@ -2020,7 +1979,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label49.BackColor = Color.Transparent
         Label49.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label49.ForeColor = SystemColors.ActiveCaptionText
         Label49.Location = New Point(40, 166)
         Label49.Name = "Label49"
         Label49.Size = New Size(165, 28)
@@ -2046,7 +2004,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label52.BackColor = Color.Transparent
         Label52.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label52.ForeColor = SystemColors.ActiveCaptionText
         Label52.Location = New Point(40, 212)
         Label52.Name = "Label52"
         Label52.Size = New Size(165, 28)
@@ -2072,7 +2029,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label57.BackColor = Color.Transparent
         Label57.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label57.ForeColor = SystemColors.ActiveCaptionText
         Label57.Location = New Point(40, 258)
         Label57.Name = "Label57"
         Label57.Size = New Size(165, 28)
@@ -2212,7 +2168,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label51.BackColor = Color.Transparent
         Label51.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label51.ForeColor = SystemColors.ActiveCaptionText
         Label51.Location = New Point(40, 120)
         Label51.Name = "Label51"
         Label51.Size = New Size(165, 28)
@@ -2243,7 +2198,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label55.BackColor = Color.Transparent
         Label55.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label55.ForeColor = SystemColors.ActiveCaptionText
         Label55.Location = New Point(40, 166)
         Label55.Name = "Label55"
         Label55.Size = New Size(165, 28)
@@ -2274,7 +2228,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label53.BackColor = Color.Transparent
         Label53.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label53.ForeColor = SystemColors.ActiveCaptionText
         Label53.Location = New Point(40, 212)
         Label53.Name = "Label53"
         Label53.Size = New Size(165, 28)
@@ -2300,7 +2253,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label54.BackColor = Color.Transparent
         Label54.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label54.ForeColor = SystemColors.ActiveCaptionText
         Label54.Location = New Point(40, 258)
         Label54.Name = "Label54"
         Label54.Size = New Size(165, 28)
@@ -2326,7 +2278,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label56.BackColor = Color.Transparent
         Label56.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label56.ForeColor = SystemColors.ActiveCaptionText
         Label56.Location = New Point(40, 304)
         Label56.Name = "Label56"
         Label56.Size = New Size(165, 28)
@@ -2354,7 +2305,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label59.BackColor = Color.Transparent
         Label59.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label59.ForeColor = SystemColors.ActiveCaptionText
         Label59.Location = New Point(40, 350)
         Label59.Name = "Label59"
         Label59.Size = New Size(165, 28)
@@ -2386,7 +2336,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label60.BackColor = Color.Transparent
         Label60.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label60.ForeColor = SystemColors.ActiveCaptionText
         Label60.Location = New Point(40, 396)
         Label60.Name = "Label60"
         Label60.Size = New Size(165, 28)
@@ -2524,7 +2473,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label63.BackColor = Color.Transparent
         Label63.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label63.ForeColor = SystemColors.ActiveCaptionText
         Label63.Location = New Point(40, 120)
         Label63.Name = "Label63"
         Label63.Size = New Size(165, 28)
@@ -2555,7 +2503,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label64.BackColor = Color.Transparent
         Label64.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label64.ForeColor = SystemColors.ActiveCaptionText
         Label64.Location = New Point(40, 166)
         Label64.Name = "Label64"
         Label64.Size = New Size(165, 28)
@@ -2581,7 +2528,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label65.BackColor = Color.Transparent
         Label65.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label65.ForeColor = SystemColors.ActiveCaptionText
         Label65.Location = New Point(40, 212)
         Label65.Name = "Label65"
         Label65.Size = New Size(165, 28)
@@ -2607,7 +2553,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label69.BackColor = Color.Transparent
         Label69.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label69.ForeColor = SystemColors.ActiveCaptionText
         Label69.Location = New Point(40, 258)
         Label69.Name = "Label69"
         Label69.Size = New Size(165, 28)
@@ -2636,7 +2581,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label70.BackColor = Color.Transparent
         Label70.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label70.ForeColor = SystemColors.ActiveCaptionText
         Label70.Location = New Point(40, 304)
         Label70.Name = "Label70"
         Label70.Size = New Size(165, 28)
@@ -2667,7 +2611,6 @@ Partial Class WaterAnalisisNew
         ' 
         Label71.BackColor = Color.Transparent
         Label71.Font = New Font("Segoe UI", 10F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label71.ForeColor = SystemColors.ActiveCaptionText
         Label71.Location = New Point(40, 350)
         Label71.Name = "Label71"
         Label71.Size = New Size(165, 28)
