@@ -314,6 +314,24 @@ CREATE TABLE IF NOT EXISTS haccp_traceability (
     KEY (user_id, record_date)
 );
 
+-- CCP monitoring readings (UC_CCPLogs); haccp_corrective_actions.log_id points at them.
+CREATE TABLE IF NOT EXISTS haccp_ccp_logs (
+    id INT AUTO_INCREMENT PRIMARY KEY,
+    user_id INT NOT NULL,
+    log_datetime DATETIME NOT NULL,
+    ccp_name VARCHAR(90) NOT NULL,
+    limit_min DECIMAL(12,2) NULL,
+    limit_max DECIMAL(12,2) NULL,
+    measured_value DECIMAL(12,2) NOT NULL,
+    unit VARCHAR(20) NULL,
+    result VARCHAR(20) NULL,
+    monitored_by VARCHAR(60) NOT NULL,
+    notes TEXT NULL,
+    created_at DATETIME NOT NULL DEFAULT CURRENT_TIMESTAMP,
+    updated_at DATETIME NULL,
+    KEY (user_id, log_datetime)
+);
+
 CREATE TABLE IF NOT EXISTS haccp_corrective_actions (
     id INT AUTO_INCREMENT PRIMARY KEY,
     user_id INT NOT NULL,
@@ -374,21 +392,3 @@ CREATE TABLE IF NOT EXISTS feedback_tickets (
 -- The ticket history (frmConfirm, UC_FB) reads and rates the tickets through the program's own
 -- connection.
 CREATE OR REPLACE VIEW obvevan_healty_book.feedback_tickets AS SELECT * FROM dzigalor_healty_book.feedback_tickets;
--- CCP monitoring readings (UC_CCPLogs); haccp_corrective_actions.log_id points at them.
-CREATE TABLE IF NOT EXISTS haccp_ccp_logs (
-    id INT AUTO_INCREMENT PRIMARY KEY,
-    user_id INT NOT NULL,
-    log_datetime DATETIME NOT NULL,
-    ccp_name VARCHAR(90) NOT NULL,
-    limit_min DECIMAL(12,2) NULL,
-    limit_max DECIMAL(12,2) NULL,
-    measured_value DECIMAL(12,2) NOT NULL,
-    unit VARCHAR(20) NULL,
-    result VARCHAR(20) NULL,
-    monitored_by VARCHAR(60) NOT NULL,
-    notes TEXT NULL,
-    created_at DATETIME NOT NULL DEFAULT CURRENT_TIMESTAMP,
-    updated_at DATETIME NULL,
-    KEY (user_id, log_datetime)
-);
-
