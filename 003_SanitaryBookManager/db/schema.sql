@@ -27,8 +27,11 @@ CREATE TABLE IF NOT EXISTS licenses (
     license_key VARCHAR(64) PRIMARY KEY,
     max_users INT NOT NULL DEFAULT 1,
     used_users INT NOT NULL DEFAULT 0,
-    expires_at DATETIME NULL
+    expires_at DATETIME NULL,
+    organization VARCHAR(100) NULL
 );
+-- The organization a licence is issued to (LicenseService), also on a database made before it.
+ALTER TABLE licenses ADD COLUMN IF NOT EXISTS organization VARCHAR(100) NULL;
 
 CREATE TABLE IF NOT EXISTS health_books (
     id INT AUTO_INCREMENT PRIMARY KEY,

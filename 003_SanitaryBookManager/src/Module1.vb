@@ -17,8 +17,8 @@ Module Module1
     ''' <summary>
     ''' Vraća connection string prema trenutnom IsLocalDatabase flagu.
     ''' </summary>
-    Public Function GetConnectionString() As String
-        If IsLocalDatabase Then
+    Public Function GetConnectionString(Optional globalDatabase As Boolean = False) As String
+        If IsLocalDatabase AndAlso Not globalDatabase Then
             ' Čitamo lokalne vrijednosti
             Dim host As String = RegistrySecureSettings.ReadStringSecure("DbServer", "127.0.0.1")
             Dim port As Integer = RegistrySecureSettings.ReadIntSecure("DbPort", 3306)
