@@ -57,4 +57,8 @@ Public Class FormLicenseActivation
         DialogResult = DialogResult.Cancel
         Close()
     End Sub
+
+    Private Sub LinkLabel3_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel3.LinkClicked
+        Process.Start(New ProcessStartInfo With {.FileName = "https://" & LinkLabel3.Text, .UseShellExecute = True})
+    End Sub
 End Class

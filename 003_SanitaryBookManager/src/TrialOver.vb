@@ -169,6 +169,7 @@ Public Class TrialOver
     End Sub
 
     Private Sub create_account_btn_Click(sender As Object, e As EventArgs) Handles create_account_btntr.Click
+        Activation.UserId = _userId
         Activation.Show(Me)
         Activation.guna2ControlBox1.Enabled = False
         Activation.Guna2Button2.Visible = True
