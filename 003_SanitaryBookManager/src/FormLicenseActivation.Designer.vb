@@ -67,7 +67,6 @@ Partial Class FormLicenseActivation
         Me.label1da.AutoSize = True
         Me.label1da.BackColor = System.Drawing.Color.Transparent
         Me.label1da.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.label1da.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
         Me.label1da.Location = New System.Drawing.Point(59, 180)
         Me.label1da.Name = "label1da"
         Me.label1da.Size = New System.Drawing.Size(146, 21)
@@ -79,7 +78,6 @@ Partial Class FormLicenseActivation
         Me.label6da.AutoSize = True
         Me.label6da.BackColor = System.Drawing.Color.Transparent
         Me.label6da.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.label6da.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
         Me.label6da.Location = New System.Drawing.Point(29, 85)
         Me.label6da.Name = "label6da"
         Me.label6da.Size = New System.Drawing.Size(367, 21)
@@ -91,7 +89,6 @@ Partial Class FormLicenseActivation
         Me.Label1.AutoSize = True
         Me.Label1.BackColor = System.Drawing.Color.Transparent
         Me.Label1.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.Label1.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
         Me.Label1.Location = New System.Drawing.Point(59, 224)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(92, 21)

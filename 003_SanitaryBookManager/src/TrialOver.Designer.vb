@@ -130,7 +130,6 @@ Partial Class TrialOver
         '
         Me.Label3tr.BackColor = System.Drawing.Color.Transparent
         Me.Label3tr.Font = New System.Drawing.Font("Segoe UI", 26.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.Label3tr.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
         Me.Label3tr.Location = New System.Drawing.Point(23, 117)
         Me.Label3tr.Name = "Label3tr"
         Me.Label3tr.Size = New System.Drawing.Size(262, 58)
@@ -141,7 +140,6 @@ Partial Class TrialOver
         '
         Me.Label5tr.BackColor = System.Drawing.Color.Transparent
         Me.Label5tr.Font = New System.Drawing.Font("Segoe UI Light", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.Label5tr.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
         Me.Label5tr.Location = New System.Drawing.Point(12, 206)
         Me.Label5tr.Name = "Label5tr"
         Me.Label5tr.Size = New System.Drawing.Size(299, 110)
