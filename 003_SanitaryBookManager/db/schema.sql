@@ -366,7 +366,8 @@ CREATE TABLE IF NOT EXISTS haccp_internal_audits (
     KEY (user_id, audit_date)
 );
 
--- The help desk's own database: frmConfirm writes the tickets there.
+-- The help desk's own database: frmConfirm writes the tickets there, the history and the rating (UC_FB)
+-- read them there.
 CREATE DATABASE IF NOT EXISTS dzigalor_healty_book;
 USE dzigalor_healty_book;
 
@@ -391,7 +392,3 @@ CREATE TABLE IF NOT EXISTS feedback_tickets (
     support_rating_at DATETIME NULL,
     KEY (user_id, created_at)
 );
-
--- The ticket history (frmConfirm, UC_FB) reads and rates the tickets through the program's own
--- connection.
-CREATE OR REPLACE VIEW obvevan_healty_book.feedback_tickets AS SELECT * FROM dzigalor_healty_book.feedback_tickets;

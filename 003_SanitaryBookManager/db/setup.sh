@@ -40,6 +40,8 @@ until mariadb-admin ping >/dev/null 2>&1; do
 done
 
 mariadb < "$DB_DIR/schema.sql"
+# The tickets live only in the help desk's database (an earlier schema showed them through a view here).
+mariadb -e "DROP VIEW IF EXISTS obvevan_healty_book.feedback_tickets"
 
 mariadb <<'EOF'
 -- Local mode (Module1.GetConnectionString): root with an empty password over TCP; the socket login stays.
