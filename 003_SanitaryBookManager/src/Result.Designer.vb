@@ -59,7 +59,6 @@ Partial Class Result
         Me.label6da.AutoSize = True
         Me.label6da.BackColor = System.Drawing.Color.Transparent
         Me.label6da.Font = New System.Drawing.Font("Segoe UI Semibold", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.label6da.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
         Me.label6da.Location = New System.Drawing.Point(325, 153)
         Me.label6da.Name = "label6da"
         Me.label6da.Size = New System.Drawing.Size(525, 30)

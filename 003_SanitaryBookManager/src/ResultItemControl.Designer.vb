@@ -45,7 +45,6 @@ Partial Class ResultItemControl
         LblName.AutoSize = True
         LblName.BackColor = Color.Transparent
         LblName.Font = New Font("Segoe UI", 12F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        LblName.ForeColor = SystemColors.ActiveCaptionText
         LblName.Location = New Point(51, 20)
         LblName.Name = "LblName"
         LblName.Size = New Size(38, 21)
