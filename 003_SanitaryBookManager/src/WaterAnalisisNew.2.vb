@@ -168,7 +168,7 @@ VALUES
  @fname,@ftype,@fsize,@fblob,@notes,@op)"
 
                 Using cmd As New MySqlCommand(sql, conn)
-                    cmd.Parameters.AddWithValue("@uid", LoggedInUserID)
+                    cmd.Parameters.AddWithValue("@uid", If(IsLocalDatabase, 0, LoggedInUserID))
                     cmd.Parameters.AddWithValue("@doc", txtDocName.Text)
                     cmd.Parameters.AddWithValue("@doctype", CurrentDocumentType)
                     cmd.Parameters.AddWithValue("@sample", dtSample.Value.Date)

@@ -447,7 +447,7 @@ VALUES
         Using ofd As New OpenFileDialog()
             ' Licence mode narrows the picker to PDF and raises the limit from 15 MB to 25 MB. It
             ' is decided only from CurrentDocumentType.
-            Dim isLicence As Boolean = (CurrentDocumentType = "operation_licence")
+            Dim isLicence As Boolean = (CurrentDocumentType = "operating_licence")
 
             ofd.Filter = If(isLicence,
                     "PDF files|*.pdf",
@@ -556,7 +556,7 @@ VALUES
 
             Using cmd As New MySqlCommand(sql, conn)
 
-                cmd.Parameters.AddWithValue("@uid", LoggedInUserID)
+                cmd.Parameters.AddWithValue("@uid", If(IsLocalDatabase, 0, LoggedInUserID))
                 cmd.Parameters.AddWithValue("@doc", licname.Text.Trim())
                 cmd.Parameters.AddWithValue("@licno", txtLicenceNumber.Text.Trim())
                 cmd.Parameters.AddWithValue("@issued", issuedby.Text.Trim())
@@ -585,15 +585,16 @@ VALUES
 
         End Using
 
-        ' The form stays open and no events are raised after a licence save.
+        ' No events are raised after a licence save.
         MessageBox.Show("Operating licence saved.")
+        Me.Close()
 
     End Sub
 
     'upoadanje licence
     Private Sub Guna2Button8_Click(sender As Object, e As EventArgs) Handles Guna2Button8.Click
         Using ofd As New OpenFileDialog()
-            Dim isLicence As Boolean = (CurrentDocumentType = "operation_licence")
+            Dim isLicence As Boolean = (CurrentDocumentType = "operating_licence")
 
             ofd.Filter = If(isLicence,
                     "PDF files|*.pdf",
@@ -717,17 +718,17 @@ VALUES
                 (user_id, doc_name, document_type,
                  sample_date, valid_until, days_left, status,
                  file_name, file_type, file_size, file_blob,
-                 is_archived, priority)
+                 is_archived, priority, licence_number, issued_by, user_mail)
                 VALUES
                 (@uid,@doc,'health_permit',
                  @issue,@valid,@days,@status,
                  @fname,@ftype,@fsize,@fblob,
-                 0, @priority)",
+                 0, @priority, @number, @issuedby, @mail)",
                     conn, tr)
 
                         cmd.Parameters.AddWithValue(
                         "@uid",
-                        LoggedInUserID)
+                        If(IsLocalDatabase, 0, LoggedInUserID))
 
                         cmd.Parameters.AddWithValue(
                         "@doc",
@@ -767,6 +768,9 @@ VALUES
                         "@priority",
                         "low")
 
+                        cmd.Parameters.AddWithValue("@number", txtPermitNumber.Text.Trim())
+                        cmd.Parameters.AddWithValue("@issuedby", txtIssuedby.Text.Trim())
+                        cmd.Parameters.AddWithValue("@mail", permitemail.Text.Trim())
 
                         ' An empty file is stored as a NULL blob while its name and size of 0 are
                         ' still written.
@@ -788,9 +792,10 @@ VALUES
 
             End Using
 
-            ' No events are raised and the form stays open after a permit save.
+            ' No events are raised after a permit save.
             MessageBox.Show(
             "Health Permit saved successfully.")
+            Me.Close()
 
         Catch ex As Exception
 
@@ -804,10 +809,9 @@ VALUES
     Private Sub Guna2Button11_Click(sender As Object, e As EventArgs) _
     Handles Guna2Button11.Click, Guna2Button14.Click, Guna2Button17.Click
 
-        ' One upload shared by three buttons writes the name into all four panels' boxes, so
-        ' whichever panel is showing reflects the pick.
+        ' One upload shared by three buttons writes the name into the clicked button's panel.
         Using ofd As New OpenFileDialog()
-            Dim isLicence As Boolean = (CurrentDocumentType = "operation_licence")
+            Dim isLicence As Boolean = (CurrentDocumentType = "operating_licence")
 
             ofd.Filter = If(isLicence,
                     "PDF files|*.pdf",
@@ -827,10 +831,9 @@ VALUES
                     Exit Sub
                 End If
                 selectedFilePath = ofd.FileName
-                perimtattahfile.Text = fileInfo.Name
-                epfiletxt.Text = fileInfo.Name
-                FSattach.Text = fileInfo.Name
-                txtRiskFilePath.Text = fileInfo.Name
+                If sender Is Guna2Button11 Then perimtattahfile.Text = fileInfo.Name
+                If sender Is Guna2Button14 Then epfiletxt.Text = fileInfo.Name
+                If sender Is Guna2Button17 Then FSattach.Text = fileInfo.Name
             End If
 
         End Using

@@ -83,7 +83,7 @@ Partial Public Class WaterAnalisisNew
   @ver, NOW(), @priority)"
 
                 Using cmd As New MySqlCommand(sqlInsert, con)
-                    cmd.Parameters.AddWithValue("@uid", LoggedInUserID)
+                    cmd.Parameters.AddWithValue("@uid", If(IsLocalDatabase, 0, LoggedInUserID))
                     cmd.Parameters.AddWithValue("@doc", txtEnvPermitName.Text.Trim())
                     cmd.Parameters.AddWithValue("@issue", sampleDate)
                     cmd.Parameters.AddWithValue("@valid", validUntil)
@@ -105,6 +105,7 @@ Partial Public Class WaterAnalisisNew
             End Using
 
             MessageBox.Show("Environmental Permit saved successfully.")
+            Me.Close()
         Catch ex As Exception
             MessageBox.Show("Save error: " & ex.Message)
         End Try
@@ -125,8 +126,7 @@ Partial Public Class WaterAnalisisNew
                 Exit Sub
             End If
 
-            ' This reads the same selectedFilePath as the environmental permit save, not a
-            ' field of its own.
+            ' selectedFilePath is the file picked on this panel (FSCI).
             If selectedFilePath = "" OrElse Not System.IO.File.Exists(selectedFilePath) Then
                 MessageBox.Show("PDF document is required.")
                 Exit Sub
@@ -188,7 +188,7 @@ Partial Public Class WaterAnalisisNew
              @fname,@ftype,@fsize,@blob,
              @ver, NOW())", con)
 
-                    cmd.Parameters.AddWithValue("@uid", LoggedInUserID)
+                    cmd.Parameters.AddWithValue("@uid", If(IsLocalDatabase, 0, LoggedInUserID))
                     cmd.Parameters.AddWithValue("@doc", txtFireCertName.Text.Trim())
                     cmd.Parameters.AddWithValue("@issue", issuedOn)
                     cmd.Parameters.AddWithValue("@valid", validUntil)
@@ -196,7 +196,7 @@ Partial Public Class WaterAnalisisNew
                     cmd.Parameters.AddWithValue("@status", statusStr)
 
                     ' Save issuedby in notes
-                    cmd.Parameters.AddWithValue("@notes", "Issued by: " & txtIssuedby.Text.Trim())
+                    cmd.Parameters.AddWithValue("@notes", "Issued by: " & FSissue.Text.Trim())
 
                     cmd.Parameters.AddWithValue("@priority", "low")
                     cmd.Parameters.AddWithValue("@fname", fileName)
@@ -211,6 +211,7 @@ Partial Public Class WaterAnalisisNew
             End Using
 
             MessageBox.Show("Fire Safety Certificate saved successfully.")
+            Me.Close()
         Catch ex As Exception
             MessageBox.Show("Save error: " & ex.Message)
         End Try
@@ -294,7 +295,7 @@ VALUES
  @ver, NOW())"
 
                 Using cmd As New MySqlCommand(sqlInsert, con)
-                    cmd.Parameters.AddWithValue("@uid", LoggedInUserID)
+                    cmd.Parameters.AddWithValue("@uid", If(IsLocalDatabase, 0, LoggedInUserID))
                     cmd.Parameters.AddWithValue("@name", riskName)
                     cmd.Parameters.AddWithValue("@dt", "risk_assessment")
                     cmd.Parameters.AddWithValue("@sample", sampleDate)
@@ -404,7 +405,7 @@ Public Module WaterAnalysisService
                     Using vcmd = New MySqlCommand("SELECT IFNULL(MAX(version_no),0) + 1
                          FROM water_analysis
                          WHERE user_id=@uid AND document_type=@dt AND doc_name=@dn", con, tx)
-                        vcmd.Parameters.AddWithValue("@uid", LoggedInUserID)
+                        vcmd.Parameters.AddWithValue("@uid", If(IsLocalDatabase, 0, LoggedInUserID))
                         vcmd.Parameters.AddWithValue("@dt", docType)
                         vcmd.Parameters.AddWithValue("@dn", docName)
                         nextVer = Convert.ToInt32(vcmd.ExecuteScalar())
@@ -417,7 +418,7 @@ Public Module WaterAnalysisService
                          SET record_state='Archived'
                          WHERE user_id=@uid AND document_type=@dt AND doc_name=@dn
                            AND record_state='Active'", con, tx)
-                        acmd.Parameters.AddWithValue("@uid", LoggedInUserID)
+                        acmd.Parameters.AddWithValue("@uid", If(IsLocalDatabase, 0, LoggedInUserID))
                         acmd.Parameters.AddWithValue("@dt", docType)
                         acmd.Parameters.AddWithValue("@dn", docName)
                         acmd.ExecuteNonQuery()
@@ -435,7 +436,7 @@ VALUES
  @state,@ver)"
 
                 Using cmd = New MySqlCommand(sqlInsert, con, tx)
-                    cmd.Parameters.AddWithValue("@uid", LoggedInUserID)
+                    cmd.Parameters.AddWithValue("@uid", If(IsLocalDatabase, 0, LoggedInUserID))
                     cmd.Parameters.AddWithValue("@doc", docName)
                     cmd.Parameters.AddWithValue("@dt", docType)
                     cmd.Parameters.AddWithValue("@sample", sampleDate)

@@ -28,14 +28,32 @@ Partial Public Class WaterAnalisisNew
     Friend WithEvents PictureBox7 As PictureBox
     Friend WithEvents PictureBox1 As PictureBox
 
-    ''' <summary>
-    ''' There is one set of attachment fields for the whole form, so every panel reads and writes
-    ''' the same bytes, name and path. Only the risk assessment has a separate path field,
-    ''' selectedRiskFilePath.
-    ''' </summary>
     Private SelectedFileBytes As Byte()
     Private SelectedFileName As String
-    Private selectedFilePath As String
+
+    ''' <summary>
+    ''' The file picked with an upload button, kept per panel (the form itself for the water-analysis
+    ''' fields), so a file picked on one panel is never saved by another. Only the risk assessment has
+    ''' a separate path field, selectedRiskFilePath.
+    ''' </summary>
+    Private ReadOnly selectedFilePaths As New Dictionary(Of Control, String)
+    Private Property selectedFilePath As String
+        Get
+            Dim path As String = ""
+            selectedFilePaths.TryGetValue(ShownPanel(), path)
+            Return path
+        End Get
+        Set(value As String)
+            selectedFilePaths(ShownPanel()) = value
+        End Set
+    End Property
+
+    Private Function ShownPanel() As Control
+        For Each panel As Control In {haccp_plan_panel, hacpp_record_panel, haccp_operating_license_panel, haccp_health_permin_panel, Guna2Panel1, FSCI, RiskAssessmentpanel}
+            If panel.Visible Then Return panel
+        Next
+        Return Me
+    End Function
 
     ''' <summary>
     ''' Auto-properties start as False and 0, so the form is not in edit mode and EditId is 0 until
