@@ -1,4 +1,8 @@
 Public Class Okvalid
+    ''' <summary>health_book_history.id of the row; the host deletes it on DeleteRequested, as for Histroy.</summary>
+    Public Property RecordId As Integer
+
+    Public Event DeleteRequested(sender As Object, e As EventArgs)
     ''' <summary>
     ''' Only stored here. Nothing in this class reads it.
     ''' </summary>
@@ -24,6 +28,6 @@ Public Class Okvalid
     End Sub
 
     Private Sub btnDelete_Click(sender As Object, e As EventArgs) Handles btnDelete.Click
-
+        RaiseEvent DeleteRequested(Me, EventArgs.Empty)
     End Sub
 End Class

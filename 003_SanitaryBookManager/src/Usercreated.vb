@@ -3,6 +3,10 @@
 ''' can set them.
 ''' </summary>
 Public Class Usercreated
+    ''' <summary>health_book_history.id of the row; the host deletes it on DeleteRequested, as for Histroy.</summary>
+    Public Property RecordId As Integer
+
+    Public Event DeleteRequested(sender As Object, e As EventArgs)
     Private Sub Usercreated_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
     End Sub
@@ -12,6 +16,6 @@ Public Class Usercreated
     End Sub
 
     Private Sub btnDelete_Click(sender As Object, e As EventArgs) Handles btnDelete.Click
-
+        RaiseEvent DeleteRequested(Me, EventArgs.Empty)
     End Sub
 End Class
