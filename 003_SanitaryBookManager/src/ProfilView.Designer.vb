@@ -51,6 +51,8 @@ Partial Class ProfilView
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip()
         Me.SanitaryBookOptionsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ShowMeAllTestResultToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MakeAsPositiveToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MakeAsInvalidToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.UserOptionToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.UpdateHealthBookToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
@@ -352,7 +354,7 @@ Partial Class ProfilView
         '
         'SanitaryBookOptionsToolStripMenuItem
         '
-        Me.SanitaryBookOptionsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ShowMeAllTestResultToolStripMenuItem})
+        Me.SanitaryBookOptionsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ShowMeAllTestResultToolStripMenuItem, Me.MakeAsPositiveToolStripMenuItem, Me.MakeAsInvalidToolStripMenuItem})
         Me.SanitaryBookOptionsToolStripMenuItem.ForeColor = System.Drawing.Color.Black
         Me.SanitaryBookOptionsToolStripMenuItem.Name = "SanitaryBookOptionsToolStripMenuItem"
         Me.SanitaryBookOptionsToolStripMenuItem.Size = New System.Drawing.Size(185, 25)
@@ -365,6 +367,20 @@ Partial Class ProfilView
         Me.ShowMeAllTestResultToolStripMenuItem.Name = "ShowMeAllTestResultToolStripMenuItem"
         Me.ShowMeAllTestResultToolStripMenuItem.Size = New System.Drawing.Size(169, 26)
         Me.ShowMeAllTestResultToolStripMenuItem.Text = "Open Result"
+        '
+        'MakeAsPositiveToolStripMenuItem
+        '
+        Me.MakeAsPositiveToolStripMenuItem.ForeColor = System.Drawing.Color.Black
+        Me.MakeAsPositiveToolStripMenuItem.Name = "MakeAsPositiveToolStripMenuItem"
+        Me.MakeAsPositiveToolStripMenuItem.Size = New System.Drawing.Size(169, 26)
+        Me.MakeAsPositiveToolStripMenuItem.Text = "Mark as valid"
+        '
+        'MakeAsInvalidToolStripMenuItem
+        '
+        Me.MakeAsInvalidToolStripMenuItem.ForeColor = System.Drawing.Color.Black
+        Me.MakeAsInvalidToolStripMenuItem.Name = "MakeAsInvalidToolStripMenuItem"
+        Me.MakeAsInvalidToolStripMenuItem.Size = New System.Drawing.Size(169, 26)
+        Me.MakeAsInvalidToolStripMenuItem.Text = "Mark as invalid"
         '
         'UserOptionToolStripMenuItem
         '
@@ -596,6 +612,8 @@ Partial Class ProfilView
     Friend WithEvents ExportToPDFToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents PrintToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents ShowMeAllTestResultToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents MakeAsPositiveToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents MakeAsInvalidToolStripMenuItem As ToolStripMenuItem
     Private WithEvents guna2ControlBox1 As Guna.UI2.WinForms.Guna2ControlBox
     Friend WithEvents ResultToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents UploadNewToolStripMenuItem As ToolStripMenuItem

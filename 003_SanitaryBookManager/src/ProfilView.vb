@@ -252,11 +252,11 @@ Public Class ProfilView
         End Using
     End Sub
     ''' <summary>
-    ''' The sender must be a Histroy control. Its row is deleted by RecordId only after the user
-    ''' answers Yes, then the whole list is rebuilt.
+    ''' The sender is a history row (Histroy or Usercreated). Its row is deleted by RecordId only
+    ''' after the user answers Yes, then the whole list is rebuilt.
     ''' </summary>
-    Private Sub OnHistoryDelete(sender As Object, e As EventArgs)
-        Dim hk As Histroy = DirectCast(sender, Histroy)
+    Friend Sub OnHistoryDelete(sender As Object, e As EventArgs)
+        Dim hk As Object = sender
         If MessageBox.Show("Are you sure you want to delete this record??", "",
                        MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
 
@@ -1890,9 +1890,6 @@ Public Class ProfilView
             End Using
         End Using
 
-        ' Load health book history
-        LoadHistory()
-        LoadHistory()
     End Sub
 
     Private Sub updatebtn_Click(sender As Object, e As EventArgs)
@@ -1912,7 +1909,7 @@ Public Class ProfilView
     ''' Same steps as Guna2Button3_Click: lock, expiry check, history insert, then status update,
     ''' all in one transaction. A rollback runs before every early Return.
     ''' </summary>
-    Private Sub MakeAsPositiveToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub MakeAsPositiveToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MakeAsPositiveToolStripMenuItem.Click
         If HealthBookId <= 0 Then
             MessageBox.Show(If(My.Settings.Language = "sr",
                            "Unknown sanitary book ID.",
@@ -2012,12 +2009,13 @@ Public Class ProfilView
                            "The sanitary book is now marked as ""Valid"" and recorded in history."),
                         If(My.Settings.Language = "sr", "Success", "Success"),
                         MessageBoxButtons.OK, MessageBoxIcon.Information)
-            LoadHistory()
+            ProfilView_Load(Me, EventArgs.Empty)
 
 
             If TypeOf Me.Owner Is Dashboard Then
                 DirectCast(Me.Owner, Dashboard).LoadEmployees()
             End If
+            If TypeOf Me.Owner Is DashboardNew Then DirectCast(Me.Owner, DashboardNew).RefreshAfterEmployeeEdit()
 
         Catch ex As MySqlException
             MessageBox.Show("SQL error: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -2027,8 +2025,44 @@ Public Class ProfilView
 
     End Sub
 
-    Private Sub MakeAsInvalidToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    ''' <summary>
+    ''' Marks the book Invalid and logs it with the "[INVALID] " prefix the history icons key on,
+    ''' both in one transaction.
+    ''' </summary>
+    Private Sub MakeAsInvalidToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MakeAsInvalidToolStripMenuItem.Click
+        If HealthBookId <= 0 Then
+            MessageBox.Show("Unknown sanitary book ID.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return
+        End If
+        Try
+            Using conn As New MySqlConnection(GetConnectionString())
+                conn.Open()
+                Using tran = conn.BeginTransaction()
+                    Using ins As New MySqlCommand("INSERT INTO health_book_history (health_book_id, fail_date, comment) VALUES (@hb, @dt, @cm);", conn, tran)
+                        ins.Parameters.AddWithValue("@hb", HealthBookId)
+                        ins.Parameters.AddWithValue("@dt", Date.Now.ToString("yyyy-MM-dd"))
+                        ins.Parameters.AddWithValue("@cm", "[INVALID] Marked as invalid.")
+                        ins.ExecuteNonQuery()
+                    End Using
+                    Using up As New MySqlCommand("UPDATE health_books SET status = 'Invalid' WHERE id = @hb;", conn, tran)
+                        up.Parameters.AddWithValue("@hb", HealthBookId)
+                        up.ExecuteNonQuery()
+                    End Using
+                    tran.Commit()
+                End Using
+            End Using
 
+            MessageBox.Show("The sanitary book is now marked as ""Invalid"" and recorded in history.", "Success", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            ProfilView_Load(Me, EventArgs.Empty)
+
+            If TypeOf Me.Owner Is Dashboard Then
+                DirectCast(Me.Owner, Dashboard).LoadEmployees()
+            End If
+            If TypeOf Me.Owner Is DashboardNew Then DirectCast(Me.Owner, DashboardNew).RefreshAfterEmployeeEdit()
+
+        Catch ex As Exception
+            MessageBox.Show("Unexpected error: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 
     Private Sub UpdateHealthBookToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UpdateHealthBookToolStripMenuItem.Click
@@ -2041,8 +2075,7 @@ Public Class ProfilView
         edit.ShowDialog()
 
 
-        Me.LoadProfile(Me.HealthBookId)
-        Me.LoadHistory()
+        ProfilView_Load(Me, EventArgs.Empty)
     End Sub
 
     ''' <summary>
@@ -2173,13 +2206,12 @@ Public Class ProfilView
             MessageBoxIcon.Information
         )
 
-            ' The form closes first. The dashboard list is refreshed only when the Owner is a
-            ' Dashboard.
-            Me.Close()
-
+            ' The owner's list is refreshed before the form closes, while it still has its Owner.
             If TypeOf Me.Owner Is Dashboard Then
                 DirectCast(Me.Owner, Dashboard).LoadEmployees()
             End If
+            If TypeOf Me.Owner Is DashboardNew Then DirectCast(Me.Owner, DashboardNew).RefreshAfterEmployeeEdit()
+            Me.Close()
 
         Catch ex As Exception
             MessageBox.Show(
