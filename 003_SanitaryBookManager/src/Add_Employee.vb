@@ -269,10 +269,8 @@ Public Class Add_Employee
         comment_box.Clear()
 
         picturebox_img.Image = Nothing
-        ' Setting Value raises ValueChanged and refills enddate_txt. The next line then empties
-        ' it, so it stays blank until the picker changes again.
+        ' Setting Value raises ValueChanged and refills enddate_txt for the next save.
         timepicker.Value = DateTime.Now
-        enddate_txt.Text = ""
 
 
     End Sub
@@ -389,6 +387,7 @@ Public Class Add_Employee
 
                 Dim insertQueryTexth As String = "INSERT INTO health_books (first_name, last_name, jmbg, jmbg_custom_length, address, city, start_date, end_date, picture, user_email, phone_number, comment, status, user_id) VALUES (@first_name, @last_name, @jmbg, @jmbg_custom_length, @address, @city, @start_date, @end_date, @picture, @user_email, @phone_number, @comment, @status, @user_id)"
                 Dim lastHealthBookID As Integer
+                Dim lastHistoryID As Integer
 
                 Using cmd As New MySqlCommand(insertQueryTexth, gunaConn)
                     Using ms As New MemoryStream()
@@ -411,9 +410,8 @@ Public Class Add_Employee
                     cmd.Parameters.AddWithValue("@start_date", startDate.ToString("yyyy-MM-dd"))
                     cmd.Parameters.AddWithValue("@end_date", origEndDate.ToString("yyyy-MM-dd"))
                     cmd.Parameters.AddWithValue("@user_email", userEmail)
-                    ' Stores the phone text as typed, without the prefix from
-                    ' cmbphonenumbercountry.
-                    cmd.Parameters.AddWithValue("@phone_number", phoneNumber)
+                    ' The number with the prefix from cmbphonenumbercountry, "00387 61 234 567".
+                    cmd.Parameters.AddWithValue("@phone_number", BuildFullPhoneNumber())
                     cmd.Parameters.AddWithValue("@comment", commentText)
                     cmd.Parameters.AddWithValue("@status", statusValue)
                     ' cmbb is 0 in local mode, otherwise the logged-in user's ID.
@@ -436,6 +434,7 @@ Public Class Add_Employee
                                                 "A sanitary book has been created for the employee.",
                                                 "Created"))
                     histCmd.ExecuteNonQuery()
+                    lastHistoryID = CInt(histCmd.LastInsertedId)
                 End Using
 
                 If TypeOf Me.Owner Is ProfilView Then
@@ -443,7 +442,8 @@ Public Class Add_Employee
                     Dim kontrol As ProfilView = CType(Me.Owner, ProfilView)
 
 
-                    Dim history As New Usercreated
+                    Dim history As New Usercreated With {.RecordId = lastHistoryID}
+                    AddHandler history.DeleteRequested, AddressOf kontrol.OnHistoryDelete
 
                     history.lblDate.Text = DateTime.Now.ToString("yyyy-MM-dd")
                     history.komentari.Text = If(My.Settings.Language = "sr",
