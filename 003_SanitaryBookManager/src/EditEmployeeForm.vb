@@ -368,7 +368,8 @@ Public Class EditEmployeeForm
     ''' <summary>
     ''' This renews the sanitary book from the main Save changes button. All input checks run before
     ''' any connection is opened. The status becomes Valid only if the latest microbiology results
-    ''' are all Negative. First name, last name, start date and picture are not written here.
+    ''' are all Negative. The other edits (names, start date, comment, picture) are stored with it,
+    ''' as edit_save_Click stored them.
     ''' </summary>
     Private Sub Guna2Button2_Click(sender As Object, e As EventArgs) Handles edit_saveed.Click
 
@@ -521,13 +522,25 @@ parasitesResult.Equals("Negative", StringComparison.OrdinalIgnoreCase)
                         Exit Sub
                     End If
 
-                    ' Status is set to 'Valid' and the comment is cleared in the same statement.
-                    ' phone_number stores the phone text box value as typed, without the selected
-                    ' country prefix.
+                    ' Status is set to 'Valid' in the same statement. phone_number stores the phone
+                    ' text box value as typed, without the selected country prefix.
                     Dim query As String =
-        "UPDATE health_books SET jmbg = @jmbg, jmbg_custom_length = @jmbg_custom_length, address = @address, city = @city, end_date = @end_date, user_email = @user_email, phone_number = @phone_number, status = 'Valid', comment = '' WHERE id = @hb;"
+        "UPDATE health_books SET first_name = @first_name, last_name = @last_name, start_date = @start_date, jmbg = @jmbg, jmbg_custom_length = @jmbg_custom_length, address = @address, city = @city, end_date = @end_date, user_email = @user_email, phone_number = @phone_number, status = 'Valid', comment = @comment, picture = @picture WHERE id = @hb;"
 
                     Using cmUpdate As New MySqlCommand(query, cn, tx)
+                        Dim pictureData As Byte() = Nothing
+                        If picturebox_img.Image IsNot Nothing Then
+                            Using ms As New System.IO.MemoryStream()
+                                Dim bmp As New Bitmap(picturebox_img.Image)
+                                bmp.Save(ms, System.Drawing.Imaging.ImageFormat.Jpeg)
+                                pictureData = ms.ToArray()
+                            End Using
+                        End If
+                        cmUpdate.Parameters.AddWithValue("@first_name", edit_name.Text)
+                        cmUpdate.Parameters.AddWithValue("@last_name", edit_lastname.Text)
+                        cmUpdate.Parameters.AddWithValue("@start_date", edit_startdate.Value.ToString("yyyy-MM-dd"))
+                        cmUpdate.Parameters.AddWithValue("@comment", edit_comment.Text)
+                        cmUpdate.Parameters.AddWithValue("@picture", pictureData)
                         cmUpdate.Parameters.AddWithValue("@jmbg", jmbg)
                         ' Stored as 1 or 0; EditEmployeeForm_Load reads it back with
                         ' Convert.ToBoolean.
@@ -571,8 +584,7 @@ parasitesResult.Equals("Negative", StringComparison.OrdinalIgnoreCase)
                 CType(Me.Owner, ProfilView).LoadHistory()
             End If
 
-            ' Only the first DashboardNew found among open forms is refreshed; disposed instances
-            ' are skipped.
+            ' The dashboard this form (or its profile) was opened from.
             RefreshOpenedDashboard()
 
             MessageBox.Show("Sanitary book updated successfully." &
@@ -585,11 +597,6 @@ parasitesResult.Equals("Negative", StringComparison.OrdinalIgnoreCase)
                 MessageBoxIcon.Information)
 
             AddNotification(LoggedInUserID, "success", "Sanitary book activated for: " & edit_name.Text)
-            DashboardNew.Visible = True
-            DashboardNew.tab2.Visible = False
-            DashboardNew.tab3.Visible = False
-            DashboardNew.tab4.Visible = False
-            DashboardNew.t6.Visible = False
             Me.Close()
 
         Catch ex As Exception
@@ -634,17 +641,24 @@ parasitesResult.Equals("Negative", StringComparison.OrdinalIgnoreCase)
         Me.Close()
 
     End Sub
+    ''' <summary>
+    ''' Refreshes the dashboard this form was opened from, directly or through the profile it was
+    ''' opened from.
+    ''' </summary>
     Private Sub RefreshOpenedDashboard()
-        For Each frm As Form In Application.OpenForms
+        Dim frm As Form = If(TypeOf Me.Owner Is ProfilView, Me.Owner.Owner, Me.Owner)
 
+        Dim dashboardForm = TryCast(frm, DashboardNew)
 
-            Dim dashboardForm = TryCast(frm, DashboardNew)
-
-            If dashboardForm IsNot Nothing AndAlso Not dashboardForm.IsDisposed Then
-                dashboardForm.RefreshAfterEmployeeEdit()
-                Exit For
-            End If
-        Next
+        If dashboardForm IsNot Nothing AndAlso Not dashboardForm.IsDisposed Then
+            dashboardForm.RefreshAfterEmployeeEdit()
+            dashboardForm.Visible = True
+            dashboardForm.tab2.Visible = False
+            dashboardForm.tab3.Visible = False
+            dashboardForm.tab4.Visible = False
+            dashboardForm.t6.Visible = False
+        End If
+        If TypeOf frm Is Dashboard Then CType(frm, Dashboard).LoadEmployees()
     End Sub
 
     Private Sub linkLabel2e_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles linkLabel2e.LinkClicked
