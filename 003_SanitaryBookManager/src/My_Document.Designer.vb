@@ -183,6 +183,7 @@ Partial Class My_Document
         Guna2ComboBox1.Font = New Font("Segoe UI", 10F)
         Guna2ComboBox1.ForeColor = Color.FromArgb(CByte(68), CByte(88), CByte(112))
         Guna2ComboBox1.ItemHeight = 30
+        Guna2ComboBox1.Items.AddRange(New Object() {"Water Analysis", "Food Safety Analysis", "Sanitary Inspection Report", "Pest Control Report", "Waste Disposal Contract", "Hygiene Training Certificate", "Operating License", "Health Permit", "Environmental Permit", "Fire Safety Certificate", "Risk Assessment"})
         Guna2ComboBox1.Location = New Point(246, 156)
         Guna2ComboBox1.Name = "Guna2ComboBox1"
         Guna2ComboBox1.Size = New Size(330, 36)
@@ -214,7 +215,7 @@ Partial Class My_Document
         Guna2ComboBox2.Font = New Font("Segoe UI", 10F)
         Guna2ComboBox2.ForeColor = Color.FromArgb(CByte(68), CByte(88), CByte(112))
         Guna2ComboBox2.ItemHeight = 30
-        Guna2ComboBox2.Items.AddRange(New Object() {"Lovest", "Medium", "Hig"})
+        Guna2ComboBox2.Items.AddRange(New Object() {"Low", "Medium", "High"})
         Guna2ComboBox2.Location = New Point(246, 272)
         Guna2ComboBox2.Name = "Guna2ComboBox2"
         Guna2ComboBox2.Size = New Size(330, 36)
