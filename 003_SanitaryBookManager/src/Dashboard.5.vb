@@ -415,9 +415,9 @@ Partial Public Class Dashboard
 
             Case "Operating License"
                 Dim op As New UC_WaterAnalysis()
-                op.CurrentDocumentType = "operating_license"
+                op.CurrentDocumentType = "operating_licence"
                 op.SetDocumentType("Operating License")
-                op.LoadData("operating_license")
+                op.LoadData("operating_licence")
                 uccontrolmain.Controls.Add(op)
                 ' The licence list is loaded after the control has been added to uccontrolmain,
                 ' unlike the other document views.
@@ -448,7 +448,7 @@ Partial Public Class Dashboard
                 Dim ra As New UC_WaterAnalysis()
                 ra.CurrentDocumentType = "risk_assessment"
                 ra.SetDocumentType("Risk Assessment")
-                ra.LoadData("Risk_Assessment")
+                ra.LoadData("risk_assessment")
                 uccontrolmain.Controls.Add(ra)
 
 

@@ -527,9 +527,9 @@ Partial Public Class DashboardNew
 
             Case "Operating License"
                 Dim uc As New UC_WaterAnalysis
-                uc.CurrentDocumentType = "operating_license"
+                uc.CurrentDocumentType = "operating_licence"
                 uc.SetDocumentType("Operating License")
-                uc.LoadData("operating_license")
+                uc.LoadData("operating_licence")
                 uccontrolmain.Controls.Add(uc)
                 ' This call runs only after the control has been added to the panel.
                 uc.LoadOperatingLicences()
@@ -559,7 +559,7 @@ Partial Public Class DashboardNew
                 Dim uc As New UC_WaterAnalysis
                 uc.CurrentDocumentType = "risk_assessment"
                 uc.SetDocumentType("Risk Assessment")
-                uc.LoadData("Risk_Assessment")
+                uc.LoadData("risk_assessment")
                 uccontrolmain.Controls.Add(uc)
 
         End Select

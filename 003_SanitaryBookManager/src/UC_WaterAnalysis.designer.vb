@@ -39,6 +39,7 @@ Partial Class UC_WaterAnalysis
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip()
         Me.OptionToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AddNewAnalysisToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.UploadDocumentToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.RefreshToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.RefreshNowToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
@@ -46,6 +47,7 @@ Partial Class UC_WaterAnalysis
         Me.flpRows = New System.Windows.Forms.FlowLayoutPanel()
         Me.lbltitle = New System.Windows.Forms.Label()
         Me.PictureBox2 = New System.Windows.Forms.PictureBox()
+        Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
         Me.Guna2Panel7.SuspendLayout()
         Me.MenuStrip1.SuspendLayout()
         CType(Me.PictureBox2, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -215,7 +217,7 @@ Partial Class UC_WaterAnalysis
         '
         'OptionToolStripMenuItem
         '
-        Me.OptionToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AddNewAnalysisToolStripMenuItem})
+        Me.OptionToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AddNewAnalysisToolStripMenuItem, Me.UploadDocumentToolStripMenuItem})
         Me.OptionToolStripMenuItem.Name = "OptionToolStripMenuItem"
         Me.OptionToolStripMenuItem.Size = New System.Drawing.Size(67, 24)
         Me.OptionToolStripMenuItem.Text = "Option"
@@ -226,6 +228,12 @@ Partial Class UC_WaterAnalysis
         Me.AddNewAnalysisToolStripMenuItem.Name = "AddNewAnalysisToolStripMenuItem"
         Me.AddNewAnalysisToolStripMenuItem.Size = New System.Drawing.Size(208, 24)
         Me.AddNewAnalysisToolStripMenuItem.Text = "Add new document"
+        '
+        'UploadDocumentToolStripMenuItem
+        '
+        Me.UploadDocumentToolStripMenuItem.Name = "UploadDocumentToolStripMenuItem"
+        Me.UploadDocumentToolStripMenuItem.Size = New System.Drawing.Size(208, 24)
+        Me.UploadDocumentToolStripMenuItem.Text = "Upload document"
         '
         'RefreshToolStripMenuItem
         '
@@ -248,9 +256,14 @@ Partial Class UC_WaterAnalysis
         '
         'RefreshEvery5MinToolStripMenuItem
         '
+        Me.RefreshEvery5MinToolStripMenuItem.CheckOnClick = True
         Me.RefreshEvery5MinToolStripMenuItem.Name = "RefreshEvery5MinToolStripMenuItem"
         Me.RefreshEvery5MinToolStripMenuItem.Size = New System.Drawing.Size(207, 24)
         Me.RefreshEvery5MinToolStripMenuItem.Text = "Refresh every 5 min"
+        '
+        'Timer1
+        '
+        Me.Timer1.Interval = 300000
         '
         'flpRows
         '
@@ -325,4 +338,6 @@ Partial Class UC_WaterAnalysis
     Friend WithEvents flpRows As FlowLayoutPanel
     Friend WithEvents lbltitle As Label
     Friend WithEvents PictureBox2 As PictureBox
+    Friend WithEvents UploadDocumentToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents Timer1 As Timer
 End Class

@@ -21,9 +21,6 @@ Public Class UC_WaterAnalysis
         flpRows.FlowDirection = FlowDirection.TopDown
         flpRows.WrapContents = False
         flpRows.AutoScroll = True
-        ' The status update runs only here on Load. Refreshing calls LoadData alone, so days_left
-        ' and status stay as of the last Load.
-        UpdateWaterAnalysisStatus()
 
     End Sub
 
@@ -44,7 +41,7 @@ Public Class UC_WaterAnalysis
             f.CurrentDocumentType = CurrentDocumentType
             f.haccp_operating_license_panel.Visible = True
             f.ShowDialog()
-            LoadData(CurrentDocumentType)
+            LoadOperatingLicences()
 
         ElseIf lbltitle.Text = "Environmental Permit" Then
             Dim f2 As New WaterAnalisisNew()
@@ -133,6 +130,9 @@ Public Class UC_WaterAnalysis
 
     Public Sub LoadData(docType As String)
 
+        ' Days left and status are brought up to date before every load.
+        UpdateWaterAnalysisStatus()
+
         ' The local database reads rows stored under user_id 0. The server query joins users to
         ' return every record belonging to the logged-in user's group.
         If IsLocalDatabase Then
@@ -149,6 +149,7 @@ Public Class UC_WaterAnalysis
                 status, priority, file_name
          FROM water_analysis wa
          WHERE user_id = @gid AND document_type = @type
+           AND IFNULL(is_archived,0)=0 AND IFNULL(is_disabled,0)=0 AND IFNULL(record_state,'')<>'Archived'
          ORDER BY created_at DESC"
 
                 Using cmd As New MySqlCommand(sql, conn)
@@ -166,6 +167,8 @@ Public Class UC_WaterAnalysis
 
                             row.RecordID = CInt(rdr("id"))
                             row.lblDocName.Text = rdr("doc_name").ToString()
+                            row.GroupKey = row.lblDocName.Text
+                            row.DocumentType = docType
                             row.lblSampleDate.Text = CDate(rdr("sample_date")).ToShortDateString()
 
                             ' A NULL valid_until or days_left shows "-" instead of failing the
@@ -195,12 +198,8 @@ Public Class UC_WaterAnalysis
                             ' Row_OpenArchive opens the archive for them.
                             AddHandler row.OpenArchive, AddressOf Row_OpenArchive
 
+                            ' Rows are added in query order, so the newest record is at the top.
                             flpRows.Controls.Add(row)
-                            ' Each row is moved to index 0 as it is read, and the panel lays
-                            ' controls out in collection order, so the last row read shows first.
-                            ' With ORDER BY created_at DESC the list therefore shows the oldest
-                            ' record at the top.
-                            flpRows.Controls.SetChildIndex(row, 0)
 
                         End While
 
@@ -223,6 +222,7 @@ Public Class UC_WaterAnalysis
          FROM water_analysis wa
          JOIN users u ON u.id = wa.user_id
          WHERE u.group_id = @gid AND wa.document_type = @type
+           AND IFNULL(wa.is_archived,0)=0 AND IFNULL(wa.is_disabled,0)=0 AND IFNULL(wa.record_state,'')<>'Archived'
          ORDER BY wa.created_at DESC"
 
                 Using cmd As New MySqlCommand(sql, conn)
@@ -240,6 +240,8 @@ Public Class UC_WaterAnalysis
 
                             row.RecordID = CInt(rdr("id"))
                             row.lblDocName.Text = rdr("doc_name").ToString()
+                            row.GroupKey = row.lblDocName.Text
+                            row.DocumentType = docType
                             row.lblSampleDate.Text = CDate(rdr("sample_date")).ToShortDateString()
 
                             row.lblValidUntil.Text =
@@ -264,7 +266,6 @@ Public Class UC_WaterAnalysis
                             AddHandler row.OpenArchive, AddressOf Row_OpenArchive
 
                             flpRows.Controls.Add(row)
-                            flpRows.Controls.SetChildIndex(row, 0)
 
                         End While
 
@@ -286,6 +287,7 @@ Public Class UC_WaterAnalysis
 
         Dim f As New Archive(groupKey, docType)
         f.ShowDialog()
+        RefreshNowToolStripMenuItem_Click(Nothing, EventArgs.Empty)
 
     End Sub
 
@@ -295,10 +297,10 @@ Public Class UC_WaterAnalysis
 
             conn.Open()
 
-            ' This updates every row in the table, not only this user's or group's rows. Rows with
-            ' a NULL valid_until keep their stored days_left and status. For example, valid_until
-            ' three days from today gives days_left 3 and 'Expiring soon', yesterday gives -1 and
-            ' 'Expired', and six days gives 'Valid'.
+            ' Only the rows the lists show: user 0 locally, else the group's. Rows with a NULL
+            ' valid_until keep their stored days_left and status. Each type keeps the rule its save
+            ' uses: licences and permits are 'Expiring soon' from 30 days (a licence is otherwise
+            ' 'Active'), the other documents from 5 days; before valid_until they are never 'Expired'.
             Dim sql As String =
         "UPDATE water_analysis
          SET
@@ -306,12 +308,14 @@ Public Class UC_WaterAnalysis
             status = CASE
                 WHEN valid_until IS NULL THEN 'Valid'
                 WHEN DATEDIFF(valid_until, CURDATE()) < 0 THEN 'Expired'
-                WHEN DATEDIFF(valid_until, CURDATE()) <= 5 THEN 'Expiring soon'
+                WHEN DATEDIFF(valid_until, CURDATE()) <= IF(document_type IN ('operating_licence', 'health_permit', 'environment_permit', 'fire_safety_certificate', 'risk_assessment'), 30, 5) THEN 'Expiring soon'
+                WHEN document_type = 'operating_licence' THEN 'Active'
                 ELSE 'Valid'
             END
-         WHERE valid_until IS NOT NULL"
+         WHERE valid_until IS NOT NULL AND " & If(IsLocalDatabase, "user_id = 0", "user_id IN (SELECT id FROM users WHERE group_id = @gid)")
 
             Using cmd As New MySqlCommand(sql, conn)
+                cmd.Parameters.AddWithValue("@gid", LoggedInGroupID)
                 cmd.ExecuteNonQuery()
             End Using
 
@@ -383,14 +387,14 @@ Public Class UC_WaterAnalysis
     ''' </summary>
     Public Sub LoadOperatingLicences()
 
-        My.Forms.WaterAnalisisNew.haccp_operating_license_panel.Visible = True
-
         ' Layout is suspended while controls are added so the panel is not laid out after each
         ' one. Finally resumes it even when loading fails part way.
         flpRows.SuspendLayout()
         flpRows.Controls.Clear()
 
         Try
+            UpdateWaterAnalysisStatus()
+
             Using conn As New MySqlConnection(GetConnectionString())
                 conn.Open()
 
@@ -418,6 +422,7 @@ Public Class UC_WaterAnalysis
 
                  WHERE wa.user_id = 0
                    AND wa.document_type = 'operating_licence'
+                   AND IFNULL(wa.is_archived,0)=0 AND IFNULL(wa.is_disabled,0)=0
 
                  ORDER BY wa.valid_until ASC;"
 
@@ -444,6 +449,7 @@ Public Class UC_WaterAnalysis
 
                  WHERE u.group_id = @gid
                    AND wa.document_type = 'operating_licence'
+                   AND IFNULL(wa.is_archived,0)=0 AND IFNULL(wa.is_disabled,0)=0
 
                  ORDER BY wa.valid_until ASC;"
                 End If
@@ -463,6 +469,9 @@ Public Class UC_WaterAnalysis
                             Dim uc As New UC_OperatingLicence()
 
                             uc.RecordId = Convert.ToInt32(rdr("id"))
+                            uc.GroupKey = rdr("doc_name").ToString()
+                            uc.DocumentType = "operating_licence"
+                            AddHandler uc.OpenArchive, AddressOf Row_OpenArchive
 
                             uc.lblDocName.Text =
                             If(IsDBNull(rdr("doc_name")), "", rdr("doc_name").ToString())
@@ -530,9 +539,9 @@ Public Class UC_WaterAnalysis
     End Sub
 
     Private Sub RefreshNowToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RefreshNowToolStripMenuItem.Click
-        ' Only a title of exactly "Operating Licences" takes the licence view. Any other title
+        ' Only a title of exactly "Operating License" takes the licence view. Any other title
         ' reloads through LoadData with CurrentDocumentType.
-        If lbltitle.Text = "Operating Licences" Then
+        If lbltitle.Text = "Operating License" Then
 
             LoadOperatingLicences()
         Else
@@ -543,6 +552,26 @@ Public Class UC_WaterAnalysis
 
     Private Sub RefreshToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RefreshToolStripMenuItem.Click
 
+    End Sub
+
+    Private Sub RefreshEvery5MinToolStripMenuItem_CheckedChanged(sender As Object, e As EventArgs) Handles RefreshEvery5MinToolStripMenuItem.CheckedChanged
+        Timer1.Enabled = RefreshEvery5MinToolStripMenuItem.Checked
+    End Sub
+
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
+        ' A list the dashboard has replaced stops refreshing.
+        If Parent Is Nothing Then
+            Timer1.Stop()
+            Exit Sub
+        End If
+        RefreshNowToolStripMenuItem_Click(sender, e)
+    End Sub
+
+    Private Sub UploadDocumentToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UploadDocumentToolStripMenuItem.Click
+        Dim f As New My_Document()
+        f.Guna2ComboBox1.SelectedItem = lbltitle.Text
+        f.ShowDialog()
+        RefreshNowToolStripMenuItem_Click(sender, e)
     End Sub
 
 End Class

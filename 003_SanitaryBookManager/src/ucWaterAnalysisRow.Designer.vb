@@ -201,6 +201,7 @@ Partial Class ucWaterAnalysisRow
         '
         Me.lblDocName.AutoEllipsis = True
         Me.lblDocName.BackColor = System.Drawing.Color.Transparent
+        Me.lblDocName.Cursor = System.Windows.Forms.Cursors.Hand
         Me.lblDocName.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
         Me.lblDocName.ForeColor = System.Drawing.SystemColors.ControlDarkDark
         Me.lblDocName.Location = New System.Drawing.Point(27, 10)

@@ -21,7 +21,7 @@ Public Class ucWaterAnalysisRow
         ElseIf lblStatus.Text = "Expired" Then
             statuspanel.FillColor = Color.PeachPuff
             lblStatus.ForeColor = Color.DarkOrange
-        ElseIf lblDaysLeft.Text = "" Then
+        ElseIf lblDaysLeft.Text = "-" Then
             lblValidUntil.Text = "Not Expire"
             statuspanel.FillColor = Color.Honeydew
             lblStatus.ForeColor = Color.Green
@@ -74,6 +74,10 @@ Public Class ucWaterAnalysisRow
 
         Dim viewer As New frmResultViewer(RecordID, "water_analysis")
         viewer.ShowDialog()
+    End Sub
+
+    Private Sub lblDocName_Click(sender As Object, e As EventArgs) Handles lblDocName.Click
+        RaiseEvent OpenArchive(GroupKey, DocumentType)
     End Sub
 
     Private Sub Row_OpenArchive(groupKey As String, docType As String)
