@@ -3,32 +3,25 @@ Imports System.Net.Mail
 Public Class EmailSenderOperatingLicence
 
     ''' <summary>
-    ''' Errors never reach the caller; any failure, including a malformed address, is only
-    ''' logged.
+    ''' Sends through the mail settings (MailConfig). Errors never reach the caller; any failure,
+    ''' including a malformed address, is only logged, and False is returned.
     ''' </summary>
-    Public Shared Sub Send(toMail As String, subject As String, body As String)
+    Public Shared Function Send(toMail As String, subject As String, body As String) As Boolean
         Try
-            Dim smtpAddress = "mail.sender.example"
-            Dim portNumber = 587
-            Dim enableSSL = True
-            Dim emailFrom = "noreply@sender.example"
-            Dim password = "YOUR_SMTP_PASSWORD"
-
-            Using mail As New MailMessage(emailFrom, toMail)
+            Using mail As New MailMessage(MailConfig.DefaultFromAddress(), toMail)
                 mail.Subject = subject
                 mail.Body = body
 
-                Using smtp As New SmtpClient(smtpAddress, portNumber)
-                    smtp.EnableSsl = enableSSL
-                    ' The login name is the sender address itself.
-                    smtp.Credentials = New System.Net.NetworkCredential(emailFrom, password)
+                Using smtp As SmtpClient = MailConfig.BuildSmtpClient()
                     smtp.Send(mail)
                 End Using
             End Using
+            Return True
         Catch ex As Exception
             ' Logged for the signed-in user, not the recipient.
             AddNotification(LoggedInUserID, "error", ex.Message)
+            Return False
         End Try
-    End Sub
+    End Function
 
 End Class

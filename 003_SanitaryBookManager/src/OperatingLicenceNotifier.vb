@@ -23,6 +23,7 @@ Public Class OperatingLicenceNotifier
   AND nl.notif_type = 'operating_licence_daily'
  WHERE wa.user_id=@uid
    AND wa.document_type='operating_licence'
+   AND IFNULL(wa.is_archived,0)=0 AND IFNULL(wa.is_disabled,0)=0
    AND wa.valid_until IS NOT NULL
    AND DATEDIFF(wa.valid_until, CURDATE()) BETWEEN 0 AND 30
    AND wa.user_mail IS NOT NULL
@@ -59,13 +60,12 @@ Public Class OperatingLicenceNotifier
               & $"Days left: {days}{vbCrLf}{vbCrLf}" _
               & "Please renew the licence on time."
 
-                ' The log row is written only after Send returns. If Send throws, the loop stops
-                ' and that record is retried on a later call. Records sent earlier in the loop are
-                ' already logged.
-                EmailSenderOperatingLicence.Send(email, header, messageBody)
-
-                ' Prevent duplicate emails
-                InsertNotificationLog(conn, uid, id)
+                ' The log row is written only after a successful send. A failed one is retried on
+                ' a later call.
+                If EmailSenderOperatingLicence.Send(email, header, messageBody) Then
+                    ' Prevent duplicate emails
+                    InsertNotificationLog(conn, uid, id)
+                End If
             Next
         End Using
     End Sub

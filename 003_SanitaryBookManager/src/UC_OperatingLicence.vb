@@ -20,7 +20,7 @@ Public Class UC_OperatingLicence
         ElseIf lblstatus.Text = "Active" Then
             statuspanel.FillColor = Color.Honeydew
             lblstatus.ForeColor = Color.Green
-        ElseIf lblstatus.Text = "Expiring" Then
+        ElseIf lblstatus.Text = "Expiring soon" Then
             statuspanel.FillColor = Color.Yellow
             lblstatus.ForeColor = Color.Green
 
