@@ -1,0 +1,326 @@
+Imports System.IO
+Imports System.Net
+Imports System.Net.Sockets
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports Sanitary_Book_Manager
+Imports Xunit
+
+' Jobs W1 (documents: save through WaterAnalisisNew, the list, its status rules), W2 (operating licence mails)
+' and W3 (My_Document) on the local database, as the test's own user and group. Needs a display (xvfb-run):
+' file dialogs are answered and message boxes closed as a user would.
+Public Class DocumentTests
+    Implements IDisposable
+
+    Private ReadOnly user As New TestUser()
+    Private ReadOnly pdf As String = Path.Combine(Path.GetTempPath(), "sbm-" & Guid.NewGuid().ToString("N") & ".pdf")
+
+    Public Sub New()
+        Execute("UPDATE users SET group_id = id WHERE id = @p0", user.Id)
+        Module1.LoggedInUserID = user.Id
+        Module1.LoggedInGroupID = user.Id
+        Module2.LoggedInDisplayName = "Test User"
+        File.WriteAllText(pdf, "%PDF-1.4 test")
+    End Sub
+
+    <Fact>
+    Public Sub WaterAnalysisIsSavedAndAnEditKeepsTheChangeAndTheFile()
+        Using form As New WaterAnalisisNew With {.CurrentDocumentType = "water"}
+            form.Show()
+            form.txtDocName.Text = "Well water"
+            form.chkExpire.Checked = True
+            form.dtValidUntil.Value = Date.Today.AddDays(3)
+            form.cmbprio.SelectedItem = "High"
+            Click(form.btnuploadattach, pdf)
+            Click(form.btnsavedata)
+        End Using
+        Assert.Equal("Well water|Expiring soon|3|high|" & Path.GetFileName(pdf), Saved("water", "doc_name, status, days_left, priority, file_name"))
+
+        Using form As New WaterAnalisisNew With {.EditMode = True, .EditId = CInt(Saved("water", "id"))}
+            form.Show()
+            Assert.Equal("Well water", form.txtDocName.Text)
+            form.txtnotes.Text = "Chlorine ok"
+            Click(form.btnsavedata)
+        End Using
+        Assert.Equal("Well water|Chlorine ok|3|" & Path.GetFileName(pdf), Saved("water", "doc_name, notes, days_left, file_name"))
+    End Sub
+
+    <Fact>
+    Public Sub OperatingLicenceIsSavedWithItsMailAndTheFormCloses()
+        Dim form As New WaterAnalisisNew With {.CurrentDocumentType = "operating_licence"}
+        form.haccp_operating_license_panel.Visible = True
+        form.Show()
+        form.licname.Text = "Licence A"
+        form.txtLicenceNumber.Text = "L-1"
+        form.issuedby.Text = "City"
+        form.validuntil.Value = Date.Today.AddDays(10)
+        form.mailtxt.Text = "lic@example.test"
+        Click(form.Guna2Button8, pdf)
+        Click(form.Guna2Button10)
+
+        Assert.True(form.IsDisposed)
+        Assert.Equal("Licence A|L-1|City|Active|lic@example.test|" & Path.GetFileName(pdf), Saved("operating_licence", "doc_name, licence_number, issued_by, status, user_mail, file_name"))
+    End Sub
+
+    <Fact>
+    Public Sub HealthPermitIsSavedWithItsNumberIssuerAndMail()
+        Using form As New WaterAnalisisNew With {.CurrentDocumentType = "health_permit"}
+            form.haccp_health_permin_panel.Visible = True
+            form.Show()
+            form.txtPermitName.Text = "Permit H"
+            form.txtPermitNumber.Text = "H-7"
+            form.txtIssuedby.Text = "Health office"
+            form.permitemail.Text = "h@example.test"
+            form.permitvaliduntil.Value = Date.Today.AddDays(20)
+            Click(form.Guna2Button11, pdf)
+            Click(form.Guna2Button13)
+        End Using
+        Assert.Equal("Permit H|H-7|Health office|h@example.test|Expiring soon|20", Saved("health_permit", "doc_name, licence_number, issued_by, user_mail, status, days_left"))
+    End Sub
+
+    <Fact>
+    Public Sub EnvironmentalPermitIsSavedAsTheNextVersion()
+        For Each days In {40, 50}
+            Using form As New WaterAnalisisNew With {.CurrentDocumentType = "environment_permit"}
+                form.Guna2Panel1.Visible = True
+                form.Show()
+                form.txtEnvPermitName.Text = "Permit E"
+                form.dtEnvValidUntil.Value = Date.Today.AddDays(days)
+                Click(form.Guna2Button14, pdf)
+                Click(form.Guna2Button16)
+            End Using
+        Next
+        Assert.Equal("Permit E|Valid|50|2", Saved("environment_permit", "doc_name, status, days_left, doc_version"))
+    End Sub
+
+    <Fact>
+    Public Sub FireCertificateNeedsAFilePickedOnItsOwnPanelAndKeepsItsIssuer()
+        Using form As New WaterAnalisisNew With {.CurrentDocumentType = "fire_safety_certificate"}
+            form.Guna2Panel1.Visible = True
+            form.Show()
+            Click(form.Guna2Button14, pdf)
+            form.Guna2Panel1.Visible = False
+            form.FSCI.Visible = True
+            form.txtFireCertName.Text = "Fire cert"
+            form.FSissue.Text = "Fire department"
+            form.dtFireValidUntil.Value = Date.Today.AddDays(-1)
+
+            Assert.Equal(1, Click(form.Guna2Button19))
+            Assert.Null(Saved("fire_safety_certificate", "id"))
+            Assert.Equal("", form.FSattach.Text)
+
+            Click(form.Guna2Button17, pdf)
+            Click(form.Guna2Button19)
+        End Using
+        Assert.Equal("Fire cert|Issued by: Fire department|Expired|-1", Saved("fire_safety_certificate", "doc_name, notes, status, days_left"))
+    End Sub
+
+    <Fact>
+    Public Sub RiskAssessmentIsSavedWithItsPriority()
+        Using form As New WaterAnalisisNew With {.CurrentDocumentType = "risk_assessment"}
+            form.RiskAssessmentpanel.Visible = True
+            form.Show()
+            form.txtRiskName.Text = "Risk R"
+            form.dtRiskValidUntil.Value = Date.Today.AddDays(100)
+            form.cmbRiskPriority.SelectedItem = "Medium"
+            Click(form.Guna2Button20, pdf)
+            Click(form.Guna2Button22)
+        End Using
+        Assert.Equal("Risk R|medium|Valid|100|" & Path.GetFileName(pdf), Saved("risk_assessment", "doc_name, priority, status, days_left, file_name"))
+    End Sub
+
+    <Fact>
+    Public Sub ListsRefreshDaysLeftAndStatusByEachTypesRuleInTheirOwnGroupOnly()
+        Dim cases = {("water", -1, "Expired"), ("water", 0, "Expiring soon"), ("water", 5, "Expiring soon"), ("water", 6, "Valid"),
+                     ("health_permit", 30, "Expiring soon"), ("fire_safety_certificate", 31, "Valid"),
+                     ("operating_licence", 30, "Expiring soon"), ("operating_licence", 31, "Active")}
+        For Each c In cases
+            AddRow(user.Id, c.Item1, c.Item1 & c.Item2, c.Item2)
+        Next
+        Using other As New TestUser()
+            Try
+                AddRow(other.Id, "water", "Theirs", -1)
+                Using list As New UC_WaterAnalysis()
+                    list.LoadData("water")
+                End Using
+
+                For Each c In cases
+                    Assert.Equal(c.Item3 & "|" & c.Item2, Saved(c.Item1, "status, days_left", "AND doc_name = '" & c.Item1 & c.Item2 & "'"))
+                Next
+                Assert.Equal("stale", Execute("SELECT status FROM water_analysis WHERE user_id = @p0", other.Id))
+            Finally
+                Execute("DELETE FROM water_analysis WHERE user_id = @p0", other.Id)
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheListShowsTheNewestActiveDocumentsFirstAndANameOpensItsArchive()
+        AddRow(user.Id, "water", "Older", 40, "created_at = NOW() - INTERVAL 2 DAY")
+        AddRow(user.Id, "water", "Newer", 40, "created_at = NOW() - INTERVAL 1 DAY")
+        AddRow(user.Id, "water", "Archived", 40, "is_archived = 1")
+        AddRow(user.Id, "water", "Disabled", 40, "is_disabled = 1")
+        AddRow(user.Id, "food", "Other type", 40)
+
+        Using list As New UC_WaterAnalysis With {.CurrentDocumentType = "water"}
+            list.LoadData("water")
+            Dim rows = list.flpRows.Controls.OfType(Of ucWaterAnalysisRow)().ToList()
+            Assert.Equal({"Newer", "Older"}, rows.Select(Function(r) r.lblDocName.Text))
+
+            Dim opened As New List(Of Form)
+            Click(Sub() GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(rows(0).lblDocName, {EventArgs.Empty}), Nothing, opened)
+            Dim archive = opened.OfType(Of Archive)().Single()
+            Assert.StartsWith("Newer  (v1.0.1) | 40 days left", archive.Controls.Find("lblActiveDocTitle", True).Single().Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ALicenceEndingWithin30DaysIsMailedOnceADayAndAFailedSendIsNotLogged()
+        AddRow(user.Id, "operating_licence", "Licence M", 10, "user_mail = 'lic@example.test'")
+        Dim useGlobal As Boolean, host As String = "", port As Integer, login As String = "", password As String = "", ssl As Boolean
+        MailConfig.LoadSmtpSettings(useGlobal, host, port, login, password, ssl)
+        MailConfig.SaveSmtpSettings(False, "127.0.0.1", 2527, "", "", False)
+        Try
+            ' Nothing listens on the port yet.
+            OperatingLicenceNotifier.CheckAndNotify(user.Id)
+            Assert.Equal(0L, Execute("SELECT COUNT(*) FROM notification_log WHERE user_id = @p0", user.Id))
+
+            Using sink As New SmtpSink(2527)
+                OperatingLicenceNotifier.CheckAndNotify(user.Id)
+                OperatingLicenceNotifier.CheckAndNotify(user.Id)
+                Assert.Equal({"lic@example.test"}, sink.Recipients)
+            End Using
+            Assert.Equal(1L, Execute("SELECT COUNT(*) FROM notification_log WHERE user_id = @p0 AND notify_date = CURDATE()", user.Id))
+        Finally
+            MailConfig.SaveSmtpSettings(useGlobal, host, port, login, password, ssl)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ADocumentUploadedThroughMyDocumentAppearsInItsList()
+        Using form As New My_Document()
+            form.Show()
+            form.Guna2ComboBox1.SelectedItem = "Pest Control Report"
+            form.Guna2TextBox1.Text = "Pest March"
+            form.Guna2DateTimePicker1.Value = Date.Today.AddDays(60)
+            form.Guna2ComboBox2.SelectedItem = "High"
+            Click(form.addfilerbtn, pdf)
+            Click(form.btnupload)
+        End Using
+
+        Using list As New UC_WaterAnalysis()
+            list.LoadData("Pest")
+            Dim row = list.flpRows.Controls.OfType(Of ucWaterAnalysisRow)().Single()
+            Assert.Equal({"Pest March", "60", "Valid", "high", Path.GetFileName(pdf)},
+                         {row.lblDocName.Text, row.lblDaysLeft.Text, row.lblStatus.Text, row.lblPriority.Text, row.lblFile.Text})
+        End Using
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Execute("DELETE FROM water_analysis WHERE user_id = @p0; DELETE FROM notification_log WHERE user_id = @p0; DELETE FROM notifications WHERE user_id = @p0", user.Id)
+        user.Dispose()
+        File.Delete(pdf)
+    End Sub
+
+    ''' <summary>The given columns of this user's newest row of the type, joined with "|" (Nothing without one).</summary>
+    Private Function Saved(documentType As String, columns As String, Optional condition As String = "ORDER BY id DESC LIMIT 1") As Object
+        Return Execute("SELECT CONCAT_WS('|', " & columns & ") FROM water_analysis WHERE user_id = @p0 AND document_type = @p1 " & condition, user.Id, documentType)
+    End Function
+
+    Private Shared Sub AddRow(userId As Integer, documentType As String, name As String, daysLeft As Integer, Optional extra As String = "status = 'stale'")
+        Execute("INSERT INTO water_analysis SET user_id = @p0, document_type = @p1, doc_name = @p2, sample_date = CURDATE(), valid_until = CURDATE() + INTERVAL @p3 DAY, file_name = 'f.pdf', " & extra,
+                userId, documentType, name, daysLeft)
+    End Sub
+
+    Private Shared Function Click(button As Button, Optional fileName As String = Nothing) As Integer
+        Return Click(AddressOf button.PerformClick, fileName, New List(Of Form))
+    End Function
+
+    ''' <summary>
+    ''' Runs the action while an open-file dialog (Mono's own form) opens fileName and every other dialog is closed
+    ''' (and kept in opened). Returns how many message boxes were closed.
+    ''' </summary>
+    Private Shared Function Click(action As Action, fileName As String, opened As List(Of Form)) As Integer
+        Dim messageBoxes = 0
+        Using timer As New Timer With {.Interval = 200}
+            AddHandler timer.Tick,
+                Sub()
+                    For Each dialog In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso f.Visible).ToList()
+                        Dim controls = All(dialog)
+                        If dialog.GetType().Name = "DialogForm" Then
+                            controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = fileName
+                            controls.OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
+                        Else
+                            opened.Add(dialog)
+                            If dialog.GetType().Name = "MessageBoxForm" Then messageBoxes += 1
+                            dialog.Close()
+                        End If
+                    Next
+                End Sub
+            timer.Start()
+            action()
+        End Using
+        Return messageBoxes
+    End Function
+
+    Private Shared Function All(parent As Control) As IEnumerable(Of Control)
+        Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) All(c).Prepend(c))
+    End Function
+
+    ''' <summary>Answers SMTP on 127.0.0.1 at the port, accepts every mail and keeps its recipients.</summary>
+    Private NotInheritable Class SmtpSink
+        Implements IDisposable
+
+        Private ReadOnly listener As TcpListener
+        Private ReadOnly received As New List(Of String)()
+
+        Public Sub New(port As Integer)
+            listener = New TcpListener(IPAddress.Loopback, port)
+            listener.Start()
+            Call New Threading.Thread(AddressOf Serve) With {.IsBackground = True}.Start()
+        End Sub
+
+        Public ReadOnly Property Recipients As String()
+            Get
+                SyncLock received
+                    Return received.ToArray()
+                End SyncLock
+            End Get
+        End Property
+
+        Private Sub Serve()
+            Try
+                Do
+                    Using client = listener.AcceptTcpClient(), stream = client.GetStream(),
+                          reader As New StreamReader(stream), writer As New StreamWriter(stream) With {.AutoFlush = True, .NewLine = vbCrLf}
+                        writer.WriteLine("220 sink")
+                        Dim line = reader.ReadLine()
+                        While line IsNot Nothing AndAlso Not line.StartsWith("QUIT", StringComparison.OrdinalIgnoreCase)
+                            If line.StartsWith("RCPT", StringComparison.OrdinalIgnoreCase) Then
+                                SyncLock received
+                                    received.Add(line.Substring(line.IndexOf("<"c) + 1).TrimEnd(">"c))
+                                End SyncLock
+                            End If
+                            If line.Equals("DATA", StringComparison.OrdinalIgnoreCase) Then
+                                writer.WriteLine("354 end with .")
+                                Do
+                                    line = reader.ReadLine()
+                                Loop Until line Is Nothing OrElse line = "."
+                            End If
+                            writer.WriteLine("250 ok")
+                            line = reader.ReadLine()
+                        End While
+                        writer.WriteLine("221 bye")
+                    End Using
+                Loop
+            Catch
+                ' The listener was stopped or a client went away.
+            End Try
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            listener.Stop()
+        End Sub
+    End Class
+
+End Class
