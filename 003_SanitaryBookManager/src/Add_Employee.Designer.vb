@@ -464,7 +464,6 @@ Partial Class Add_Employee
         Me.Guna2Panel3.Controls.Add(Me.enddate_txt)
         Me.Guna2Panel3.Controls.Add(Me.firstname_txt)
         Me.Guna2Panel3.FillColor = System.Drawing.Color.FromArgb(CType(CType(248, Byte), Integer), CType(CType(249, Byte), Integer), CType(CType(251, Byte), Integer))
-        Me.Guna2Panel3.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
         Me.Guna2Panel3.Location = New System.Drawing.Point(9, 58)
         Me.Guna2Panel3.Name = "Guna2Panel3"
         Me.Guna2Panel3.Size = New System.Drawing.Size(740, 616)
@@ -786,7 +785,6 @@ Partial Class Add_Employee
         Me.Label1.AutoSize = True
         Me.Label1.BackColor = System.Drawing.Color.Transparent
         Me.Label1.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.Label1.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
         Me.Label1.Image = CType(resources.GetObject("Label1.Image"), System.Drawing.Image)
         Me.Label1.Location = New System.Drawing.Point(145, 238)
         Me.Label1.Name = "Label1"
@@ -799,7 +797,6 @@ Partial Class Add_Employee
         Me.Label5.AutoSize = True
         Me.Label5.BackColor = System.Drawing.Color.Transparent
         Me.Label5.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.Label5.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
         Me.Label5.Location = New System.Drawing.Point(16, 237)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(61, 21)

@@ -277,7 +277,6 @@ Partial Class EditEmployeeForm
         Me.Label12ed.AutoSize = True
         Me.Label12ed.BackColor = System.Drawing.Color.Transparent
         Me.Label12ed.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.Label12ed.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
         Me.Label12ed.Location = New System.Drawing.Point(21, 408)
         Me.Label12ed.Name = "Label12ed"
         Me.Label12ed.Size = New System.Drawing.Size(86, 21)
@@ -289,7 +288,6 @@ Partial Class EditEmployeeForm
         Me.Label13ed.AutoSize = True
         Me.Label13ed.BackColor = System.Drawing.Color.Transparent
         Me.Label13ed.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.Label13ed.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
         Me.Label13ed.Location = New System.Drawing.Point(21, 369)
         Me.Label13ed.Name = "Label13ed"
         Me.Label13ed.Size = New System.Drawing.Size(94, 21)
@@ -313,7 +311,6 @@ Partial Class EditEmployeeForm
         Me.Label15ed.AutoSize = True
         Me.Label15ed.BackColor = System.Drawing.Color.Transparent
         Me.Label15ed.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.Label15ed.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
         Me.Label15ed.Location = New System.Drawing.Point(21, 320)
         Me.Label15ed.Name = "Label15ed"
         Me.Label15ed.Size = New System.Drawing.Size(119, 21)
@@ -325,7 +322,6 @@ Partial Class EditEmployeeForm
         Me.Label16ed.AutoSize = True
         Me.Label16ed.BackColor = System.Drawing.Color.Transparent
         Me.Label16ed.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.Label16ed.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
         Me.Label16ed.Location = New System.Drawing.Point(21, 230)
         Me.Label16ed.Name = "Label16ed"
         Me.Label16ed.Size = New System.Drawing.Size(73, 21)
@@ -337,7 +333,6 @@ Partial Class EditEmployeeForm
         Me.Label17ed.AutoSize = True
         Me.Label17ed.BackColor = System.Drawing.Color.Transparent
         Me.Label17ed.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.Label17ed.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
         Me.Label17ed.Location = New System.Drawing.Point(21, 187)
         Me.Label17ed.Name = "Label17ed"
         Me.Label17ed.Size = New System.Drawing.Size(79, 21)
@@ -349,7 +344,6 @@ Partial Class EditEmployeeForm
         Me.Label18ed.AutoSize = True
         Me.Label18ed.BackColor = System.Drawing.Color.Transparent
         Me.Label18ed.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.Label18ed.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
         Me.Label18ed.Location = New System.Drawing.Point(21, 146)
         Me.Label18ed.Name = "Label18ed"
         Me.Label18ed.Size = New System.Drawing.Size(95, 21)
@@ -361,7 +355,6 @@ Partial Class EditEmployeeForm
         Me.Label19ed.AutoSize = True
         Me.Label19ed.BackColor = System.Drawing.Color.Transparent
         Me.Label19ed.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.Label19ed.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
         Me.Label19ed.Location = New System.Drawing.Point(21, 104)
         Me.Label19ed.Name = "Label19ed"
         Me.Label19ed.Size = New System.Drawing.Size(89, 21)
@@ -373,7 +366,6 @@ Partial Class EditEmployeeForm
         Me.Label20ed.AutoSize = True
         Me.Label20ed.BackColor = System.Drawing.Color.Transparent
         Me.Label20ed.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.Label20ed.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
         Me.Label20ed.Location = New System.Drawing.Point(4, 40)
         Me.Label20ed.Name = "Label20ed"
         Me.Label20ed.Size = New System.Drawing.Size(211, 21)
@@ -385,7 +377,6 @@ Partial Class EditEmployeeForm
         Me.Label21ed.AutoSize = True
         Me.Label21ed.BackColor = System.Drawing.Color.Transparent
         Me.Label21ed.Font = New System.Drawing.Font("Segoe UI Semibold", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.Label21ed.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
         Me.Label21ed.Location = New System.Drawing.Point(3, 7)
         Me.Label21ed.Name = "Label21ed"
         Me.Label21ed.Size = New System.Drawing.Size(188, 30)
@@ -433,7 +424,6 @@ Partial Class EditEmployeeForm
         Me.Guna2Panel3.Controls.Add(Me.LinkLabel1ed)
         Me.Guna2Panel3.Controls.Add(Me.Label18ed)
         Me.Guna2Panel3.FillColor = System.Drawing.Color.FromArgb(CType(CType(248, Byte), Integer), CType(CType(249, Byte), Integer), CType(CType(251, Byte), Integer))
-        Me.Guna2Panel3.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
         Me.Guna2Panel3.Location = New System.Drawing.Point(3, 56)
         Me.Guna2Panel3.Name = "Guna2Panel3"
         Me.Guna2Panel3.Size = New System.Drawing.Size(740, 610)
@@ -564,7 +554,6 @@ Partial Class EditEmployeeForm
         Me.Label2.AutoSize = True
         Me.Label2.BackColor = System.Drawing.Color.Transparent
         Me.Label2.Font = New System.Drawing.Font("Segoe UI Semibold", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.Label2.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
         Me.Label2.Location = New System.Drawing.Point(4, 9)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(188, 30)
@@ -618,7 +607,6 @@ Partial Class EditEmployeeForm
         Me.Label1.AutoSize = True
         Me.Label1.BackColor = System.Drawing.Color.Transparent
         Me.Label1.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.Label1.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
         Me.Label1.Location = New System.Drawing.Point(5, 42)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(211, 21)
@@ -754,7 +742,6 @@ Partial Class EditEmployeeForm
         Me.Label5.AutoSize = True
         Me.Label5.BackColor = System.Drawing.Color.Transparent
         Me.Label5.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.Label5.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
         Me.Label5.Location = New System.Drawing.Point(20, 273)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(61, 21)

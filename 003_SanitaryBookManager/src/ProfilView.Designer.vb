@@ -90,7 +90,6 @@ Partial Class ProfilView
         Me.Label21.AutoSize = True
         Me.Label21.BackColor = System.Drawing.Color.Transparent
         Me.Label21.Font = New System.Drawing.Font("Segoe UI Semibold", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.Label21.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
         Me.Label21.Location = New System.Drawing.Point(22, 64)
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(112, 30)
