@@ -21,7 +21,7 @@ Partial Public Class DashboardNew
         Dim clickedUser As sqldatabaselist = CType(sender, sqldatabaselist)
         Dim profile As New ProfilView()
         profile.HealthBookId = clickedUser.DatabaseId
-        profile.ShowDialog()
+        profile.ShowDialog(Me)
     End Sub
 
     ''' <summary>
@@ -33,7 +33,7 @@ Partial Public Class DashboardNew
         Dim clickedUser As sqldatabaselist = CType(sender, sqldatabaselist)
         Dim profil As New ProfilView
         profil.HealthBookId = clickedUser.DatabaseId
-        profil.Show()
+        profil.Show(Me)
         Dim selectuser As sqldatabaselist = CType(sender, sqldatabaselist)
         LoadFailedSanitary(clickedUser.DatabaseId)
 
@@ -126,7 +126,10 @@ Partial Public Class DashboardNew
 
 
     Private Sub ReloadNotifications()
-
+        ' The notification centre is the older Dashboard's: it is refreshed when that window is open.
+        For Each d In Application.OpenForms.OfType(Of Dashboard)().ToList()
+            d.ReloadNotifications()
+        Next
     End Sub
     ''' <summary>
     ''' Clears and rebuilds the tree on every call, so calling it twice does not duplicate nodes.
