@@ -13,6 +13,7 @@ Public Class EmployeeTests
     Public Sub New()
         TestDatabase.UseLocalServer()
         Sanitary_Book_Manager.My.Settings.ad = False
+        Sanitary_Book_Manager.My.Settings.days = 180
     End Sub
 
     <Fact>
@@ -83,8 +84,8 @@ Public Class EmployeeTests
                 form.Show()
                 form.edit_name.Text = "Ana-Marija"
                 form.edit_lastname.Text = "Petrovic"
+                ' The end date follows the start date: + My.Settings.days (180).
                 form.edit_startdate.Value = New Date(2026, 1, 10)
-                form.edit_enddate.Text = New Date(2026, 7, 9).ToString()
                 form.edit_comment.Text = "moved to the kitchen"
                 form.picturebox_img.Image = New Bitmap(4, 4)
                 form.edit_saveed.PerformClick()
