@@ -195,7 +195,7 @@ SELECT
             Dim fileType As String = "pdf"
             Dim fileSize As Integer = CInt(fi.Length)
 
-            Dim userId As Integer = LoggedInUserID
+            Dim userId As Integer = If(IsLocalDatabase, 0, LoggedInUserID)
             Dim groupId As Integer = LoggedInGroupID
             Dim docType As String = "haccp"
             Dim docName As String = hdocname.Text.Trim()
@@ -221,12 +221,14 @@ SELECT
                     versionNo = 1
 
                     ' The next version number is counted per group, document type and name, across
-                    ' every user of the logged-in group. With versions 1 and 2 already stored this
-                    ' yields 3. With none it yields 1, through IFNULL(MAX, 0) + 1.
-                    Using getVer As New MySqlCommand("SELECT IFNULL(MAX(wa.version_no),0) + 1
+                    ' every user of the logged-in group (in a local database, over user 0's rows).
+                    ' With versions 1 and 2 already stored this yields 3. With none it yields 1,
+                    ' through IFNULL(MAX, 0) + 1.
+                    Dim scope As String = If(IsLocalDatabase, "wa.user_id = 0", "u.group_id=@gid")
+                    Using getVer As New MySqlCommand("SELECT IFNULL(MAX(wa.doc_version),0) + 1
              FROM water_analysis wa
-             JOIN users u ON u.id = wa.user_id
-             WHERE u.group_id=@gid AND wa.document_type=@dt AND wa.doc_name=@dn", conn, tr)
+             LEFT JOIN users u ON u.id = wa.user_id
+             WHERE " & scope & " AND wa.document_type=@dt AND wa.doc_name=@dn", conn, tr)
 
                         getVer.Parameters.AddWithValue("@gid", groupId)
                         getVer.Parameters.AddWithValue("@dt", docType)
@@ -238,12 +240,12 @@ SELECT
 
 
                     ' This archive runs before the insert, so that afterwards the new row is the
-                    ' only Active one for this group, type and name.
+                    ' only active one for this group, type and name.
                     Using arch As New MySqlCommand("UPDATE water_analysis wa
-             JOIN users u ON u.id = wa.user_id
-             SET wa.record_state='Archived'
-             WHERE u.group_id=@gid AND wa.document_type=@dt AND wa.doc_name=@dn
-               AND wa.record_state='Active'", conn, tr)
+             LEFT JOIN users u ON u.id = wa.user_id
+             SET wa.is_archived=1, wa.archived_at=NOW()
+             WHERE " & scope & " AND wa.document_type=@dt AND wa.doc_name=@dn
+               AND wa.is_archived=0", conn, tr)
 
                         arch.Parameters.AddWithValue("@gid", groupId)
                         arch.Parameters.AddWithValue("@dt", docType)
@@ -258,13 +260,13 @@ SELECT
               status, priority,
               file_name, file_type, file_size, file_blob,
               notes, operator,
-              record_state, version_no)
+              is_archived, doc_version)
              VALUES
              (@uid,@doc,@doctype,@sample,
               @status,@prio,
               @fname,@ftype,@fsize,@fblob,
               @notes,@op,
-              'Active', @ver)", conn, tr)
+              0, @ver)", conn, tr)
 
                         cmd.Parameters.AddWithValue("@uid", userId)
                         cmd.Parameters.AddWithValue("@doc", docName)
@@ -361,8 +363,8 @@ SELECT
     End Sub
     'HACCP INSERT BUTTON
     Private Sub Guna2Button7_Click(sender As Object, e As EventArgs) Handles Guna2Button7.Click
-        ' This saves without a transaction, version number or record_state, so earlier records
-        ' with the same name stay as they are.
+        ' This saves without a transaction or archiving, so earlier records with the same name
+        ' stay as they are; the new one takes the next doc_version.
         Try
 
             Dim docType As String = "haccp_records"
@@ -398,15 +400,27 @@ SELECT
             Using conn As New MySqlConnection(GetConnectionString())
                 conn.Open()
 
+                Dim nextVer As Integer = 1
+                Using vcmd As New MySqlCommand("SELECT IFNULL(MAX(wa.doc_version),0)+1
+         FROM water_analysis wa
+         LEFT JOIN users u ON u.id = wa.user_id
+         WHERE " & If(IsLocalDatabase, "wa.user_id = 0", "u.group_id=@gid") & " AND wa.document_type=@dt AND wa.doc_name=@name", conn)
+                    vcmd.Parameters.AddWithValue("@gid", LoggedInGroupID)
+                    vcmd.Parameters.AddWithValue("@dt", docType)
+                    vcmd.Parameters.AddWithValue("@name", docName)
+                    nextVer = Convert.ToInt32(vcmd.ExecuteScalar())
+                End Using
+
                 sql = "INSERT INTO water_analysis
 (user_id, doc_name, document_type, sample_date, status, priority,
- file_name, file_type, file_size, file_blob, notes, operator)
+ file_name, file_type, file_size, file_blob, notes, operator, doc_version)
 VALUES
 (@uid,@doc,@dt,@sample,@status,@prio,
- @fname,@ftype,@fsize,@fblob,@notes,@op)"
+ @fname,@ftype,@fsize,@fblob,@notes,@op,@ver)"
 
                 Using cmd As New MySqlCommand(sql, conn)
-                    cmd.Parameters.AddWithValue("@uid", LoggedInUserID)
+                    cmd.Parameters.AddWithValue("@uid", If(IsLocalDatabase, 0, LoggedInUserID))
+                    cmd.Parameters.AddWithValue("@ver", nextVer)
                     cmd.Parameters.AddWithValue("@doc", docName)
                     cmd.Parameters.AddWithValue("@dt", docType)
                     cmd.Parameters.AddWithValue("@sample", recort_datapicker.Value.Date)
