@@ -31,15 +31,12 @@ Public Class HACCPfrm
         End If
 
         LoadData()
-        ' The subscription comes after the first load; each finished import then goes through the
-        ' refresh button.
-        AddHandler WaterAnalisisNew.ImportFinished, AddressOf UC_ImportFinished
     End Sub
 
     Public Sub RefreshData()
         ' The click goes through the refresh button's handler, which reloads the active list via
-        ' LoadData.
-        btnrefresh.PerformClick()
+        ' LoadData; the disabled view (where that button is off) reloads the disabled list.
+        If Guna2Button3.Text = "Show active document" Then novi_test(CurrentDocumentType, True) Else btnrefresh.PerformClick()
     End Sub
 
     Public Sub LoadData()
@@ -542,6 +539,10 @@ ORDER BY wa.created_at DESC, wa.id DESC
     End Sub
 
     Private Sub Guna2Button2_Click_2(sender As Object, e As EventArgs) Handles Guna2Button2.Click
+        ' Each finished import goes through the refresh button. The default instance is a new one
+        ' after every Close, so the subscription is made on the instance about to be shown.
+        RemoveHandler WaterAnalisisNew.ImportFinished, AddressOf UC_ImportFinished
+        AddHandler WaterAnalisisNew.ImportFinished, AddressOf UC_ImportFinished
         ' The form section shown depends on the exact title text; a title outside these four does
         ' nothing.
         If lbltitle.Text = "HACCP Plan" Then
