@@ -888,12 +888,12 @@ Public Class Archive
                 End Using
 
                 MessageBox.Show("All versions deleted.")
-                Me.Close()
                 LoadActive()
                 LoadArchived()
                 ' Raised only after the DELETE succeeded; on an error the catch shows the message
                 ' and no event is raised.
                 RaiseEvent DocumentDeleted(_docType)
+                Me.Close()
 
             Catch ex As Exception
                 MessageBox.Show("Delete error: " & ex.Message)
@@ -922,13 +922,14 @@ Public Class Archive
                     con.Open()
 
                     Dim sql =
-            "DELETE FROM water_analysis
-             WHERE user_id=@uid
-               AND document_type=@dt
-               AND doc_name=@dn"
+            "DELETE wa FROM water_analysis wa
+             JOIN users u ON u.id = wa.user_id
+             WHERE u.group_id=@gid
+               AND wa.document_type=@dt
+               AND wa.doc_name=@dn"
 
                     Using cmd As New MySqlCommand(sql, con)
-                        cmd.Parameters.AddWithValue("@uid", LoggedInUserID)
+                        cmd.Parameters.AddWithValue("@gid", LoggedInGroupID)
                         cmd.Parameters.AddWithValue("@dt", _docType)
                         cmd.Parameters.AddWithValue("@dn", _groupKey)
                         cmd.ExecuteNonQuery()
@@ -936,10 +937,10 @@ Public Class Archive
                 End Using
 
                 MessageBox.Show("All versions deleted.")
-                Me.Close()
                 LoadActive()
                 LoadArchived()
                 RaiseEvent DocumentDeleted(_docType)
+                Me.Close()
 
             Catch ex As Exception
                 MessageBox.Show("Delete error: " & ex.Message)
