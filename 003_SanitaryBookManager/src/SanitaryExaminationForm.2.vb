@@ -776,6 +776,7 @@ Partial Public Class SanitaryExaminationForm
         tab1.Visible = False
         clinicaladdbtn.Visible = False
         Guna2Button1.Visible = False
+        Guna2Button8.Visible = True
         Guna2Button2.Location = New Point(280, 12)
         Guna2Button3.Location = New Point(461, 12)
         loadresult()
@@ -810,7 +811,7 @@ Partial Public Class SanitaryExaminationForm
 
         Next
     End Sub
-    Private Sub Guna2Button2_Click(sender As Object, e As EventArgs)
+    Private Sub Guna2Button2_Click(sender As Object, e As EventArgs) Handles Guna2Button2.Click
         If HealthBookId <= 0 Then
             MessageBox.Show("Unknown user ID.")
             Exit Sub
@@ -823,7 +824,7 @@ Partial Public Class SanitaryExaminationForm
     ''' <summary>
     ''' This form closes after the viewer dialog returns, whatever the user did in it.
     ''' </summary>
-    Private Sub Guna2Button3_Click_1(sender As Object, e As EventArgs)
+    Private Sub Guna2Button3_Click_1(sender As Object, e As EventArgs) Handles Guna2Button3.Click
         If cmbExamination.SelectedItem Is Nothing Then
 
             MessageBox.Show(
@@ -842,6 +843,177 @@ Partial Public Class SanitaryExaminationForm
         view.examinationId = selectedExam.Id
         view.ShowDialog()
         Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' The form opens on the microbiology tab, so the examinations are loaded here. The four result
+    ''' lists take the values of UC_MicrobiologyRow.
+    ''' </summary>
+    Private Sub SanitaryExaminationForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        For Each cmb In {cmbNoseResult, cmbThroatResult, cmbStoolResult, cmbParasitesResult}
+            cmb.Items.AddRange({"Negative", "Positive", "Pending", "Not performed"})
+        Next
+        loadresult()
+    End Sub
+
+    Private Sub Guna2Button1_Click(sender As Object, e As EventArgs) Handles Guna2Button1.Click
+        For Each box In {txtProtocolNumber, txtInstitution, txtNotes, txtNoseProtocol, txtThroatProtocol, txtStoolProtocol, txtParasitesProtocol}
+            box.Text = ""
+        Next
+        For Each cmb In {cmbNoseResult, cmbThroatResult, cmbStoolResult, cmbParasitesResult}
+            cmb.SelectedIndex = -1
+        Next
+        dtpExaminationDate.Value = Date.Today
+        MICROBIOLOGICALpanel.Visible = True
+    End Sub
+
+    Private Sub Guna2Button5_Click(sender As Object, e As EventArgs) Handles Guna2Button5.Click
+        MICROBIOLOGICALpanel.Visible = False
+    End Sub
+
+    ''' <summary>
+    ''' The examination and its four microbiology results are saved in one transaction, so an
+    ''' examination is never left without its results.
+    ''' </summary>
+    Private Sub Guna2Button4_Click(sender As Object, e As EventArgs) Handles Guna2Button4.Click
+        If txtProtocolNumber.Text.Trim() = "" OrElse
+           {cmbNoseResult, cmbThroatResult, cmbStoolResult, cmbParasitesResult}.Any(Function(c) c.SelectedIndex = -1) Then
+            MessageBox.Show(
+            "Please enter the protocol number and all four results.",
+            "Validation",
+            MessageBoxButtons.OK,
+            MessageBoxIcon.Exclamation)
+
+            Exit Sub
+        End If
+
+        Try
+            Using conn As New MySqlConnection(GetConnectionString())
+                conn.Open()
+
+                Using tr = conn.BeginTransaction()
+                    Dim examId As Integer
+
+                    Using cmd As New MySqlCommand(
+                    "INSERT INTO sanitary_examinations
+                        (health_book_id, examination_date, protocol_number, institution_name, notes)
+                     VALUES (@hb, @date, @protocol, @institution, @notes);
+                     SELECT LAST_INSERT_ID();", conn, tr)
+
+                        cmd.Parameters.AddWithValue("@hb", HealthBookId)
+                        cmd.Parameters.AddWithValue("@date", dtpExaminationDate.Value.Date)
+                        cmd.Parameters.AddWithValue("@protocol", txtProtocolNumber.Text.Trim())
+                        cmd.Parameters.AddWithValue("@institution", txtInstitution.Text.Trim())
+                        cmd.Parameters.AddWithValue("@notes", txtNotes.Text.Trim())
+
+                        examId = Convert.ToInt32(cmd.ExecuteScalar())
+                    End Using
+
+                    Using cmd As New MySqlCommand(
+                    "INSERT INTO sanitary_microbiology
+                        (examination_id, nose_protocol, nose_result, throat_protocol, throat_result,
+                         stool_culture_protocol, stool_culture_result, parasites_protocol, parasites_result)
+                     VALUES (@exam, @nose_p, @nose_r, @throat_p, @throat_r, @stool_p, @stool_r, @parasites_p, @parasites_r);", conn, tr)
+
+                        cmd.Parameters.AddWithValue("@exam", examId)
+                        cmd.Parameters.AddWithValue("@nose_p", txtNoseProtocol.Text.Trim())
+                        cmd.Parameters.AddWithValue("@nose_r", cmbNoseResult.Text)
+                        cmd.Parameters.AddWithValue("@throat_p", txtThroatProtocol.Text.Trim())
+                        cmd.Parameters.AddWithValue("@throat_r", cmbThroatResult.Text)
+                        cmd.Parameters.AddWithValue("@stool_p", txtStoolProtocol.Text.Trim())
+                        cmd.Parameters.AddWithValue("@stool_r", cmbStoolResult.Text)
+                        cmd.Parameters.AddWithValue("@parasites_p", txtParasitesProtocol.Text.Trim())
+                        cmd.Parameters.AddWithValue("@parasites_r", cmbParasitesResult.Text)
+
+                        cmd.ExecuteNonQuery()
+                    End Using
+
+                    tr.Commit()
+                End Using
+            End Using
+
+            MICROBIOLOGICALpanel.Visible = False
+            loadresult()
+
+        Catch ex As Exception
+            MessageBox.Show(
+            "Error saving microbiological examination:" & Environment.NewLine & ex.Message,
+            "Error",
+            MessageBoxButtons.OK,
+            MessageBoxIcon.Error)
+        End Try
+    End Sub
+
+    Private Sub clinicaladdbtn_Click(sender As Object, e As EventArgs) Handles clinicaladdbtn.Click
+        If cmbExamination.SelectedItem Is Nothing Then
+            MessageBox.Show(
+            "Please select an examination.",
+            "Sanitary Examination",
+            MessageBoxButtons.OK,
+            MessageBoxIcon.Exclamation)
+
+            Exit Sub
+        End If
+
+        ' A new row has no Tag until it is saved.
+        Dim row As New UC_ClinicalFindingRow()
+        row.Width = flpClinicalFindings.ClientSize.Width - 5
+        row.Margin = New Padding(0, 0, 0, 3)
+        AddHandler row.DeleteRequested, AddressOf row.ClickedItem
+
+        flpClinicalFindings.Controls.Add(row)
+        Guna2Button7.Visible = True
+    End Sub
+
+    ''' <summary>
+    ''' Saves the new rows (no Tag yet) for the selected examination, then reloads the list so each
+    ''' row carries its id.
+    ''' </summary>
+    Private Sub Guna2Button7_Click(sender As Object, e As EventArgs) Handles Guna2Button7.Click
+        If cmbExamination.SelectedItem Is Nothing Then Exit Sub
+
+        Dim newRows = flpClinicalFindings.Controls.OfType(Of UC_ClinicalFindingRow)().Where(Function(r) r.Tag Is Nothing).ToList()
+
+        If newRows.Any(Function(r) r.DiseaseName = "") Then
+            MessageBox.Show(
+            "Please enter the disease / carrier.",
+            "Validation",
+            MessageBoxButtons.OK,
+            MessageBoxIcon.Exclamation)
+
+            Exit Sub
+        End If
+
+        Try
+            Using conn As New MySqlConnection(GetConnectionString())
+                conn.Open()
+
+                For Each row In newRows
+                    Using cmd As New MySqlCommand(
+                    "INSERT INTO sanitary_clinical_findings
+                        (examination_id, disease_or_carrier, clinical_finding, notes)
+                     VALUES (@exam, @disease, @finding, @notes);", conn)
+
+                        cmd.Parameters.AddWithValue("@exam", DirectCast(cmbExamination.SelectedItem, ExaminationItem).Id)
+                        cmd.Parameters.AddWithValue("@disease", row.DiseaseName)
+                        cmd.Parameters.AddWithValue("@finding", row.ClinicalFinding)
+                        cmd.Parameters.AddWithValue("@notes", row.NotesValue)
+
+                        cmd.ExecuteNonQuery()
+                    End Using
+                Next
+            End Using
+
+            Guna2Button7.Visible = False
+            LoadClinicalFindings()
+
+        Catch ex As Exception
+            MessageBox.Show(
+            "Error saving clinical findings:" & Environment.NewLine & ex.Message,
+            "Error",
+            MessageBoxButtons.OK,
+            MessageBoxIcon.Error)
+        End Try
     End Sub
 
 End Class

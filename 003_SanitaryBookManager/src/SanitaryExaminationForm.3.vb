@@ -10,7 +10,7 @@ Partial Public Class SanitaryExaminationForm
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Throws when SMTP host or user is empty and lets send errors out, so callers must handle
+    ''' Throws when the SMTP settings lack a host and lets send errors out, so callers must handle
     ''' both. fitnessDb is only checked when allNegative is True, and only the exact "FIT" adds the
     ''' fitness line. The expiry date is printed whether the book is valid or not.
     ''' </summary>
@@ -32,7 +32,9 @@ Partial Public Class SanitaryExaminationForm
             subject = "Sanitary book - medical examination result"
             body = $"Your sanitary book was marked as INVALID on {examinationDate}." & System.Environment.NewLine &
                System.Environment.NewLine &
-               "One or more required microbiological test results are not negative."
+               If({nose, throat, stool, parasites}.All(Function(r) r.Equals("Negative", StringComparison.OrdinalIgnoreCase)),
+                  "All required microbiological test results are negative, but the medical assessment does not clear you for work.",
+                  "One or more required microbiological test results are not negative.")
             ' Without a restriction date the mail gives a condition instead of an end date.
             If restrictionUntil.HasValue Then
                 body &= System.Environment.NewLine & System.Environment.NewLine &
@@ -62,29 +64,16 @@ Partial Public Class SanitaryExaminationForm
     "This is an automatically generated notification." & System.Environment.NewLine &
     "Please contact your responsible medical or sanitary service if you have any questions."
 
-        Dim smtpHost As String = RegistrySecureSettings.ReadStringSecure("SmtpHost", "mail.dravevex.org")
-        Dim smtpPort As Integer = RegistrySecureSettings.ReadIntSecure("SmtpPort", 587)
-        Dim smtpUser As String = RegistrySecureSettings.ReadStringSecure("SmtpUser", "noreply@dravevex.org")
-        Dim smtpPass As String = RegistrySecureSettings.ReadStringSecure("SmtpPassword", "YOUR_SMTP_PASSWORD")
-
-        ' Only host and user are required here; the password is not checked before sending.
-        If String.IsNullOrWhiteSpace(smtpHost) OrElse String.IsNullOrWhiteSpace(smtpUser) Then
-            Throw New Exception("SMTP configuration is missing.")
-        End If
-
         Using mail As New System.Net.Mail.MailMessage()
-            mail.From = New System.Net.Mail.MailAddress(smtpUser, "Sanitary Book")
+            mail.From = New System.Net.Mail.MailAddress(MailConfig.DefaultFromAddress(), "Sanitary Book")
             ' An empty or malformed recipient throws here, before anything is sent.
             mail.To.Add(recipientEmail)
             mail.Subject = subject
             mail.Body = fullBody
             mail.IsBodyHtml = False
 
-            Using smtp As New System.Net.Mail.SmtpClient(smtpHost, smtpPort)
-                ' SmtpClient uses STARTTLS, so the port must accept a plain connect that is then
-                ' upgraded, as 587 does.
-                smtp.EnableSsl = True
-                smtp.Credentials = New System.Net.NetworkCredential(smtpUser, smtpPass)
+            ' The SMTP settings of the settings screen, as the other mail senders use them.
+            Using smtp As System.Net.Mail.SmtpClient = MailConfig.BuildSmtpClient()
                 smtp.Send(mail)
             End Using
         End Using
