@@ -11,10 +11,12 @@ Public Class frmResultViewer
 
     Public Sub New(waterAnalysisId As Integer, mode As String)
         InitializeComponent()
-        ' This writes the backing field of WaterAnalysisId. _source keeps its default, HealthBook,
-        ' the first enum member, and _hbId stays 0.
+        ' This writes the backing field of WaterAnalysisId; _hbId stays 0. Every caller passes
+        ' "water_analysis", so the record is shown, not a health book's results.
         _WaterAnalysisId = waterAnalysisId
         _mode = mode
+        _recordId = waterAnalysisId
+        _source = ViewerSource.WaterAnalysis
     End Sub
 
     Public Property WaterAnalysisId As Integer
@@ -22,7 +24,7 @@ Public Class frmResultViewer
     Private _recordId As Integer
     Private _source As ViewerSource
     ''' <summary>
-    ''' Only LoadPdfFromDatabase sets this. Export and print treat an empty string as nothing
+    ''' The temp file last shown. Export and print treat an empty string as nothing
     ''' loaded.
     ''' </summary>
     Private LoadedPdfPath As String = ""
@@ -62,7 +64,7 @@ Public Class frmResultViewer
 
     End Sub
 
-    Private Sub ExitToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub ExitToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ExitToolStripMenuItem.Click
         Me.Close()
     End Sub
 
@@ -102,7 +104,7 @@ Public Class frmResultViewer
             MessageBox.Show("Error loading PDF: " & ex.Message)
         End Try
     End Sub
-    Private Sub ExportAsPDFDcomunetToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub ExportAsPDFDcomunetToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ExportAsPDFDcomunetToolStripMenuItem.Click
         If LoadedPdfPath = "" Then
             MessageBox.Show("No file loaded.")
             Exit Sub
@@ -118,7 +120,7 @@ Public Class frmResultViewer
             MessageBox.Show("File downloaded successfully!", "Saved", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
     End Sub
-    Private Sub PrintToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub PrintToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PrintToolStripMenuItem.Click
         If LoadedPdfPath = "" Then
             MessageBox.Show("No file loaded.")
             Exit Sub
@@ -164,6 +166,7 @@ Public Class frmResultViewer
                             Dim tempPath As String = Path.Combine(Path.GetTempPath(), "hb_result" & fileType)
 
                             File.WriteAllBytes(tempPath, fileBytes)
+                            LoadedPdfPath = tempPath
                             WebBrowser1.Navigate(tempPath)
                         Else
                             MessageBox.Show("No result file uploaded for this user.")
@@ -230,6 +233,12 @@ Public Class frmResultViewer
         ' This is late-bound access to the anonymous item's FileId property.
         Dim fileId As Integer = item.FileId
 
+        ' In water-analysis mode the list holds the record itself, so it is read from water_analysis.
+        If _source = ViewerSource.WaterAnalysis Then
+            LoadFromWaterAnalysisById()
+            Exit Sub
+        End If
+
         LoadFileIntoBrowser(fileId)
     End Sub
     Private Sub LoadFileIntoBrowser(fileId As Integer)
@@ -253,6 +262,7 @@ Public Class frmResultViewer
                             ' for example hb_view_12.pdf.
                             Dim temp As String = Path.Combine(Path.GetTempPath(), "hb_view_" & fileId & ext)
                             File.WriteAllBytes(temp, fileBytes)
+                            LoadedPdfPath = temp
 
                             WebBrowser1.Navigate(temp)
                         End If
@@ -296,6 +306,7 @@ Public Class frmResultViewer
                             Path.Combine(Path.GetTempPath(),
                                          "water_analysis_" & _recordId & "." & fileType)
                             File.WriteAllBytes(tempPath, fileBytes)
+                            LoadedPdfPath = tempPath
 
                             WebBrowser1.Navigate(tempPath)
                         Else
@@ -390,6 +401,7 @@ Public Class frmResultViewer
                     Path.Combine(Path.GetTempPath(), "haccp_" & _WaterAnalysisId & fileType)
 
                         File.WriteAllBytes(tempPath, fileBytes)
+                        LoadedPdfPath = tempPath
 
                         ' Navigate inside the same WebBrowser
                         WebBrowser1.Navigate(tempPath)
