@@ -116,7 +116,7 @@ Public Class UC_FB
 
     Private Sub SaveTicketRating(rating As Integer)
         Try
-            Using conn As New MySqlConnection(GetConnectionString())
+            Using conn As New MySqlConnection(frmConfirm.GetGlobalHelpDeskConnectionString())
                 conn.Open()
 
                 ' Only the ticket's own user may rate an answered, not yet rated ticket

@@ -45,7 +45,6 @@ Partial Class frmConfirm
         '
         Me.Label1.BackColor = System.Drawing.Color.Transparent
         Me.Label1.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.Label1.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
         Me.Label1.Location = New System.Drawing.Point(6, 57)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(572, 68)
@@ -64,7 +63,6 @@ Partial Class frmConfirm
         Me.localIT.CheckedState.InnerColor = System.Drawing.Color.White
         Me.localIT.CheckedState.InnerOffset = -4
         Me.localIT.Font = New System.Drawing.Font("Segoe UI", 12.0!)
-        Me.localIT.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
         Me.localIT.Location = New System.Drawing.Point(156, 137)
         Me.localIT.Name = "localIT"
         Me.localIT.Size = New System.Drawing.Size(250, 25)
@@ -85,7 +83,6 @@ Partial Class frmConfirm
         Me.globalHD.CheckedState.InnerColor = System.Drawing.Color.White
         Me.globalHD.CheckedState.InnerOffset = -4
         Me.globalHD.Font = New System.Drawing.Font("Segoe UI", 12.0!)
-        Me.globalHD.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
         Me.globalHD.Location = New System.Drawing.Point(156, 160)
         Me.globalHD.Name = "globalHD"
         Me.globalHD.Size = New System.Drawing.Size(251, 25)

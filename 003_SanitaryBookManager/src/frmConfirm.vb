@@ -114,8 +114,8 @@ Public Class frmConfirm
 
                     Using insertCmd As New MySqlCommand(sql, globalConn)
                         insertCmd.Parameters.AddWithValue("@ticket_id", newTicketId)
-                        ' Every ticket from this dialog is stored with user_id 0.
-                        insertCmd.Parameters.AddWithValue("@user_id", 0)
+                        ' The history and the rating look the ticket up under the same id.
+                        insertCmd.Parameters.AddWithValue("@user_id", If(IsLocalDatabase, 0, LoggedInUserID))
                         insertCmd.Parameters.AddWithValue("@full_name", FeedBack.txtFullName.Text.Trim())
                         insertCmd.Parameters.AddWithValue("@email", FeedBack.txtEmail.Text.Trim())
                         insertCmd.Parameters.AddWithValue("@licence_type", "AD / Organization")
@@ -159,9 +159,11 @@ Public Class frmConfirm
             MessageBoxButtons.OK,
             MessageBoxIcon.Information)
 
+                TicketID = newTicketId
                 ' Clears title, description and priority; name and e-mail stay filled for the next
                 ' ticket.
                 ClearFeedbackForm()
+                LoadFeedbackHistory()
                 Me.Close()
 
             Catch ex As Exception
@@ -192,6 +194,7 @@ Public Class frmConfirm
                 MessageBoxButtons.OK,
                 MessageBoxIcon.Information)
 
+                TicketID = newTicketId
                 ClearFeedbackForm()
                 Me.Close()
             Catch ex As Exception
@@ -245,10 +248,10 @@ Public Class frmConfirm
         End Try
     End Function
     ''' <summary>
-    ''' Rebuilds the history panel from scratch for the logged-in user, newest first. A non-numeric
-    ''' LoggedInUserID throws in Convert.ToInt32 and ends in the error message.
+    ''' Rebuilds FeedBack's history panel from scratch for the logged-in user (0 on a local
+    ''' database, as the tickets are stored), newest first.
     ''' </summary>
-    Private Sub LoadFeedbackHistory()
+    Friend Shared Sub LoadFeedbackHistory()
         Try
             FeedBack.FloatPanel1.Controls.Clear()
             FeedBack.FloatPanel1.AutoScroll = True
@@ -258,7 +261,7 @@ Public Class frmConfirm
             Dim topPosition As Integer = 10
             Dim ticketCount As Integer = 0
 
-            Using conn As New MySqlConnection(GetConnectionString())
+            Using conn As New MySqlConnection(GetGlobalHelpDeskConnectionString())
                 conn.Open()
 
                 Dim sql As String =
@@ -268,7 +271,7 @@ Public Class frmConfirm
                 "ORDER BY created_at DESC"
 
                 Using cmd As New MySqlCommand(sql, conn)
-                    cmd.Parameters.AddWithValue("@user_id", Convert.ToInt32(LoggedInUserID))
+                    cmd.Parameters.AddWithValue("@user_id", If(IsLocalDatabase, 0, LoggedInUserID))
 
                     Using reader As MySqlDataReader = cmd.ExecuteReader()
                         While reader.Read()
@@ -285,7 +288,7 @@ Public Class frmConfirm
 
                             uc.SendDateText = Convert.ToDateTime(reader("created_at")).ToString("dd.MM.yyyy HH:mm")
 
-                            uc.UserID = Convert.ToInt32(LoggedInUserID)
+                            uc.UserID = If(IsLocalDatabase, 0, LoggedInUserID)
 
                             ' Unanswered tickets show "-" as the answer date.
                             If IsDBNull(reader("answered_at")) Then
@@ -332,8 +335,7 @@ Public Class frmConfirm
     ''' </summary>
     Private Sub SendFeedbackMail(ticketId As String, attachmentPath As String, organizationName As String)
         Try
-            Dim fromMail As String = "noreply@dravevex.example"
-            Dim fromPassword As String = "<smtp_password>"
+            Dim fromMail As String = MailConfig.DefaultFromAddress()
             Dim supportMail As String = "support@dravevex.example"
 
             Dim subjectText As String
@@ -392,10 +394,7 @@ Public Class frmConfirm
                     mail.Attachments.Add(New Attachment(attachmentPath))
                 End If
 
-                Using smtp As New SmtpClient("mail.dravevex.example", 587)
-                    smtp.Credentials = New Net.NetworkCredential(fromMail, fromPassword)
-                    ' With port 587, SmtpClient upgrades the connection through STARTTLS.
-                    smtp.EnableSsl = True
+                Using smtp As SmtpClient = MailConfig.BuildSmtpClient()
                     smtp.Send(mail)
                 End Using
             End Using
@@ -421,8 +420,7 @@ Public Class frmConfirm
 
     Private Sub SendHelpdeskMailToLocalIT(ticketId As String, attachmentPath As String)
         Try
-            Dim fromMail As String = "noreply@dravevex.example"
-            Dim fromPassword As String = "<smtp_password>"
+            Dim fromMail As String = MailConfig.DefaultFromAddress()
             ' An empty admin_mail setting makes To.Add throw, which is caught and shown below.
             Dim adminMail As String = My.Settings.admin_mail
 
@@ -452,9 +450,7 @@ Public Class frmConfirm
                     mail.Attachments.Add(New Attachment(attachmentPath))
                 End If
 
-                Using smtp As New SmtpClient("mail.dravevex.example", 587)
-                    smtp.Credentials = New Net.NetworkCredential(fromMail, fromPassword)
-                    smtp.EnableSsl = True
+                Using smtp As SmtpClient = MailConfig.BuildSmtpClient()
                     smtp.Send(mail)
                 End Using
             End Using
@@ -464,8 +460,7 @@ Public Class frmConfirm
     End Sub
     Private Sub SendConfirmationMailToUser(ticketId As String)
         Try
-            Dim fromMail As String = "noreply@dravevex.example"
-            Dim fromPassword As String = "<smtp_password>"
+            Dim fromMail As String = MailConfig.DefaultFromAddress()
             ' The address comes straight from the form; a malformed value makes To.Add throw,
             ' which is caught below.
             Dim userMail As String = FeedBack.txtEmail.Text.Trim()
@@ -493,9 +488,7 @@ Public Class frmConfirm
                 mail.Subject = subjectText
                 mail.Body = bodyText
 
-                Using smtp As New SmtpClient("mail.dravevex.example", 587)
-                    smtp.Credentials = New Net.NetworkCredential(fromMail, fromPassword)
-                    smtp.EnableSsl = True
+                Using smtp As SmtpClient = MailConfig.BuildSmtpClient()
                     smtp.Send(mail)
                 End Using
             End Using
@@ -504,10 +497,10 @@ Public Class frmConfirm
         End Try
     End Sub
     ''' <summary>
-    ''' The central help desk uses its own connection string, separate from GetConnectionString,
-    ''' which is used for the history.
+    ''' The central help desk uses its own connection string, separate from GetConnectionString;
+    ''' the history (LoadFeedbackHistory) and the rating (UC_FB) read the tickets through it too.
     ''' </summary>
-    Private Function GetGlobalHelpDeskConnectionString() As String
+    Friend Shared Function GetGlobalHelpDeskConnectionString() As String
         Return "Server=" & My.Settings.GlobalServer & ";Port=3306;Database=dzigalor_healty_book;Uid=<db_user>;Pwd=<db_password>;SslMode=Required;AllowPublicKeyRetrieval=True;"
     End Function
 
