@@ -32,6 +32,10 @@ Partial Class FeedBack
         Me.cmbPriority = New Guna.UI2.WinForms.Guna2ComboBox()
         Me.txtDescription = New Guna.UI2.WinForms.Guna2TextBox()
         Me.FloatPanel1 = New System.Windows.Forms.Panel()
+        Me.btnScreenshot = New Guna.UI2.WinForms.Guna2Button()
+        Me.lblScreenshot = New System.Windows.Forms.Label()
+        Me.btnSend = New Guna.UI2.WinForms.Guna2Button()
+        Me.Label2 = New System.Windows.Forms.Label()
         Me.SuspendLayout()
         '
         'Guna2BorderlessForm1
@@ -45,7 +49,7 @@ Partial Class FeedBack
         Me.guna2ControlBox1.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.guna2ControlBox1.FillColor = System.Drawing.Color.Transparent
         Me.guna2ControlBox1.IconColor = System.Drawing.Color.Black
-        Me.guna2ControlBox1.Location = New System.Drawing.Point(813, 12)
+        Me.guna2ControlBox1.Location = New System.Drawing.Point(903, 12)
         Me.guna2ControlBox1.Name = "guna2ControlBox1"
         Me.guna2ControlBox1.Size = New System.Drawing.Size(45, 29)
         Me.guna2ControlBox1.TabIndex = 0
@@ -76,7 +80,7 @@ Partial Class FeedBack
         Me.txtFullName.Name = "txtFullName"
         Me.txtFullName.PlaceholderText = "Full name"
         Me.txtFullName.SelectedText = ""
-        Me.txtFullName.Size = New System.Drawing.Size(390, 36)
+        Me.txtFullName.Size = New System.Drawing.Size(440, 36)
         Me.txtFullName.TabIndex = 2
         '
         'txtEmail
@@ -95,7 +99,7 @@ Partial Class FeedBack
         Me.txtEmail.Name = "txtEmail"
         Me.txtEmail.PlaceholderText = "Email"
         Me.txtEmail.SelectedText = ""
-        Me.txtEmail.Size = New System.Drawing.Size(390, 36)
+        Me.txtEmail.Size = New System.Drawing.Size(440, 36)
         Me.txtEmail.TabIndex = 3
         '
         'txtTitle
@@ -114,7 +118,7 @@ Partial Class FeedBack
         Me.txtTitle.Name = "txtTitle"
         Me.txtTitle.PlaceholderText = "Title"
         Me.txtTitle.SelectedText = ""
-        Me.txtTitle.Size = New System.Drawing.Size(390, 36)
+        Me.txtTitle.Size = New System.Drawing.Size(440, 36)
         Me.txtTitle.TabIndex = 4
         '
         'cmbPriority
@@ -128,9 +132,10 @@ Partial Class FeedBack
         Me.cmbPriority.Font = New System.Drawing.Font("Segoe UI", 10.0!)
         Me.cmbPriority.ForeColor = System.Drawing.Color.FromArgb(CType(CType(68, Byte), Integer), CType(CType(88, Byte), Integer), CType(CType(112, Byte), Integer))
         Me.cmbPriority.ItemHeight = 30
+        Me.cmbPriority.Items.AddRange(New Object() {"Low", "Medium", "High"})
         Me.cmbPriority.Location = New System.Drawing.Point(24, 192)
         Me.cmbPriority.Name = "cmbPriority"
-        Me.cmbPriority.Size = New System.Drawing.Size(390, 36)
+        Me.cmbPriority.Size = New System.Drawing.Size(440, 36)
         Me.cmbPriority.TabIndex = 5
         '
         'txtDescription
@@ -145,28 +150,85 @@ Partial Class FeedBack
         Me.txtDescription.FocusedState.BorderColor = System.Drawing.Color.FromArgb(CType(CType(94, Byte), Integer), CType(CType(148, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.txtDescription.Font = New System.Drawing.Font("Segoe UI", 9.0!)
         Me.txtDescription.HoverState.BorderColor = System.Drawing.Color.FromArgb(CType(CType(94, Byte), Integer), CType(CType(148, Byte), Integer), CType(CType(255, Byte), Integer))
-        Me.txtDescription.Location = New System.Drawing.Point(24, 236)
+        Me.txtDescription.Location = New System.Drawing.Point(490, 60)
         Me.txtDescription.Multiline = True
         Me.txtDescription.Name = "txtDescription"
         Me.txtDescription.PlaceholderText = "Description"
         Me.txtDescription.SelectedText = ""
-        Me.txtDescription.Size = New System.Drawing.Size(390, 220)
+        Me.txtDescription.Size = New System.Drawing.Size(446, 168)
         Me.txtDescription.TabIndex = 6
         '
         'FloatPanel1
         '
         Me.FloatPanel1.AutoScroll = True
-        Me.FloatPanel1.Location = New System.Drawing.Point(440, 60)
+        Me.FloatPanel1.Location = New System.Drawing.Point(14, 328)
         Me.FloatPanel1.Name = "FloatPanel1"
-        Me.FloatPanel1.Size = New System.Drawing.Size(418, 396)
-        Me.FloatPanel1.TabIndex = 7
+        Me.FloatPanel1.Size = New System.Drawing.Size(932, 300)
+        Me.FloatPanel1.TabIndex = 10
+        '
+        'btnScreenshot
+        '
+        Me.btnScreenshot.BorderRadius = 5
+        Me.btnScreenshot.DisabledState.BorderColor = System.Drawing.Color.DarkGray
+        Me.btnScreenshot.DisabledState.CustomBorderColor = System.Drawing.Color.DarkGray
+        Me.btnScreenshot.DisabledState.FillColor = System.Drawing.Color.FromArgb(CType(CType(169, Byte), Integer), CType(CType(169, Byte), Integer), CType(CType(169, Byte), Integer))
+        Me.btnScreenshot.DisabledState.ForeColor = System.Drawing.Color.FromArgb(CType(CType(141, Byte), Integer), CType(CType(141, Byte), Integer), CType(CType(141, Byte), Integer))
+        Me.btnScreenshot.FillColor = System.Drawing.Color.SlateGray
+        Me.btnScreenshot.Font = New System.Drawing.Font("Segoe UI", 9.0!)
+        Me.btnScreenshot.ForeColor = System.Drawing.Color.White
+        Me.btnScreenshot.Location = New System.Drawing.Point(24, 244)
+        Me.btnScreenshot.Name = "btnScreenshot"
+        Me.btnScreenshot.Size = New System.Drawing.Size(150, 36)
+        Me.btnScreenshot.TabIndex = 7
+        Me.btnScreenshot.Text = "Attach screenshot"
+        '
+        'lblScreenshot
+        '
+        Me.lblScreenshot.AutoEllipsis = True
+        Me.lblScreenshot.Font = New System.Drawing.Font("Segoe UI", 9.0!)
+        Me.lblScreenshot.ForeColor = System.Drawing.Color.DimGray
+        Me.lblScreenshot.Location = New System.Drawing.Point(184, 244)
+        Me.lblScreenshot.Name = "lblScreenshot"
+        Me.lblScreenshot.Size = New System.Drawing.Size(580, 36)
+        Me.lblScreenshot.TabIndex = 8
+        Me.lblScreenshot.Text = "No screenshot attached"
+        Me.lblScreenshot.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'btnSend
+        '
+        Me.btnSend.BorderRadius = 5
+        Me.btnSend.DisabledState.BorderColor = System.Drawing.Color.DarkGray
+        Me.btnSend.DisabledState.CustomBorderColor = System.Drawing.Color.DarkGray
+        Me.btnSend.DisabledState.FillColor = System.Drawing.Color.FromArgb(CType(CType(169, Byte), Integer), CType(CType(169, Byte), Integer), CType(CType(169, Byte), Integer))
+        Me.btnSend.DisabledState.ForeColor = System.Drawing.Color.FromArgb(CType(CType(141, Byte), Integer), CType(CType(141, Byte), Integer), CType(CType(141, Byte), Integer))
+        Me.btnSend.Font = New System.Drawing.Font("Segoe UI", 9.0!)
+        Me.btnSend.ForeColor = System.Drawing.Color.White
+        Me.btnSend.Location = New System.Drawing.Point(796, 244)
+        Me.btnSend.Name = "btnSend"
+        Me.btnSend.Size = New System.Drawing.Size(140, 36)
+        Me.btnSend.TabIndex = 9
+        Me.btnSend.Text = "Send"
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Font = New System.Drawing.Font("Segoe UI Semibold", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label2.Location = New System.Drawing.Point(20, 296)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(96, 21)
+        Me.Label2.TabIndex = 11
+        Me.Label2.Text = "Your tickets"
         '
         'FeedBack
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(248, Byte), Integer), CType(CType(249, Byte), Integer), CType(CType(251, Byte), Integer))
-        Me.ClientSize = New System.Drawing.Size(870, 480)
+        Me.ClientSize = New System.Drawing.Size(960, 640)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.btnSend)
+        Me.Controls.Add(Me.lblScreenshot)
+        Me.Controls.Add(Me.btnScreenshot)
         Me.Controls.Add(Me.FloatPanel1)
         Me.Controls.Add(Me.txtDescription)
         Me.Controls.Add(Me.cmbPriority)
@@ -193,4 +255,8 @@ Partial Class FeedBack
     Friend WithEvents cmbPriority As Guna.UI2.WinForms.Guna2ComboBox
     Friend WithEvents txtDescription As Guna.UI2.WinForms.Guna2TextBox
     Friend WithEvents FloatPanel1 As Panel
+    Friend WithEvents btnScreenshot As Guna.UI2.WinForms.Guna2Button
+    Friend WithEvents lblScreenshot As Label
+    Friend WithEvents btnSend As Guna.UI2.WinForms.Guna2Button
+    Friend WithEvents Label2 As Label
 End Class
