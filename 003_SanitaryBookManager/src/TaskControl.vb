@@ -50,11 +50,11 @@ Public Class TaskControl
         If Status = "Finished" Or Status = "Stopped" Then
             cmbstatus.Enabled = False
         End If
-        isLoading = False
 
         cmbnotif.Items.Clear()
-        cmbnotif.Items.AddRange(New String() {"", "Notify me via Email (free)"})
+        cmbnotif.Items.AddRange(New String() {"None", "Notif me via Email (free)"})
         cmbnotif.Text = NotifyType
+        isLoading = False
     End Sub
 
     Public Sub RefreshTime()
@@ -154,6 +154,19 @@ Public Class TaskControl
         RefreshTime()
     End Sub
 
+    Private Sub cmbnotif_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbnotif.SelectedIndexChanged
+        If isLoading Then Exit Sub
+        NotifyType = cmbnotif.Text
+        Using conn As New MySqlConnection(GetConnectionString)
+            conn.Open()
+            Using cmd As New MySqlCommand("UPDATE tasks SET notify_before=@n WHERE id=@id", conn)
+                cmd.Parameters.AddWithValue("@n", NotifyType)
+                cmd.Parameters.AddWithValue("@id", TaskID)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
     Private Sub UpdateBackColorByStatus()
         ' Any other status keeps the current fill color.
         Select Case Status
@@ -230,29 +243,43 @@ Public Class TaskControl
         RefreshTime()
     End Sub
 
+    Private Sub TaskControl_ParentChanged(sender As Object, e As EventArgs) Handles Me.ParentChanged
+        ' A reload clears the list without disposing its cards: a card taken off the list stops counting.
+        If Parent Is Nothing Then tmr.Stop()
+    End Sub
+
     Private Sub Label4_Click(sender As Object, e As EventArgs) Handles Label4.Click
 
     End Sub
     Private Sub SendFinishEmail()
+        Dim taskName As String = lblTaskName.Text
         ' The send runs on the thread pool so the form is not blocked during SMTP. Failures go
         ' only to debug output.
         System.Threading.Tasks.Task.Run(Sub()
                                             Try
+                                                ' email_sent is claimed first, so another card of the same task sends nothing.
+                                                Using conn As New MySqlConnection(GetConnectionString)
+                                                    conn.Open()
+                                                    Using cmd As New MySqlCommand("UPDATE tasks SET email_sent=1 WHERE id=@id AND email_sent=0", conn)
+                                                        cmd.Parameters.AddWithValue("@id", TaskID)
+                                                        If cmd.ExecuteNonQuery() = 0 Then Exit Sub
+                                                    End Using
+                                                End Using
+
                                                 Dim mail As New MailMessage()
-                                                mail.From = New MailAddress("noreply@tasks.example")
-                                                mail.To.Add("owner@tasks.example")
-                                                mail.Subject = "Task finished: " & lblTaskName.Text
+                                                mail.From = New MailAddress(MailConfig.DefaultFromAddress())
+                                                mail.To.Add(My.Settings.admin_mail)
+                                                mail.Subject = "Task finished: " & taskName
                                                 mail.Body = "Hello," & vbCrLf & vbCrLf &
                                                             "Your task has finished:" & vbCrLf & vbCrLf &
-                                                            "Task name: " & lblTaskName.Text & vbCrLf & vbCrLf &
+                                                            "Task name: " & taskName & vbCrLf & vbCrLf &
                                                             "Please review the task." & vbCrLf & vbCrLf &
                                                             "Regards," & vbCrLf &
                                                             "Sanitary Book Manager"
 
-                                                Dim smtp As New SmtpClient("mail.tasks.example", 465)
-                                                smtp.Credentials = New Net.NetworkCredential("noreply@tasks.example", "SMTP_PASSWORD_PLACEHOLDER")
-                                                smtp.EnableSsl = True
-                                                smtp.Send(mail)
+                                                Using smtp As SmtpClient = MailConfig.BuildSmtpClient()
+                                                    smtp.Send(mail)
+                                                End Using
                                             Catch ex As Exception
                                                 System.Diagnostics.Debug.WriteLine("Email error: " & ex.Message)
                                             End Try
