@@ -284,7 +284,7 @@ Partial Public Class Dashboard
             .Refresh()
         End With
     End Sub
-    Private Sub ReloadNotifications()
+    Friend Sub ReloadNotifications()
         LoadNotifications()
     End Sub
     ''' <summary>

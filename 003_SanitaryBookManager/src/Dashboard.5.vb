@@ -166,9 +166,9 @@ Partial Public Class Dashboard
 
             Using conn As New MySqlConnection(GetConnectionString())
                 conn.Open()
-                ' This delete filters on LoggedInUserID whichever database mode is active.
+                ' In local mode the rows are user 0, as LoadNotifications lists them.
                 Using cmd As New MySqlCommand("DELETE FROM notifications WHERE user_id = @uid", conn)
-                    cmd.Parameters.AddWithValue("@uid", LoggedInUserID)
+                    cmd.Parameters.AddWithValue("@uid", If(IsLocalDatabase, 0, LoggedInUserID))
                     cmd.ExecuteNonQuery()
                 End Using
             End Using
@@ -242,6 +242,7 @@ Partial Public Class Dashboard
         Dim f As New MyTask()
         f.DashboardRef = Me
         f.ShowDialog()
+        ReloadNotifications()
     End Sub
 
 

@@ -126,7 +126,10 @@ Partial Public Class DashboardNew
 
 
     Private Sub ReloadNotifications()
-
+        ' The notification centre is the older Dashboard's: it is refreshed when that window is open.
+        For Each d In Application.OpenForms.OfType(Of Dashboard)().ToList()
+            d.ReloadNotifications()
+        Next
     End Sub
     ''' <summary>
     ''' Clears and rebuilds the tree on every call, so calling it twice does not duplicate nodes.

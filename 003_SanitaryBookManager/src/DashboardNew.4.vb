@@ -402,6 +402,7 @@ Partial Public Class DashboardNew
     Private Sub Guna2Button8_Click(sender As Object, e As EventArgs) Handles Guna2Button8.Click
         Dim mytask As New MyTask()
         mytask.ShowDialog()
+        ReloadNotifications()
     End Sub
 
     Private Sub LinkLabel6_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel6.LinkClicked

@@ -79,7 +79,7 @@ Public Class NotificationItem
                 ' error.
                 Using cmd As New MySqlCommand("DELETE FROM notifications WHERE id=@id AND user_id=@uid", conn)
                     cmd.Parameters.AddWithValue("@id", id)
-                    cmd.Parameters.AddWithValue("@uid", LoggedInUserID)
+                    cmd.Parameters.AddWithValue("@uid", If(IsLocalDatabase, 0, LoggedInUserID))
                     cmd.ExecuteNonQuery()
                 End Using
             End Using
