@@ -105,6 +105,9 @@ Partial Public Class SettingsNew
         chkSmtpSsl.Checked
     )
 
+        My.Settings.admin_mail = txtFromAddress.Text.Trim()
+        My.Settings.Save()
+
         ' ← Újra betöltjük abból, amit épp elmentettünk
         ReloadSmtpUiFromRegistry()
 
@@ -123,9 +126,8 @@ Partial Public Class SettingsNew
         txtSmtpPass.Text = pass
         chkSmtpSsl.Checked = ssl
 
-        ' admin_mail is overwritten with the host text on every reload.
-        My.Settings.admin_mail = txtSmtpHost.Text
-        My.Settings.Save()
+        ' The "Default admin mail" box shows the stored admin mail.
+        txtFromAddress.Text = My.Settings.admin_mail
         ToggleMailInputs(chkUseLocalSmtp.Checked)
         ApplySmtpUiState()
     End Sub
@@ -137,7 +139,6 @@ Partial Public Class SettingsNew
         chkSmtpSsl.Enabled = enabled
         txtSmtpUser.Enabled = enabled
         txtSmtpPass.Enabled = enabled
-        txtFromAddress.Enabled = enabled
     End Sub
     Private Sub ApplySmtpUiState()
         Dim user As Boolean = chkUseLocalSmtp.Checked
@@ -188,10 +189,6 @@ Partial Public Class SettingsNew
 
                     MessageBox.Show("The application is now using the global mail server.",
                                 "Information", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                    ' This must come after ReloadSmtpUiFromRegistry, which has just written the
-                    ' host text to admin_mail. This write replaces it with the shared host name.
-                    My.Settings.admin_mail = "mail.dravevex.example"
-                    My.Settings.Save()
                 Else
                     ' Visszavonja: maradjon CLIENT, és engedélyezett mezők
                     chkUseLocalSmtp.Checked = True
@@ -311,7 +308,7 @@ Partial Public Class SettingsNew
 
                 ServiceRegistration.PrepareServiceRegistration(enableUserID)
 
-                SBMServiceManager.EnableAutoMailService()
+                SBMServiceInstaller.EnableAutoMailService()
 
                 MessageBox.Show("SBM Service is now running." & vbCrLf &
                     "Automatic sanitary-book expiry notifications are enabled.",
@@ -321,7 +318,7 @@ Partial Public Class SettingsNew
             Else
                 ' The service is stopped before the binding row is disabled. If stopping throws,
                 ' the row stays enabled.
-                SBMServiceManager.DisableAutoMailService()
+                SBMServiceInstaller.DisableAutoMailService()
 
                 DisableServiceBindingForThisComputer()
                 MessageBox.Show("SBM Service has been stopped." & vbCrLf &
@@ -556,7 +553,7 @@ Partial Public Class SettingsNew
                 conn.Open()
                 Dim query As String = "SELECT profile_picture FROM users WHERE id = @id"
                 Using cmd As New MySqlCommand(query, conn)
-                    cmd.Parameters.AddWithValue("@id", LoggedInUserID)
+                    cmd.Parameters.AddWithValue("@id", If(IsLocalDatabase, 0, LoggedInUserID))
                     Dim img = cmd.ExecuteScalar()
                     ' When no user row exists, ExecuteScalar returns Nothing, which passes this
                     ' check. The conversion that follows then fails and is silently caught.
@@ -592,10 +589,10 @@ Partial Public Class SettingsNew
         AdminPanel.Show(Me)
     End Sub
     ''' <summary>
-    ''' Both labels open the mail tab. Each tab shows one marker panel (tab1, t2–t6) and at most one
-    ''' content panel, and hides all the others.
+    ''' Opens the mail tab. Each tab shows one marker panel (tab1, t2–t6) and at most one content
+    ''' panel, and hides all the others.
     ''' </summary>
-    Private Sub Label2_Click(sender As Object, e As EventArgs) Handles Label2.Click, Label45.Click
+    Private Sub Label2_Click(sender As Object, e As EventArgs) Handles Label2.Click
         tab1.Visible = False
         t2.Visible = True
         t3.Visible = False

@@ -121,7 +121,7 @@ Partial Public Class SettingsNew
                  company_logo = VALUES(company_logo)"
 
                 Using cmd As New MySqlCommand(sql, conn)
-                    cmd.Parameters.AddWithValue("@user_id", LoggedInUserID)
+                    cmd.Parameters.AddWithValue("@user_id", If(IsLocalDatabase, 0, LoggedInUserID))
                     cmd.Parameters.AddWithValue("@company_name", txtCompanyName.Text.Trim())
 
                     If selectedImageBytes IsNot Nothing Then
@@ -155,7 +155,7 @@ Partial Public Class SettingsNew
                  LIMIT 1"
 
                 Using cmd As New MySqlCommand(sql, conn)
-                    cmd.Parameters.AddWithValue("@user_id", LoggedInUserID)
+                    cmd.Parameters.AddWithValue("@user_id", If(IsLocalDatabase, 0, LoggedInUserID))
 
                     Using rd As MySqlDataReader = cmd.ExecuteReader()
                         If rd.Read() Then
@@ -222,7 +222,7 @@ Partial Public Class SettingsNew
              WHERE user_id = @user_id"
 
                 Using cmd As New MySqlCommand(sql, conn)
-                    cmd.Parameters.AddWithValue("@user_id", LoggedInUserID)
+                    cmd.Parameters.AddWithValue("@user_id", If(IsLocalDatabase, 0, LoggedInUserID))
                     cmd.ExecuteNonQuery()
                 End Using
             End Using
@@ -372,7 +372,10 @@ Partial Public Class SettingsNew
         Catch ex As Exception
             MessageBox.Show("Update failed:" & vbCrLf & ex.Message, "Update", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
-            If Not startedElevated Then Guna2Button1.Enabled = True
+            If Not startedElevated Then
+                Guna2Button1.Enabled = True
+                Panel2.Visible = False
+            End If
         End Try
     End Sub
     Private Async Function FetchAppcastAsync(appcastUrl As String) As Task(Of Appcast)

@@ -333,7 +333,6 @@ Partial Class SettingsNew
         Label40.AutoSize = True
         Label40.BackColor = Color.Transparent
         Label40.Font = New Font("Segoe UI Semibold", 15.75F, FontStyle.Bold, GraphicsUnit.Point, CByte(238))
-        Label40.ForeColor = SystemColors.ActiveCaptionText
         Label40.Location = New Point(11, 31)
         Label40.Name = "Label40"
         Label40.Size = New Size(240, 30)
@@ -345,7 +344,6 @@ Partial Class SettingsNew
         Label41.AutoSize = True
         Label41.BackColor = Color.Transparent
         Label41.Font = New Font("Segoe UI", 12F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label41.ForeColor = SystemColors.ActiveCaptionText
         Label41.Location = New Point(12, 81)
         Label41.Name = "Label41"
         Label41.Size = New Size(126, 21)
@@ -558,7 +556,6 @@ Partial Class SettingsNew
         Label32.AutoSize = True
         Label32.BackColor = Color.Transparent
         Label32.Font = New Font("Segoe UI", 12F, FontStyle.Bold, GraphicsUnit.Point, CByte(238))
-        Label32.ForeColor = SystemColors.ActiveCaptionText
         Label32.Location = New Point(11, 461)
         Label32.Name = "Label32"
         Label32.Size = New Size(190, 21)
@@ -570,7 +567,6 @@ Partial Class SettingsNew
         Label13.AutoSize = True
         Label13.BackColor = Color.Transparent
         Label13.Font = New Font("Segoe UI", 12F, FontStyle.Bold, GraphicsUnit.Point, CByte(238))
-        Label13.ForeColor = SystemColors.ActiveCaptionText
         Label13.Location = New Point(11, 385)
         Label13.Name = "Label13"
         Label13.Size = New Size(97, 21)
@@ -601,7 +597,6 @@ Partial Class SettingsNew
         Label7.AutoSize = True
         Label7.BackColor = Color.Transparent
         Label7.Font = New Font("Segoe UI", 12F, FontStyle.Bold, GraphicsUnit.Point, CByte(238))
-        Label7.ForeColor = SystemColors.ActiveCaptionText
         Label7.Location = New Point(11, 145)
         Label7.Name = "Label7"
         Label7.Size = New Size(101, 21)
@@ -641,7 +636,6 @@ Partial Class SettingsNew
         Label10.AutoSize = True
         Label10.BackColor = Color.Transparent
         Label10.Font = New Font("Segoe UI", 12F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label10.ForeColor = SystemColors.ActiveCaptionText
         Label10.Location = New Point(11, 267)
         Label10.Name = "Label10"
         Label10.Size = New Size(141, 21)
@@ -653,7 +647,6 @@ Partial Class SettingsNew
         Label9.AutoSize = True
         Label9.BackColor = Color.Transparent
         Label9.Font = New Font("Segoe UI", 12F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label9.ForeColor = SystemColors.ActiveCaptionText
         Label9.Location = New Point(11, 226)
         Label9.Name = "Label9"
         Label9.Size = New Size(116, 21)
@@ -665,7 +658,6 @@ Partial Class SettingsNew
         Label29.AutoSize = True
         Label29.BackColor = Color.Transparent
         Label29.Font = New Font("Segoe UI", 12F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label29.ForeColor = SystemColors.ActiveCaptionText
         Label29.Location = New Point(11, 419)
         Label29.Name = "Label29"
         Label29.Size = New Size(647, 21)
@@ -677,7 +669,6 @@ Partial Class SettingsNew
         Label27.AutoSize = True
         Label27.BackColor = Color.Transparent
         Label27.Font = New Font("Segoe UI", 12F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label27.ForeColor = SystemColors.ActiveCaptionText
         Label27.Location = New Point(11, 70)
         Label27.Name = "Label27"
         Label27.Size = New Size(149, 21)
@@ -689,7 +680,6 @@ Partial Class SettingsNew
         Label8.AutoSize = True
         Label8.BackColor = Color.Transparent
         Label8.Font = New Font("Segoe UI", 12F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label8.ForeColor = SystemColors.ActiveCaptionText
         Label8.Location = New Point(11, 185)
         Label8.Name = "Label8"
         Label8.Size = New Size(109, 21)
@@ -701,7 +691,6 @@ Partial Class SettingsNew
         Label19ed.AutoSize = True
         Label19ed.BackColor = Color.Transparent
         Label19ed.Font = New Font("Segoe UI", 12F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label19ed.ForeColor = SystemColors.ActiveCaptionText
         Label19ed.Location = New Point(405, 145)
         Label19ed.Name = "Label19ed"
         Label19ed.Size = New Size(102, 21)
@@ -928,7 +917,6 @@ Partial Class SettingsNew
         Label36.AutoSize = True
         Label36.BackColor = Color.Transparent
         Label36.Font = New Font("Segoe UI Semibold", 15.75F, FontStyle.Bold, GraphicsUnit.Point, CByte(238))
-        Label36.ForeColor = SystemColors.ActiveCaptionText
         Label36.Location = New Point(14, 97)
         Label36.Name = "Label36"
         Label36.Size = New Size(261, 30)
@@ -964,7 +952,6 @@ Partial Class SettingsNew
         Label37.AutoSize = True
         Label37.BackColor = Color.Transparent
         Label37.Font = New Font("Segoe UI", 12F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label37.ForeColor = SystemColors.ActiveCaptionText
         Label37.Location = New Point(20, 149)
         Label37.Name = "Label37"
         Label37.Size = New Size(68, 21)
@@ -976,7 +963,6 @@ Partial Class SettingsNew
         Label38.AutoSize = True
         Label38.BackColor = Color.Transparent
         Label38.Font = New Font("Segoe UI", 12F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label38.ForeColor = SystemColors.ActiveCaptionText
         Label38.Location = New Point(20, 196)
         Label38.Name = "Label38"
         Label38.Size = New Size(112, 21)
@@ -987,7 +973,6 @@ Partial Class SettingsNew
         ' 
         Label35.BackColor = Color.Transparent
         Label35.Font = New Font("Segoe UI", 12F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label35.ForeColor = SystemColors.ActiveCaptionText
         Label35.Location = New Point(12, 24)
         Label35.Name = "Label35"
         Label35.Size = New Size(992, 71)
@@ -1077,7 +1062,7 @@ Partial Class SettingsNew
         txtSmtpPort.Font = New Font("Segoe UI", 9F)
         txtSmtpPort.HoverState.BorderColor = Color.FromArgb(CByte(94), CByte(148), CByte(255))
         txtSmtpPort.Location = New Point(381, 231)
-        txtSmtpPort.MaxLength = 3
+        txtSmtpPort.MaxLength = 5
         txtSmtpPort.Name = "txtSmtpPort"
         txtSmtpPort.PlaceholderText = ""
         txtSmtpPort.SelectedText = ""
@@ -1207,7 +1192,6 @@ Partial Class SettingsNew
         Label5se.AutoSize = True
         Label5se.BackColor = Color.Transparent
         Label5se.Font = New Font("Segoe UI", 12F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label5se.ForeColor = SystemColors.ActiveCaptionText
         Label5se.Location = New Point(23, 240)
         Label5se.Name = "Label5se"
         Label5se.Size = New Size(104, 21)
@@ -1219,7 +1203,6 @@ Partial Class SettingsNew
         Label8se.AutoSize = True
         Label8se.BackColor = Color.Transparent
         Label8se.Font = New Font("Segoe UI", 12F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label8se.ForeColor = SystemColors.ActiveCaptionText
         Label8se.Location = New Point(23, 198)
         Label8se.Name = "Label8se"
         Label8se.Size = New Size(149, 21)
@@ -1259,7 +1242,6 @@ Partial Class SettingsNew
         Label6se.AutoSize = True
         Label6se.BackColor = Color.Transparent
         Label6se.Font = New Font("Segoe UI", 12F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label6se.ForeColor = SystemColors.ActiveCaptionText
         Label6se.Location = New Point(23, 282)
         Label6se.Name = "Label6se"
         Label6se.Size = New Size(84, 21)
@@ -1271,7 +1253,6 @@ Partial Class SettingsNew
         Label7se.AutoSize = True
         Label7se.BackColor = Color.Transparent
         Label7se.Font = New Font("Segoe UI", 12F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label7se.ForeColor = SystemColors.ActiveCaptionText
         Label7se.Location = New Point(23, 324)
         Label7se.Name = "Label7se"
         Label7se.Size = New Size(79, 21)
@@ -1282,7 +1263,6 @@ Partial Class SettingsNew
         ' 
         Label12.BackColor = Color.Transparent
         Label12.Font = New Font("Segoe UI", 12F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label12.ForeColor = SystemColors.ActiveCaptionText
         Label12.Location = New Point(11, 70)
         Label12.Name = "Label12"
         Label12.Size = New Size(1004, 71)
@@ -1307,7 +1287,6 @@ Partial Class SettingsNew
         ' 
         Label44.BackColor = Color.Transparent
         Label44.Font = New Font("Segoe UI", 12F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label44.ForeColor = SystemColors.ActiveCaptionText
         Label44.Location = New Point(10, 466)
         Label44.Name = "Label44"
         Label44.Size = New Size(539, 37)
