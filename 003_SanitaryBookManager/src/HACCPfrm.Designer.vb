@@ -79,7 +79,6 @@ Partial Class HACCPfrm
         '
         Me.lbltitle.BackColor = System.Drawing.Color.Transparent
         Me.lbltitle.Font = New System.Drawing.Font("Segoe UI Semibold", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.lbltitle.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
         Me.lbltitle.Location = New System.Drawing.Point(43, 11)
         Me.lbltitle.Name = "lbltitle"
         Me.lbltitle.Size = New System.Drawing.Size(106, 30)

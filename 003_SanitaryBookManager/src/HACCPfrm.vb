@@ -34,9 +34,10 @@ Public Class HACCPfrm
     End Sub
 
     Public Sub RefreshData()
-        ' The click goes through the refresh button's handler, which reloads the active list via
-        ' LoadData; the disabled view (where that button is off) reloads the disabled list.
-        If Guna2Button3.Text = "Show active document" Then novi_test(CurrentDocumentType, True) Else btnrefresh.PerformClick()
+        ' Reloads the list on show: the disabled list in the disabled view, else the active list. It
+        ' calls LoadData itself, since a click on the refresh button does nothing while Archive's modal
+        ' dialog has this form disabled (Mono).
+        If Guna2Button3.Text = "Show active document" Then novi_test(CurrentDocumentType, True) Else LoadData()
     End Sub
 
     Public Sub LoadData()
@@ -400,6 +401,7 @@ ORDER BY wa.created_at DESC, wa.id DESC
                                 uc.lblStatus.Text = reader("status").ToString()
                             End If
                             uc.lblPriority.Text = reader("priority").ToString()
+                            uc.lblFile.Text = If(IsDBNull(reader("file_name")) OrElse reader("file_name").ToString() = "", "No file", reader("file_name").ToString())
 
                             AddHandler uc.OpenArchive, AddressOf Row_OpenArchive
 
@@ -484,6 +486,7 @@ ORDER BY wa.created_at DESC, wa.id DESC
                             End If
 
                             uc.lblPriority.Text = reader("priority").ToString()
+                            uc.lblFile.Text = If(IsDBNull(reader("file_name")) OrElse reader("file_name").ToString() = "", "No file", reader("file_name").ToString())
 
                             AddHandler uc.OpenArchive, AddressOf Row_OpenArchive
 
