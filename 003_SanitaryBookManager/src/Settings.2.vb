@@ -123,7 +123,6 @@ Partial Public Class Settings
         lblCharCount.Text = $"{txtCustomMessage.Text.Length}/500"
         subtext.Text = My.Settings.CustomSanitaryMessage1
         lblCharCount1.Text = $"{subtext.Text.Length}/20"
-        txtCompanyName.Text = My.Settings.CompanyName
         Dim imgPath As String = My.Settings.CompanyLogoPath
         ' The logo is loaded only when a path is stored and the file still exists. Otherwise the
         ' preview keeps its designer image.
@@ -223,7 +222,14 @@ Partial Public Class Settings
         Me.Close()
     End Sub
 
-    Private Sub Guna2Button1_Click(sender As Object, e As EventArgs)
+    Private Sub Guna2Button1_Click(sender As Object, e As EventArgs) Handles Label8.Click
+        tab1.Visible = False
+        tab2.Visible = False
+        tab3.Visible = True
+        tab4.Visible = False
+        memorandum.Visible = False
+        about.Visible = False
+        Panel2.Visible = False
         mailmessage.Visible = True
     End Sub
 
@@ -242,9 +248,9 @@ Partial Public Class Settings
         My.Settings.Save()
     End Sub
 
-    Private Sub subtext_TextChanged(sender As Object, e As EventArgs) Handles subtext.TextChanged, txtCompanyName.TextChanged
+    Private Sub subtext_TextChanged(sender As Object, e As EventArgs) Handles subtext.TextChanged, txtCompanyName.TextChanged, TextBox1.TextChanged, Label13.Click
     End Sub
-    Private Sub btnBrowseLogo_Click(sender As Object, e As EventArgs) Handles btnBrowseLogo.Click
+    Private Sub btnBrowseLogo_Click(sender As Object, e As EventArgs) Handles btnBrowseLogo.Click, picLogoPreview.Click
         Using ofd As New OpenFileDialog()
             ofd.Title = "Select logo"
             ofd.Filter = "Image Files|*.jpg;*.jpeg;*.png;*.bmp;*.gif"
@@ -304,7 +310,7 @@ Partial Public Class Settings
                  LIMIT 1"
 
                 Using cmd As New MySqlCommand(sql, conn)
-                    cmd.Parameters.AddWithValue("@user_id", LoggedInUserID)
+                    cmd.Parameters.AddWithValue("@user_id", If(IsLocalDatabase, 0, LoggedInUserID))
 
                     Using rd As MySqlDataReader = cmd.ExecuteReader()
                         If rd.Read() Then
@@ -356,9 +362,8 @@ Partial Public Class Settings
         txtSmtpPass.Text = pass
         chkSmtpSsl.Checked = ssl
 
-        ' admin_mail is overwritten with the host text on every reload.
-        My.Settings.admin_mail = txtSmtpHost.Text
-        My.Settings.Save()
+        ' The "Default admin mail" box shows the stored admin mail.
+        txtFromAddress.Text = My.Settings.admin_mail
         ToggleMailInputs(chkUseLocalSmtp.Checked)
         ApplySmtpUiState()
     End Sub
@@ -370,7 +375,6 @@ Partial Public Class Settings
         chkSmtpSsl.Enabled = enabled
         txtSmtpUser.Enabled = enabled
         txtSmtpPass.Enabled = enabled
-        txtFromAddress.Enabled = enabled
     End Sub
 
     ''' <summary>
@@ -401,4 +405,203 @@ Partial Public Class Settings
             End Using
         End Using
     End Function
+
+    ' Tabs: each shows its marker (tab1–tab4) and its panel and hides the others. The Close and Back
+    ' buttons of the panels return to the first tab.
+    Private Sub Label21se_Click(sender As Object, e As EventArgs) Handles Label21se.Click, Guna2Button4.Click, Guna2Button7.Click
+        tab1.Visible = True
+        tab2.Visible = False
+        tab3.Visible = False
+        tab4.Visible = False
+        memorandum.Visible = False
+        mailmessage.Visible = False
+        about.Visible = False
+        Panel2.Visible = False
+    End Sub
+
+    Private Sub Label5_Click(sender As Object, e As EventArgs) Handles Label5.Click
+        tab1.Visible = False
+        tab2.Visible = True
+        tab3.Visible = False
+        tab4.Visible = False
+        mailmessage.Visible = False
+        about.Visible = False
+        Panel2.Visible = False
+        memorandum.Visible = True
+    End Sub
+
+    Private Sub Label9_Click(sender As Object, e As EventArgs) Handles Label9.Click, LinkLabel4.LinkClicked
+        tab1.Visible = False
+        tab2.Visible = False
+        tab3.Visible = False
+        tab4.Visible = True
+        memorandum.Visible = False
+        mailmessage.Visible = False
+        Panel2.Visible = False
+        about.Visible = True
+    End Sub
+
+    ' "Click here for more settings" under the mail settings: the SMTP server and the alert service.
+    Private Sub LinkLabel3_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel3.LinkClicked
+        Panel2.Visible = True
+    End Sub
+
+    Private Sub Label18_Click(sender As Object, e As EventArgs) Handles Label18.Click
+        Me.Close()
+    End Sub
+
+    Private Sub Guna2Button5_Click(sender As Object, e As EventArgs) Handles Guna2Button5.Click
+        Panel1.Visible = True
+    End Sub
+
+    Private Sub Guna2Button6_Click(sender As Object, e As EventArgs) Handles Guna2Button6.Click
+        Panel1.Visible = False
+    End Sub
+
+    Private Sub LinkLabel1_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked, LinkLabel2.LinkClicked
+        Try
+            Process.Start(New ProcessStartInfo With {.FileName = "mailto:" & CType(sender, LinkLabel).Text, .UseShellExecute = True})
+        Catch ex As Exception
+            MessageBox.Show("Mail program error: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+    End Sub
+
+    Private Sub btnkontakt_Click(sender As Object, e As EventArgs) Handles btnkontakt.Click
+        FeedBack.Show()
+        FeedBack.txtFullName.Text = LoggedInFullName
+    End Sub
+
+    Private Sub admin_mail_warining_btn_Click(sender As Object, e As EventArgs) Handles admin_mail_warining_btn.Click
+        AdminMain.Show(Me)
+    End Sub
+
+    Private Sub about_Paint(sender As Object, e As PaintEventArgs) Handles about.Paint, Panel1.Paint, Panel2.Paint, tab4.Paint
+        Me.Cursor = Cursors.Default
+    End Sub
+
+    Private Sub Guna2CheckBox3_CheckedChanged(sender As Object, e As EventArgs) Handles Guna2CheckBox3.CheckedChanged
+        My.Settings.update = Guna2CheckBox3.Checked
+        My.Settings.Save()
+        chcforupdate.Enabled = Guna2CheckBox3.Checked
+    End Sub
+
+    Private Sub btnsavelogo_Click(sender As Object, e As EventArgs) Handles btnsavelogo.Click
+        If txtCompanyName.Text.Trim() = "" Then
+            MsgBox("Please enter company name.", vbExclamation, "Company")
+            Return
+        End If
+
+        Try
+            Using conn As New MySqlConnection(GetConnectionString())
+                conn.Open()
+
+                Dim sql As String =
+                "INSERT INTO company_settings (user_id, company_name, company_logo)
+                 VALUES (@user_id, @company_name, @company_logo)
+                 ON DUPLICATE KEY UPDATE
+                 company_name = VALUES(company_name),
+                 company_logo = VALUES(company_logo)"
+
+                Using cmd As New MySqlCommand(sql, conn)
+                    cmd.Parameters.AddWithValue("@user_id", If(IsLocalDatabase, 0, LoggedInUserID))
+                    cmd.Parameters.AddWithValue("@company_name", txtCompanyName.Text.Trim())
+                    cmd.Parameters.Add("@company_logo", MySqlDbType.LongBlob).Value = If(selectedImageBytes Is Nothing, CObj(DBNull.Value), selectedImageBytes)
+                    cmd.ExecuteNonQuery()
+                End Using
+            End Using
+
+            MessageBox.Show("Company settings saved successfully.")
+            Label21se_Click(sender, e)
+        Catch ex As Exception
+            MessageBox.Show("ERROR: " & ex.Message)
+        End Try
+    End Sub
+
+    Private Sub Guna2Button1_Click_2(sender As Object, e As EventArgs) Handles Guna2Button1.Click
+        Try
+            Using conn As New MySqlConnection(GetConnectionString())
+                conn.Open()
+                Using cmd As New MySqlCommand("UPDATE company_settings SET company_logo = NULL, company_name = '' WHERE user_id = @user_id", conn)
+                    cmd.Parameters.AddWithValue("@user_id", If(IsLocalDatabase, 0, LoggedInUserID))
+                    cmd.ExecuteNonQuery()
+                End Using
+            End Using
+
+            selectedImageBytes = Nothing
+            picLogoPreview.Image = Nothing
+            txtCompanyName.Text = ""
+            MessageBox.Show("Company name and logo removed successfully.")
+        Catch ex As Exception
+            MessageBox.Show("ERROR: " & ex.Message)
+        End Try
+    End Sub
+
+    Private Sub cbBlockRemote_CheckedChanged(sender As Object, e As EventArgs) Handles cbBlockRemote.CheckedChanged
+        If isLoadingRemoteBlock Then Exit Sub
+
+        Dim msg As String = "This setting protects your account from being automatically logged out when someone logs in on another device." & Environment.NewLine &
+                    "When enabled, you must manually logout from each PC before logging in on another." & Environment.NewLine & Environment.NewLine &
+                    "Do you want to " & If(cbBlockRemote.Checked, "enable", "disable") & " this protection?"
+
+        If MessageBox.Show(msg, "Remote Logout Protection", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then
+            isLoadingRemoteBlock = True
+            cbBlockRemote.Checked = Not cbBlockRemote.Checked
+            isLoadingRemoteBlock = False
+            Return
+        End If
+
+        Try
+            Using conn As New MySqlConnection(GetConnectionString())
+                conn.Open()
+                Using cmd As New MySqlCommand("UPDATE users SET block_remote_logout = @val WHERE id = @uid", conn)
+                    cmd.Parameters.AddWithValue("@val", cbBlockRemote.Checked)
+                    cmd.Parameters.AddWithValue("@uid", LoggedInUserID)
+                    cmd.ExecuteNonQuery()
+                End Using
+            End Using
+        Catch ex As Exception
+            MessageBox.Show("Failed to update setting: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+    End Sub
+
+    Private Sub chkUseAutoSendMail_CheckedChanged(sender As Object, e As EventArgs) Handles chkUseAutoSendMail.CheckedChanged
+        If _loadingServiceSettings Then Exit Sub
+
+        Try
+            chkUseAutoSendMail.Enabled = False
+
+            If chkUseAutoSendMail.Checked Then
+                ' With a local database the service is registered for user 0.
+                Dim enableUserID As Integer = If(IsLocalDatabase, 0, LoggedInUserID)
+                If enableUserID <= 0 AndAlso Not IsLocalDatabase Then
+                    Throw New Exception("Logged in user ID is missing.")
+                End If
+
+                Dim tokenPath As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "SBMService", "service.token")
+                If File.Exists(tokenPath) Then File.Delete(tokenPath)
+
+                ServiceRegistration.PrepareServiceRegistration(enableUserID)
+                SBMServiceInstaller.EnableAutoMailService()
+
+                MessageBox.Show("SBM Service is now running." & vbCrLf &
+                                "Automatic sanitary-book expiry notifications are enabled.",
+                                "SBM Service", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Else
+                SBMServiceInstaller.DisableAutoMailService()
+                DisableServiceBindingForThisComputer()
+
+                MessageBox.Show("SBM Service has been stopped." & vbCrLf &
+                                "Automatic sanitary-book expiry notifications are disabled.",
+                                "SBM Service", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End If
+
+        Catch ex As Exception
+            MessageBox.Show("Service configuration error: " & ex.Message & vbCrLf & vbCrLf &
+                            "Dravevex Support: Please run application as administrator.",
+                            "SBM Service", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            LoadServiceCheckboxStatus()
+        Finally
+            chkUseAutoSendMail.Enabled = True
+        End Try
+    End Sub
 End Class

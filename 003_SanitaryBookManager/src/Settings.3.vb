@@ -179,4 +179,95 @@ Partial Public Class Settings
         End Using
     End Function
 
+    ''' <summary>
+    ''' Sends one test message with the settings on screen, without saving them: the own server in
+    ''' client mode, otherwise the stored shared configuration.
+    ''' </summary>
+    Private Sub btntestsend_Click(sender As Object, e As EventArgs) Handles btntestsend.Click
+        Try
+            Dim client As SmtpClient
+
+            If chkUseLocalSmtp.Checked Then
+                Dim host As String = txtSmtpHost.Text.Trim()
+                Dim port As Integer
+                If Not Integer.TryParse(txtSmtpPort.Text, port) OrElse port <= 0 Then port = 587
+
+                If String.IsNullOrWhiteSpace(host) Then
+                    MessageBox.Show("Client mode requires SMTP Host.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                    Return
+                End If
+
+                client = New SmtpClient(host, port) With {.EnableSsl = chkSmtpSsl.Checked}
+                If Not String.IsNullOrWhiteSpace(txtSmtpUser.Text) Then
+                    client.Credentials = New Net.NetworkCredential(txtSmtpUser.Text.Trim(), txtSmtpPass.Text)
+                Else
+                    client.Credentials = System.Net.CredentialCache.DefaultNetworkCredentials
+                End If
+            Else
+                client = MailConfig.BuildSmtpClient()
+            End If
+
+            Dim fromAddress As String = If(chkUseLocalSmtp.Checked AndAlso Not String.IsNullOrWhiteSpace(txtSmtpUser.Text), txtSmtpUser.Text.Trim(), MailConfig.DefaultFromAddress())
+            Dim toAddress As String = If(Not String.IsNullOrWhiteSpace(txtFromAddress.Text), txtFromAddress.Text.Trim(), fromAddress)
+
+            Using msg As New MailMessage()
+                msg.From = New MailAddress(fromAddress)
+                msg.To.Add(toAddress)
+                msg.Subject = "SMTP Test - OK"
+                msg.Body = "If you can read this, SMTP settings are correct."
+                client.Send(msg)
+            End Using
+
+            MessageBox.Show("Test email sent successfully.", "OK", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Catch ex As Exception
+            MessageBox.Show("SMTP test failed: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+    End Sub
+
+    Private Sub edit_save_Click(sender As Object, e As EventArgs) Handles edit_save.Click
+        ' True means the shared server; the own server needs a host and a port.
+        Dim useGlobal As Boolean = Not chkUseLocalSmtp.Checked
+        Dim port As Integer
+        Integer.TryParse(txtSmtpPort.Text, port)
+
+        If Not useGlobal Then
+            If String.IsNullOrWhiteSpace(txtSmtpHost.Text) Then
+                MessageBox.Show("SMTP Host is required for local mode.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                Return
+            End If
+            If port <= 0 Then
+                MessageBox.Show("Invalid SMTP port.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                Return
+            End If
+        End If
+        If port <= 0 Then port = 587
+
+        MailConfig.SaveSmtpSettings(useGlobal, txtSmtpHost.Text, port, txtSmtpUser.Text, txtSmtpPass.Text, chkSmtpSsl.Checked)
+        My.Settings.admin_mail = txtFromAddress.Text.Trim()
+        My.Settings.Save()
+        ReloadSmtpUiFromRegistry()
+
+        MessageBox.Show("Mail settings saved.", "Information", MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+
+    Private Sub chkUseLocalSmtp_CheckedChanged(sender As Object, e As EventArgs) Handles chkUseLocalSmtp.CheckedChanged
+        ' Only a click by the user asks; the reload and the revert below change it without focus.
+        If chkUseLocalSmtp.Focused AndAlso Not chkUseLocalSmtp.Checked Then
+            If MessageBox.Show("Do you want to switch to the global mail server?" & Environment.NewLine &
+                               "(All emails will be sent through mail.dravevex.example until you enable the local one again.)",
+                               "Confirmation", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
+                MailConfig.SetUseGlobalMail(True)
+                ReloadSmtpUiFromRegistry()
+                MessageBox.Show("The application is now using the global mail server.",
+                                "Information", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Else
+                chkUseLocalSmtp.Checked = True
+                Exit Sub
+            End If
+        End If
+
+        ToggleMailInputs(chkUseLocalSmtp.Checked)
+        ApplySmtpUiState()
+    End Sub
+
 End Class

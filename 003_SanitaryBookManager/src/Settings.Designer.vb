@@ -282,9 +282,9 @@ Partial Class Settings
         Me.mailmessage.Controls.Add(Me.Label4)
         Me.mailmessage.Controls.Add(Me.Label1)
         Me.mailmessage.Controls.Add(Me.admin_mail_warining_btn)
-        Me.mailmessage.Location = New System.Drawing.Point(385, 114)
+        Me.mailmessage.Location = New System.Drawing.Point(0, 114)
         Me.mailmessage.Name = "mailmessage"
-        Me.mailmessage.Size = New System.Drawing.Size(326, 504)
+        Me.mailmessage.Size = New System.Drawing.Size(709, 504)
         Me.mailmessage.TabIndex = 105
         Me.mailmessage.Visible = False
         '
@@ -471,9 +471,9 @@ Partial Class Settings
         Me.memorandum.Controls.Add(Me.txtCompanyName)
         Me.memorandum.Controls.Add(Me.Label7)
         Me.memorandum.Controls.Add(Me.Label10)
-        Me.memorandum.Location = New System.Drawing.Point(28, 117)
+        Me.memorandum.Location = New System.Drawing.Point(0, 114)
         Me.memorandum.Name = "memorandum"
-        Me.memorandum.Size = New System.Drawing.Size(575, 501)
+        Me.memorandum.Size = New System.Drawing.Size(709, 504)
         Me.memorandum.TabIndex = 105
         Me.memorandum.Visible = False
         '
@@ -690,9 +690,9 @@ Partial Class Settings
         Me.about.Controls.Add(Me.Label13)
         Me.about.Controls.Add(Me.Label12)
         Me.about.Controls.Add(Me.PictureBox3)
-        Me.about.Location = New System.Drawing.Point(547, 14)
+        Me.about.Location = New System.Drawing.Point(0, 114)
         Me.about.Name = "about"
-        Me.about.Size = New System.Drawing.Size(125, 56)
+        Me.about.Size = New System.Drawing.Size(709, 504)
         Me.about.TabIndex = 110
         Me.about.Visible = False
         '
@@ -700,9 +700,9 @@ Partial Class Settings
         '
         Me.updatepanel.Controls.Add(Me.ProgressBar1)
         Me.updatepanel.Controls.Add(Me.Label27)
-        Me.updatepanel.Location = New System.Drawing.Point(543, 0)
+        Me.updatepanel.Location = New System.Drawing.Point(0, 90)
         Me.updatepanel.Name = "updatepanel"
-        Me.updatepanel.Size = New System.Drawing.Size(168, 504)
+        Me.updatepanel.Size = New System.Drawing.Size(709, 414)
         Me.updatepanel.TabIndex = 102
         Me.updatepanel.Visible = False
         '
@@ -732,9 +732,9 @@ Partial Class Settings
         Me.Panel1.Controls.Add(Me.LinkLabel1)
         Me.Panel1.Controls.Add(Me.Guna2Button6)
         Me.Panel1.Controls.Add(Me.Label17)
-        Me.Panel1.Location = New System.Drawing.Point(515, 0)
+        Me.Panel1.Location = New System.Drawing.Point(0, 0)
         Me.Panel1.Name = "Panel1"
-        Me.Panel1.Size = New System.Drawing.Size(196, 501)
+        Me.Panel1.Size = New System.Drawing.Size(709, 504)
         Me.Panel1.TabIndex = 101
         Me.Panel1.Visible = False
         '
@@ -1000,9 +1000,9 @@ Partial Class Settings
         Me.Panel2.Controls.Add(Me.Label7se)
         Me.Panel2.Controls.Add(Me.Guna2Button7)
         Me.Panel2.Controls.Add(Me.edit_save)
-        Me.Panel2.Location = New System.Drawing.Point(346, 12)
+        Me.Panel2.Location = New System.Drawing.Point(0, 114)
         Me.Panel2.Name = "Panel2"
-        Me.Panel2.Size = New System.Drawing.Size(164, 90)
+        Me.Panel2.Size = New System.Drawing.Size(709, 504)
         Me.Panel2.TabIndex = 113
         Me.Panel2.Visible = False
         '
@@ -1029,7 +1029,7 @@ Partial Class Settings
         Me.txtSmtpPort.Font = New System.Drawing.Font("Segoe UI", 9.0!)
         Me.txtSmtpPort.HoverState.BorderColor = System.Drawing.Color.FromArgb(CType(CType(94, Byte), Integer), CType(CType(148, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.txtSmtpPort.Location = New System.Drawing.Point(385, 298)
-        Me.txtSmtpPort.MaxLength = 3
+        Me.txtSmtpPort.MaxLength = 5
         Me.txtSmtpPort.Name = "txtSmtpPort"
         Me.txtSmtpPort.PlaceholderText = ""
         Me.txtSmtpPort.SelectedText = ""
