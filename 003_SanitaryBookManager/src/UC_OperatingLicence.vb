@@ -34,7 +34,7 @@ Public Class UC_OperatingLicence
         ' Listeners are notified before the viewer opens, and still are if it fails to open.
         RaiseEvent OpenArchive(GroupKey, DocumentType)
         Try
-            Dim viewer As New frmResultViewer(RecordId, "water_analysis")
+            Dim viewer As New frmResultViewer(RecordId, frmResultViewer.ViewerSource.WaterAnalysis) With {.WaterAnalysisId = RecordId}
             viewer.ShowDialog()
         Catch ex As Exception
             MessageBox.Show("Open PDF error: " & ex.Message)

@@ -72,7 +72,7 @@ Public Class ucWaterAnalysisRow
         ' A row with an ID of zero or less opens nothing.
         If RecordID <= 0 Then Exit Sub
 
-        Dim viewer As New frmResultViewer(RecordID, "water_analysis")
+        Dim viewer As New frmResultViewer(RecordID, frmResultViewer.ViewerSource.WaterAnalysis) With {.WaterAnalysisId = RecordID}
         viewer.ShowDialog()
     End Sub
 
@@ -90,6 +90,9 @@ Public Class ucWaterAnalysisRow
         wa.EditId = Me.RecordID ' <<< Вземи ID-то на записа
         wa.CurrentDocumentType = Me.DocumentType
         wa.ShowDialog()
+        ' The list shows the edited values.
+        Dim list = TryCast(Parent?.Parent, UC_WaterAnalysis)
+        list?.LoadData(list.CurrentDocumentType)
     End Sub
 
     Private Sub Guna2Panel3_Paint(sender As Object, e As PaintEventArgs) Handles Guna2Panel3.Paint
