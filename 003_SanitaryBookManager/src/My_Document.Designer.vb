@@ -68,7 +68,6 @@ Partial Class My_Document
         ' 
         Label3.BackColor = Color.Transparent
         Label3.Font = New Font("Segoe UI", 12F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label3.ForeColor = SystemColors.ActiveCaptionText
         Label3.Location = New Point(12, 91)
         Label3.Name = "Label3"
         Label3.Size = New Size(841, 28)
@@ -79,7 +78,6 @@ Partial Class My_Document
         ' 
         Label1.BackColor = Color.Transparent
         Label1.Font = New Font("Segoe UI", 12F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label1.ForeColor = SystemColors.ActiveCaptionText
         Label1.Location = New Point(149, 160)
         Label1.Name = "Label1"
         Label1.Size = New Size(82, 28)
@@ -91,7 +89,6 @@ Partial Class My_Document
         ' 
         Label2.BackColor = Color.Transparent
         Label2.Font = New Font("Segoe UI", 12F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label2.ForeColor = SystemColors.ActiveCaptionText
         Label2.Location = New Point(149, 195)
         Label2.Name = "Label2"
         Label2.Size = New Size(91, 28)
@@ -103,7 +100,6 @@ Partial Class My_Document
         ' 
         Label4.BackColor = Color.Transparent
         Label4.Font = New Font("Segoe UI", 12F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label4.ForeColor = SystemColors.ActiveCaptionText
         Label4.Location = New Point(149, 238)
         Label4.Name = "Label4"
         Label4.Size = New Size(91, 28)
@@ -115,7 +111,6 @@ Partial Class My_Document
         ' 
         Label5.BackColor = Color.Transparent
         Label5.Font = New Font("Segoe UI", 12F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label5.ForeColor = SystemColors.ActiveCaptionText
         Label5.Location = New Point(149, 276)
         Label5.Name = "Label5"
         Label5.Size = New Size(91, 28)
@@ -225,7 +220,6 @@ Partial Class My_Document
         ' 
         Label6.BackColor = Color.Transparent
         Label6.Font = New Font("Segoe UI", 12F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label6.ForeColor = SystemColors.ActiveCaptionText
         Label6.Location = New Point(149, 318)
         Label6.Name = "Label6"
         Label6.Size = New Size(56, 28)
@@ -256,7 +250,6 @@ Partial Class My_Document
         ' 
         Label7.BackColor = Color.Transparent
         Label7.Font = New Font("Segoe UI", 12F, FontStyle.Regular, GraphicsUnit.Point, CByte(238))
-        Label7.ForeColor = SystemColors.ActiveCaptionText
         Label7.Location = New Point(149, 416)
         Label7.Name = "Label7"
         Label7.Size = New Size(91, 28)
