@@ -141,8 +141,9 @@ Public Class sqldatabaselist
 
 #Region "Right mouse click"
 
-    Private Sub sqldatabaselist_Click(sender As Object, e As EventArgs) Handles Me.Click
-
+    Private Sub sqldatabaselist_Click(sender As Object, e As MouseEventArgs) Handles Me.MouseClick, Guna2Panel3.MouseClick, statuspanel.MouseClick, lblstatus.MouseClick, startdata.MouseClick, fullname.MouseClick, enddata.MouseClick, email.MouseClick, lblphone.MouseClick, lblWarning.MouseClick
+        ' The right button opens the row's menu instead.
+        If e.Button = MouseButtons.Left Then RaiseEvent Clicked(Me, EventArgs.Empty)
     End Sub
 
     Private Sub sqldatabaselist_Load(sender As Object, e As EventArgs) Handles Me.Load
@@ -341,9 +342,7 @@ Public Class sqldatabaselist
 
     Private Sub btnedituser_Click(sender As Object, e As EventArgs) Handles btnedituser.Click
 
-        ' This raises the same event as the view button, so listeners handle both buttons the same
-        ' way.
-        RaiseEvent ViewProfileRequested(Me, EventArgs.Empty)
+        RaiseEvent EditRequested(Me, EventArgs.Empty)
     End Sub
 
     Private Sub btnviewprofile_Click_1(sender As Object, e As EventArgs) Handles btnviewprofile.Click
