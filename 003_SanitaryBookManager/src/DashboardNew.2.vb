@@ -443,7 +443,7 @@ Partial Public Class DashboardNew
                 ' filled in. NULL and whitespace-only values count as missing. Sorting by end_date
                 ' ascending puts the soonest expiries first, and MySQL sorts NULL end dates before
                 ' all others.
-                query = "SELECT hb.id, hb.first_name, hb.last_name, hb.start_date, hb.end_date, hb.user_email, hb.phone_number, hb.status, hb.comment, hb.picture, (     EXISTS (         SELECT 1         FROM sanitary_microbiology sm         INNER JOIN sanitary_examinations se             ON se.id = sm.examination_id         WHERE se.health_book_id = hb.id         AND TRIM(IFNULL(sm.nose_protocol, '')) <> ''         AND TRIM(IFNULL(sm.throat_protocol, '')) <> ''         AND TRIM(IFNULL(sm.stool_culture_protocol, '')) <> ''         AND TRIM(IFNULL(sm.parasites_protocol, '')) <> ''     ) ) AS has_results FROM health_books hb WHERE hb.user_id IN (     SELECT id     FROM users     WHERE group_id = @groupId ) ORDER BY hb.end_date ASC;"
+                query = "SELECT hb.id, hb.first_name, hb.last_name, hb.start_date, hb.end_date, hb.user_email, hb.phone_number, hb.status, hb.comment, hb.picture, (     EXISTS (         SELECT 1         FROM sanitary_microbiology sm         INNER JOIN sanitary_examinations se             ON se.id = sm.examination_id         WHERE se.health_book_id = hb.id         AND TRIM(IFNULL(sm.nose_protocol, '')) <> ''         AND TRIM(IFNULL(sm.throat_protocol, '')) <> ''         AND TRIM(IFNULL(sm.stool_culture_protocol, '')) <> ''         AND TRIM(IFNULL(sm.parasites_protocol, '')) <> ''     ) ) AS has_results FROM health_books hb WHERE hb.user_id = 0 ORDER BY hb.end_date ASC;"
 
                 Using cmd As New MySqlCommand(query, conn)
                     Using reader As MySqlDataReader = cmd.ExecuteReader()
@@ -517,10 +517,11 @@ Partial Public Class DashboardNew
 
                 ' These run only after every row has been added, so the stats, the scroll setup
                 ' and the missing-results alert see the full list.
-                UpdateDashboardStats()
+                UpdateDashboardStatsLocal()
                 UpdateTotalCount()
                 SrediScrollBarove()
                 UpdateMissingResultsAlert()
+                ApplyPagination()
             End Using
         Catch ex As MySqlException
             MessageBox.Show("Error: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)

@@ -35,7 +35,6 @@ Partial Public Class DashboardNew
         profil.HealthBookId = clickedUser.DatabaseId
         profil.Show(Me)
         Dim selectuser As sqldatabaselist = CType(sender, sqldatabaselist)
-        LoadFailedSanitary(clickedUser.DatabaseId)
 
     End Sub
     ''' <summary>
@@ -347,6 +346,7 @@ Partial Public Class DashboardNew
                 UpdateTotalCount()
                 SrediScrollBarove()
                 UpdateMissingResultsAlert()
+                ApplyPagination()
             End Using
         Catch ex As MySqlException
             MessageBox.Show("Error: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -579,7 +579,6 @@ Partial Public Class DashboardNew
     ''' </summary>
     Private Sub UserControl_Clicked(sender As Object, e As EventArgs)
         Dim clickedUser As sqldatabaselist = CType(sender, sqldatabaselist)
-        LoadFailedSanitary(clickedUser.DatabaseId)
         Dim selectedUser As sqldatabaselist = CType(sender, sqldatabaselist)
 
         ' Deselektuj prethodnog
@@ -636,13 +635,18 @@ Partial Public Class DashboardNew
     End Sub
 
     ''' <summary>
-    ''' Only warns when nothing is selected. With a selection it returns without further action.
+    ''' Only warns when nothing is selected. With a selection it opens the edit form for that book,
+    ''' owned by the dashboard, which its save refreshes.
     ''' </summary>
     Private Sub OpenEditForm()
         If currentlySelected Is Nothing Then
             MessageBox.Show("Please select users for enable editing or update.", "Select user's", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Return
         End If
 
+        Dim edit As New EditEmployeeForm()
+        edit.edit_book_id = currentlySelected.DatabaseId
+        edit.ShowDialog(Me)
     End Sub
     ''' <summary>
     ''' Split always returns at least one element, so the Else branch is never reached. For "A B C"
@@ -723,7 +727,7 @@ Partial Public Class DashboardNew
                 Dim useLocal As Boolean = False
                 ' Any exception while reading the setting falls back to the group query.
                 Try
-                    useLocal = Module2.UseLocalHealthBooks
+                    useLocal = IsLocalDatabase
                 Catch
                     useLocal = False
                 End Try

@@ -14,13 +14,12 @@ Partial Public Class DashboardNew
             Return Math.Max(0, log_list.PointToScreen(Point.Empty).Y - database_load.PointToScreen(Point.Empty).Y - 10)
         End Get
     End Property
-    Private meni As String
+    Private meni As String = "all"
     ''' <summary>
     ''' Switches to the "expiring within 30 days" view. Rows are shown or hidden one by one below,
     ''' so the filter relies on each row's end-date text being readable as a date.
     ''' </summary>
     Private Sub label3da_Click(sender As Object, e As EventArgs) Handles label3da.Click
-        refreshbutton.Visible = False
         Guna2Button1.Visible = False
         btnsendalert.Location = New Point(288, 155)
         btnsendalert.Visible = True
@@ -30,7 +29,6 @@ Partial Public Class DashboardNew
         ' The filter mode also picks the CSV file name prefix when exporting.
         activeMemberFilter = MemberFilterMode.Under30Days
         currentPage = 1
-        ApplyPagination()
 
         tab1.Visible = False
         tab2.Visible = False
@@ -66,6 +64,7 @@ Partial Public Class DashboardNew
             End If
         Next
 
+        ApplyPagination()
         UpdateTotalCount()
         meni = "soonexpired"
     End Sub

@@ -460,7 +460,6 @@ Partial Public Class DashboardNew
         ' visibility pass below.
         activeMemberFilter = MemberFilterMode.Under30Days
         currentPage = 1
-        ApplyPagination()
 
 
         tab1.Visible = False
@@ -496,6 +495,7 @@ Partial Public Class DashboardNew
                 End If
             End If
         Next
+        ApplyPagination()
         ' Counted again after visibility changes, so the total reflects the filtered list.
         UpdateTotalCount()
         meni = "soonexpired"
@@ -647,7 +647,6 @@ Partial Public Class DashboardNew
     End Sub
 
     Private Sub Label21_Click(sender As Object, e As EventArgs) Handles Label21.Click
-        refreshbutton.Visible = False
         ' Switches to the invalid-books filter and restarts at page 1 so the pager does not keep
         ' an out-of-range page.
         activeMemberFilter = MemberFilterMode.Invalid
@@ -695,6 +694,7 @@ Partial Public Class DashboardNew
             UpdateTotalCount()
             SrediScrollBarove()
         End If
+        netxttoexpire()
     End Sub
     Private Sub UpdateMissingResultsAlert()
 
