@@ -45,7 +45,7 @@ Partial Public Class DashboardNew
                 End If
 
                 Try
-                    ExportFlowPanelToPdf(pdfJob.FileName)
+                    ExportModernPdfReport(pdfJob.FileName)
 
 
                     MessageBox.Show("PDF report was successfully created.",
@@ -274,6 +274,37 @@ Partial Public Class DashboardNew
                 MessageBox.Show("Error exporting PDF: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
         End If
+    End Sub
+
+    ''' <summary>
+    ''' The styled report of the rows the list currently shows, in their order: header, summary
+    ''' cards, records table, information box and signatures, on pages drawn by ModernPdfPageEvent.
+    ''' </summary>
+    Private Sub ExportModernPdfReport(path As String)
+        Dim rows As New List(Of PdfSanitaryBookRow)
+        For Each ctrl As sqldatabaselist In database_load.Controls.OfType(Of sqldatabaselist)().Where(Function(item) item.Visible)
+            Dim statusKey As String = ""
+            Dim statusText As String = ""
+            ResolveStatus(ctrl.enddata.Text, ctrl.status, statusKey, statusText)
+            rows.Add(New PdfSanitaryBookRow With {.FullName = ctrl.fullname.Text, .StartDate = ctrl.startdata.Text, .EndDate = ctrl.enddata.Text,
+                                                  .Email = ctrl.email.Text, .StatusKey = statusKey, .StatusText = statusText})
+        Next
+
+        Dim organizationName As String = If(String.IsNullOrWhiteSpace(My.Settings.CompanyName), "Sanitary Book Manager", My.Settings.CompanyName)
+        ' The bottom margin leaves room for the footer the page event draws.
+        Dim document As New Document(iTextSharp.text.PageSize.A4, 36, 36, 36, 50)
+        Dim writer As PdfWriter = PdfWriter.GetInstance(document, New FileStream(path, FileMode.Create))
+        writer.PageEvent = New ModernPdfPageEvent(organizationName, PdfFont(7.5F, False, PdfMuted), PdfBorder, PdfPageBackground)
+        document.Open()
+
+        AddModernHeader(document, organizationName, "SBR-" & DateTime.Now.ToString("yyyyMMdd-HHmm"), My.Settings.CompanyLogoPath)
+        AddSummaryCards(document, rows)
+        AddRecordsSectionHeader(document, rows.Count)
+        AddSanitaryBookTable(document, rows)
+        AddInformationBox(document)
+        AddSignatureSection(document)
+
+        document.Close()
     End Sub
 
     ''' <summary>
