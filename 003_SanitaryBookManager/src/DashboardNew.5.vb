@@ -323,11 +323,11 @@ Partial Public Class DashboardNew
     End Sub
 
     Private Sub Guna2Button9_MouseHover(sender As Object, e As EventArgs) Handles Guna2Button9.MouseHover, Guna2Button11.MouseHover, Guna2Button12.MouseHover, Guna2Button13.MouseHover, Guna2Button14.MouseHover
-        Guna2Button9.FillColor = Color.WhiteSmoke
+        CType(sender, Guna.UI2.WinForms.Guna2Button).FillColor = Color.WhiteSmoke
     End Sub
 
     Private Sub Guna2Button9_MouseLeave(sender As Object, e As EventArgs) Handles Guna2Button9.MouseLeave, Guna2Button11.MouseLeave, Guna2Button12.MouseLeave, Guna2Button13.MouseLeave, Guna2Button14.MouseLeave
-        Guna2Button9.FillColor = Color.Transparent
+        CType(sender, Guna.UI2.WinForms.Guna2Button).FillColor = Color.Transparent
     End Sub
 
     Private Sub Guna2Button12_Click(sender As Object, e As EventArgs) Handles Guna2Button12.Click
@@ -362,9 +362,10 @@ Partial Public Class DashboardNew
 
     ''' <summary>
     ''' End stops the process immediately, so closing the dashboard also ends every other open form
-    ''' without running their own closing events.
+    ''' without running their own closing events. Application.Exit (and so Application.Restart after
+    ''' a logout) closes the forms itself and must reach its restart.
     ''' </summary>
     Private Sub DashboardNew_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
-        End
+        If e.CloseReason <> CloseReason.ApplicationExitCall Then End
     End Sub
 End Class

@@ -194,6 +194,7 @@ Partial Public Class DashboardNew
                                 ' Counts whole days from today's midnight. An expiry tomorrow
                                 ' gives 1, and a past date gives a negative number.
                                 DaysLeft = (licenceexptire.Value - DateTime.Today).Days
+                                Label12.Text = DaysLeft.ToString()
 
                             End If
                             ' A null expiry formats as an empty string here.
@@ -206,7 +207,6 @@ Partial Public Class DashboardNew
                             Else
                                 Label29.Text = "N/A"
                             End If
-                            Label29.Text = "N/A"
 
                         End If
                     End Using
@@ -240,7 +240,11 @@ Partial Public Class DashboardNew
         nextexpirepanel.WrapContents = False
         nextexpirepanel.Padding = New Padding(0)
 
-        OperatingLicenceNotifier.CheckAndNotify(LoggedInUserID)
+        Try
+            OperatingLicenceNotifier.CheckAndNotify(LoggedInUserID)
+        Catch ex As Exception
+            MessageBox.Show("Error: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
         filltreebox()
         ' In organization database mode, password changes and updates are disabled on the settings
         ' and admin forms as well.
@@ -384,10 +388,6 @@ Partial Public Class DashboardNew
 
         cmbPageSize.SelectedItem = "10"
 
-        OperatingLicenceNotifier.CheckAndNotify(LoggedInUserID)
-
-        filltreebox()
-
         ' One-shot delay: after 8 seconds the force-logout timer starts with a 5-second interval.
         ' Its first tick comes about 13 seconds after load.
         Dim logoutStartTimer As New Timer()
@@ -416,12 +416,12 @@ Partial Public Class DashboardNew
 
         ' Disabling the button blocks a second send while one is running. The Finally block
         ' re-enables it even if sending throws.
-        Guna2Button7.Enabled = False
+        btnsendalert.Enabled = False
 
         Try
             Await SendExpirationEmailsAsync()
         Finally
-            Guna2Button7.Enabled = True
+            btnsendalert.Enabled = True
         End Try
 
     End Sub

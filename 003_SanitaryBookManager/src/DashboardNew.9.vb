@@ -270,7 +270,7 @@ Partial Public Class DashboardNew
 
     Private Async Function ProbeConnectivity() As Task
         Dim serverIp As String = My.Settings.GlobalServer
-        Dim mysqlConn As String = "Server=" & serverIp & ";Port=3306;Database=dzigalor_healty_book;Uid=<db_user>;Pwd=<password>;SslMode=Preferred;AllowPublicKeyRetrieval=True;Connection Timeout=3;"
+        Dim mysqlConn As String = GetConnectionString(True) & "Connection Timeout=3;"
 
         Dim pingMs As Integer? = Await NetHealth.PingHostAsync(serverIp, 1200)
         Dim db = Await NetHealth.MeasureMySqlAsync(mysqlConn, 3)
