@@ -48,11 +48,11 @@ Partial Class UC_ClinicalFindingRow
         '
         'btnDelete
         '
-        Me.btnDelete.Location = New System.Drawing.Point(811, 63)
+        Me.btnDelete.Location = New System.Drawing.Point(811, 15)
         Me.btnDelete.Name = "btnDelete"
         Me.btnDelete.Size = New System.Drawing.Size(75, 23)
         Me.btnDelete.TabIndex = 82
-        Me.btnDelete.Text = "Button1"
+        Me.btnDelete.Text = "Delete"
         Me.btnDelete.UseVisualStyleBackColor = True
         '
         'cmbClinicalFinding
@@ -88,7 +88,7 @@ Partial Class UC_ClinicalFindingRow
         Me.txtClinicalNotes.Name = "txtClinicalNotes"
         Me.txtClinicalNotes.PlaceholderText = ""
         Me.txtClinicalNotes.SelectedText = ""
-        Me.txtClinicalNotes.Size = New System.Drawing.Size(333, 36)
+        Me.txtClinicalNotes.Size = New System.Drawing.Size(262, 36)
         Me.txtClinicalNotes.TabIndex = 80
         '
         'txtDisease
