@@ -72,7 +72,6 @@ Partial Class MyTask
         Me.label1da.AutoSize = True
         Me.label1da.BackColor = System.Drawing.Color.Transparent
         Me.label1da.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.label1da.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
         Me.label1da.Location = New System.Drawing.Point(48, 171)
         Me.label1da.Name = "label1da"
         Me.label1da.Size = New System.Drawing.Size(85, 21)
@@ -104,7 +103,6 @@ Partial Class MyTask
         Me.Label1.AutoSize = True
         Me.Label1.BackColor = System.Drawing.Color.Transparent
         Me.Label1.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.Label1.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
         Me.Label1.Location = New System.Drawing.Point(48, 220)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(80, 21)
@@ -131,7 +129,6 @@ Partial Class MyTask
         Me.Label2.AutoSize = True
         Me.Label2.BackColor = System.Drawing.Color.Transparent
         Me.Label2.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.Label2.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
         Me.Label2.Location = New System.Drawing.Point(48, 272)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(98, 21)
@@ -160,7 +157,6 @@ Partial Class MyTask
         Me.Label3.AutoSize = True
         Me.Label3.BackColor = System.Drawing.Color.Transparent
         Me.Label3.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.Label3.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
         Me.Label3.Location = New System.Drawing.Point(48, 319)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(76, 21)
@@ -187,7 +183,6 @@ Partial Class MyTask
         Me.Label4.AutoSize = True
         Me.Label4.BackColor = System.Drawing.Color.Transparent
         Me.Label4.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.Label4.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
         Me.Label4.Location = New System.Drawing.Point(48, 367)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(58, 21)
@@ -251,7 +246,6 @@ Partial Class MyTask
         Me.Label5.AutoSize = True
         Me.Label5.BackColor = System.Drawing.Color.Transparent
         Me.Label5.Font = New System.Drawing.Font("Segoe UI Semibold", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.Label5.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
         Me.Label5.Location = New System.Drawing.Point(47, 74)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(90, 30)
@@ -263,7 +257,6 @@ Partial Class MyTask
         Me.Label6.AutoSize = True
         Me.Label6.BackColor = System.Drawing.Color.Transparent
         Me.Label6.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.Label6.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
         Me.Label6.Location = New System.Drawing.Point(48, 113)
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(491, 21)

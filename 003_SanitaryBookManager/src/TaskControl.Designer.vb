@@ -190,7 +190,6 @@ Partial Class TaskControl
         '
         Me.lblStatus.BackColor = System.Drawing.Color.Transparent
         Me.lblStatus.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.lblStatus.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
         Me.lblStatus.Location = New System.Drawing.Point(0, 0)
         Me.lblStatus.Name = "lblStatus"
         Me.lblStatus.Size = New System.Drawing.Size(94, 29)
