@@ -1,0 +1,336 @@
+Imports System.Diagnostics
+Imports System.IO
+Imports System.Net
+Imports System.Net.Sockets
+Imports System.Reflection
+Imports System.Text.RegularExpressions
+Imports System.Threading
+Imports System.Threading.Tasks
+Imports System.Windows.Forms
+Imports Sanitary_Book_Manager
+Imports Xunit
+
+' Jobs L1-L6 (the login window, Form1) through its own handlers; a sign-in that reaches the dashboard in the program
+' itself. Needs a display (xvfb-run) with xdotool, 003 built (Debug) and the local database; the Active Directory
+' stand-in reads the ActiveDirectory.txt these tests write beside them.
+Public Class LoginTests
+
+    Public Sub New()
+        TestDatabase.UseLocalServer()
+        Sanitary_Book_Manager.My.Settings.ad = False
+    End Sub
+
+    <Fact>
+    Public Sub SignInTakesTheSessionShowsTheDashboardAndHidesTheLogin()
+        ' The program itself, driven as a user drives it: the dashboard's load goes on in the program's message loop.
+        Dim home As String = Path.Combine(Path.GetTempPath(), "sbm-" & Guid.NewGuid().ToString("N"))
+        Dim root As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", ".."))
+        Dim start As New ProcessStartInfo("sh", """" & Path.Combine(root, "003_SanitaryBookManager", "run.sh") & """") With {.UseShellExecute = False}
+        start.EnvironmentVariables("HOME") = home
+        ' Login windows this process still shows are not the program's.
+        Dim others As String() = Xdotool("search --onlyvisible --name ^LoginForm$")
+        Using user As New TestUser(), program As Process = Process.Start(start)
+            Execute("UPDATE users SET group_id = id, device_id = 'OTHER-PC' WHERE id = @p0", user.Id)
+            Try
+                Dim login As String = Nothing
+                Assert.True(SpinWait.SpinUntil(Function()
+                                                   login = Xdotool("search --onlyvisible --name ^LoginForm$").Except(others).FirstOrDefault()
+                                                   Return login IsNot Nothing
+                                               End Function, 60000), "no login window")
+                Xdotool($"mousemove --window {login} 187 289 click 1 type {user.Email}")
+                Xdotool($"mousemove --window {login} 187 335 click 1 type {TestUser.Password}")
+                Xdotool($"mousemove --window {login} 180 452 click 1")
+
+                Assert.True(SpinWait.SpinUntil(Function() Xdotool("search --onlyvisible --name ^Test.User$").Any(), 60000), "no dashboard with the user's name")
+                Assert.DoesNotContain(login, Xdotool("search --onlyvisible --name ^LoginForm$"))
+                Using dashboard As New DashboardNew()
+                    Assert.Equal(dashboard.GetDeviceID(), Execute("SELECT device_id FROM users WHERE id = @p0", user.Id))
+                End Using
+            Finally
+                If Not program.HasExited Then program.Kill()
+                program.WaitForExit()
+                Directory.Delete(home, True)
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AWrongPasswordShowsTheErrorForThreeSeconds()
+        Using user As New TestUser(), form As New Form1()
+            form.Show()
+            SignIn(form, user.Email, "not-the-password")
+
+            Dim errorText = Member(Of Label)(form, "err_msg")
+            Assert.True(errorText.Visible)
+            Assert.True(form.Visible)
+            Dim shown = Stopwatch.StartNew()
+            Assert.True(SpinWait.SpinUntil(Function()
+                                               Application.DoEvents()
+                                               Return Not errorText.Visible
+                                           End Function, 5000))
+            Assert.InRange(shown.ElapsedMilliseconds, 2500, 5000)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AnExpiredAccountGetsTrialOverInsteadOfTheSession()
+        Using user As New TestUser(), form As New Form1()
+            Execute("UPDATE users SET expires_on = @p1 WHERE id = @p0", user.Id, Date.Today.AddDays(-1))
+            form.Show()
+            SignIn(form, user.Email, TestUser.Password)
+
+            Dim trial = Application.OpenForms.OfType(Of TrialOver)().Single(
+                Function(f) CInt(GetType(TrialOver).GetField("_userId", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)) = user.Id)
+            trial.Dispose()
+            Assert.False(form.Visible)
+            Assert.IsType(Of DBNull)(Execute("SELECT device_id FROM users WHERE id = @p0", user.Id))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ASessionHeldElsewhereWithRemoteLogoutBlockedIsRefused()
+        Using user As New TestUser(), form As New Form1()
+            Execute("UPDATE users SET device_id = 'OTHER-PC', block_remote_logout = 1 WHERE id = @p0", user.Id)
+            form.Show()
+
+            Dim dialogs = DialogsDuring(Sub() SignIn(form, user.Email, TestUser.Password))
+
+            Assert.Contains("still logged in on another device", dialogs.Single())
+            Assert.True(form.Visible)
+            Assert.Equal("OTHER-PC", Execute("SELECT device_id FROM users WHERE id = @p0", user.Id))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub WindowsSignInOfAGroupMemberReachesTheLicenceCheckWhichRefuses()
+        UseTestDirectory()
+        RegistrySecureSettings.SaveStringSecure("AdDomain", "test.local")
+        RegistrySecureSettings.SaveStringSecure("AdServiceUser", "svc")
+        RegistrySecureSettings.SaveStringSecure("AdServicePass", "svc-pass")
+        RegistrySecureSettings.SaveStringSecure("AdRequiredGroup", "sbm-users")
+        Using form As New Form1()
+            form.Show()
+            form.login_metod.SelectedIndex = 1
+
+            Dim dialogs = DialogsDuring(Sub() Member(Of Button)(form, "ad_login_button").PerformClick())
+
+            Assert.Equal({"License Activation"}, dialogs)
+            Assert.True(form.Visible)
+            Assert.True(IsLocalDatabase AndAlso Sanitary_Book_Manager.My.Settings.ad)
+        End Using
+        Sanitary_Book_Manager.My.Settings.ad = False
+    End Sub
+
+    <Fact>
+    Public Sub SignUpCreatesATrialAccountInAGroupOfItsOwnAndReturnsToSignIn()
+        Dim email As String = "signup-" & Guid.NewGuid().ToString("N") & "@example.test"
+        Using form As New Form1()
+            form.Show()
+            Member(Of Button)(form, "create_account_btn").PerformClick()
+            FillSignUp(form, email, "Pass-1", "Pass-1")
+            form.picProfile.Image = New Drawing.Bitmap(8, 8)
+            Try
+                Dim dialogs = DialogsDuring(Sub() Member(Of Button)(form, "singup_btn").PerformClick())
+
+                Assert.Contains("account has been created", dialogs.Single())
+                Assert.False(form.singup.Visible)
+                Assert.Equal(email, form.cmbmail.Text)
+                Assert.Equal(1L, Execute("SELECT COUNT(*) FROM users WHERE email = @p0 AND group_id = id AND password = @p1 AND full_name = 'Ana Test'
+                                          AND DATE(expires_on) = @p2 AND profile_picture IS NOT NULL", email, HashPassword("Pass-1"), Date.Today.AddDays(90)))
+            Finally
+                Execute("DELETE FROM users WHERE email = @p0", email)
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SignUpRefusesATakenEmailAndAPasswordItsConfirmationDoesNotMatch()
+        Using user As New TestUser(), form As New Form1()
+            form.Show()
+            Member(Of Button)(form, "create_account_btn").PerformClick()
+            Dim errorText = Member(Of Label)(form, "err2_msg")
+
+            FillSignUp(form, user.Email, "Pass-1", "Pass-1")
+            Member(Of Button)(form, "singup_btn").PerformClick()
+            Assert.Equal("An account with this email already exists.", errorText.Text)
+
+            Dim email As String = "signup-" & Guid.NewGuid().ToString("N") & "@example.test"
+            FillSignUp(form, email, "Pass-1", "Pass-2")
+            Member(Of Button)(form, "singup_btn").PerformClick()
+            Assert.Equal("The passwords do not match.", errorText.Text)
+
+            Assert.True(errorText.Visible AndAlso form.singup.Visible)
+            Assert.Equal(1L, Execute("SELECT COUNT(*) FROM users WHERE email IN (@p0, @p1)", user.Email, email))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ForgotPasswordMailsANewPasswordThatBecomesTheAccounts()
+        Dim useGlobal As Boolean, host As String = Nothing, port As Integer, login As String = Nothing, password As String = Nothing, ssl As Boolean
+        MailConfig.LoadSmtpSettings(useGlobal, host, port, login, password, ssl)
+        Dim listener As New TcpListener(IPAddress.Loopback, 0)
+        listener.Start()
+        Try
+            MailConfig.SaveSmtpSettings(False, "127.0.0.1", CType(listener.LocalEndpoint, IPEndPoint).Port, "", "", False)
+            Dim mail = ReceiveOneMail(listener)
+            Using user As New TestUser(), form As New Form1()
+                form.Show()
+                form.cmbmail.Text = user.Email
+
+                Dim dialogs = DialogsDuring(Sub() GetType(Form1).GetMethod("LinkLabel1_LinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {form, Nothing}))
+
+                Assert.Equal({"A new password has been sent to " & user.Email & "."}, dialogs)
+                Dim newPassword As String = Regex.Match(mail.Result, "new password is: (\w+)").Groups(1).Value
+                Assert.Equal(HashPassword(newPassword), Execute("SELECT password FROM users WHERE id = @p0", user.Id))
+            End Using
+        Finally
+            listener.Stop()
+            MailConfig.SaveSmtpSettings(useGlobal, host, port, login, password, ssl)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub DatabaseSettingsAreTestedSavedAndReadBack()
+        UseTestDirectory()
+        Using form As New Form1()
+            form.Show()
+            GetType(Form1).GetMethod("pictureBox1_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {form, EventArgs.Empty})
+            Member(Of RadioButton)(form, "rbtnAD").Checked = True
+            ' The program's own local defaults, so the saved values change nothing for other runs.
+            form.txtDbServer.Text = "127.0.0.1"
+            form.txtDbPort.Text = "3306"
+            form.txtDbName.Text = "obvevan_healty_book"
+            form.txtDbUser.Text = "root"
+            form.txtDbPassword.Text = ""
+            form.chkSsl.Checked = False
+            form.txtAdDomain.Text = "test.local"
+            form.txtAdServiceUser.Text = "svc"
+            form.txtAdServicePass.Text = "svc-pass"
+            form.txtAdRequiredGroup.Text = "sbm-users"
+
+            Dim dialogs = DialogsDuring(
+                Sub()
+                    form.btnTestConnection.PerformClick()
+                    form.Guna2Button3.PerformClick()
+                    form.txtAdServicePass.Text = "wrong"
+                    form.Guna2Button3.PerformClick()
+                    form.txtAdServicePass.Text = "svc-pass"
+                    form.setdatabase_btn.PerformClick()
+                End Sub)
+
+            Assert.Equal({"Connection to the database was successful.", "The Active Directory account works.",
+                          "The service account or its password is incorrect.", "Database settings have been saved."}, dialogs)
+        End Using
+
+        Using again As New Form1()
+            again.Show()
+            Assert.Equal({"127.0.0.1", "3306", "obvevan_healty_book", "root", "test.local", "svc", "svc-pass", "sbm-users"},
+                         {again.txtDbServer.Text, again.txtDbPort.Text, again.txtDbName.Text, again.txtDbUser.Text,
+                          again.txtAdDomain.Text, again.txtAdServiceUser.Text, again.txtAdServicePass.Text, again.txtAdRequiredGroup.Text})
+            Assert.True(Member(Of RadioButton)(again, "rbtnAD").Checked)
+            Assert.Equal(1, again.login_metod.SelectedIndex)
+        End Using
+        Sanitary_Book_Manager.My.Settings.ad = False
+    End Sub
+
+    <Fact>
+    Public Sub TheUpdateBannerShowsOnlyOnTheFirstStartAfterAnUpdateForThreeSeconds()
+        RegistrySecureSettings.SaveStringSecure("LastVersion", "0.0.0.1")
+        Using updated As New Form1(), again As New Form1()
+            updated.Show()
+            Assert.True(updated.newbanner.Visible)
+            Assert.Contains(GetType(Form1).Assembly.GetName().Version.ToString(), Member(Of Label)(updated, "Label24").Text)
+            again.Show()
+            Assert.False(again.newbanner.Visible)
+
+            Assert.True(SpinWait.SpinUntil(Function()
+                                               Application.DoEvents()
+                                               Return Not updated.newbanner.Visible
+                                           End Function, 5000))
+        End Using
+    End Sub
+
+    Private Shared Sub SignIn(form As Form1, email As String, password As String)
+        form.login_metod.SelectedIndex = 0
+        form.cmbmail.Text = email
+        form.txtPasswordnew.Text = password
+        Member(Of Button)(form, "login_btn_globaldatabasae").PerformClick()
+    End Sub
+
+    Private Shared Sub FillSignUp(form As Form1, email As String, password As String, confirmation As String)
+        form.txt_firstname.Text = "Ana"
+        form.txt_lastname.Text = "Test"
+        form.txt_email.Text = email
+        form.txt_password.Text = password
+        form.txt_confirm_pwd.Text = confirmation
+    End Sub
+
+    ''' <summary>The directory the stand-in reads: a service account and this machine's user in the required group.</summary>
+    Private Shared Sub UseTestDirectory()
+        File.WriteAllLines(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ActiveDirectory.txt"),
+                           {"test.local|svc|svc-pass|Service|", "test.local|" & Environment.UserName & "|x|Test Windows User|sbm-users"})
+    End Sub
+
+    Private Shared Function Member(Of T)(form As Form1, name As String) As T
+        Return CType(GetType(Form1).GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(form), T)
+    End Function
+
+    ''' <summary>Closes each dialog this thread opens during the action, as a user would, and returns what each said
+    ''' (a message box its text, another form its title).</summary>
+    Private Shared Function DialogsDuring(action As Action) As List(Of String)
+        Dim seen As New List(Of String)
+        Dim closed As New HashSet(Of Form)
+        Using timer As New System.Windows.Forms.Timer With {.Interval = 100}
+            AddHandler timer.Tick,
+                Sub()
+                    For Each dialog In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso Not f.InvokeRequired).ToList()
+                        Dim text = dialog.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                        If closed.Add(dialog) Then seen.Add(If(text Is Nothing, dialog.Text, CStr(text.GetValue(dialog))))
+                        ' A dialog still opening ignores Close, so it is closed again on the next tick.
+                        dialog.Close()
+                    Next
+                End Sub
+            timer.Start()
+            action()
+        End Using
+        Return seen
+    End Function
+
+    ''' <summary>Runs xdotool on the display and returns the lines it printed (Mono sets no _NET_WM_PID, so windows
+    ''' are found by name).</summary>
+    Private Shared Function Xdotool(arguments As String) As String()
+        Using run As Process = Process.Start(New ProcessStartInfo("xdotool", arguments) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            Dim output As String = run.StandardOutput.ReadToEnd()
+            run.WaitForExit()
+            Return output.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
+        End Using
+    End Function
+
+    ''' <summary>Takes one mail over SMTP and returns its lines.</summary>
+    Private Shared Function ReceiveOneMail(listener As TcpListener) As Task(Of String)
+        Return Task.Run(
+            Function()
+                Using client = listener.AcceptTcpClient(), stream = client.GetStream(),
+                      reader As New StreamReader(stream), writer As New StreamWriter(stream) With {.AutoFlush = True, .NewLine = vbCrLf}
+                    Dim mail As New Text.StringBuilder()
+                    writer.WriteLine("220 test")
+                    Dim line = reader.ReadLine()
+                    Do Until line Is Nothing OrElse line.StartsWith("QUIT", StringComparison.OrdinalIgnoreCase)
+                        If line.Equals("DATA", StringComparison.OrdinalIgnoreCase) Then
+                            writer.WriteLine("354 end with .")
+                            line = reader.ReadLine()
+                            Do Until line Is Nothing OrElse line = "."
+                                mail.AppendLine(line)
+                                line = reader.ReadLine()
+                            Loop
+                        End If
+                        writer.WriteLine("250 ok")
+                        line = reader.ReadLine()
+                    Loop
+                    writer.WriteLine("221 bye")
+                    Return mail.ToString()
+                End Using
+            End Function)
+    End Function
+
+End Class
