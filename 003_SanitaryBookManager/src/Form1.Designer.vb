@@ -401,7 +401,6 @@ Partial Class Form1
         Me.Label22.AutoSize = True
         Me.Label22.BackColor = System.Drawing.Color.Transparent
         Me.Label22.Font = New System.Drawing.Font("Segoe UI Light", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.Label22.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
         Me.Label22.Location = New System.Drawing.Point(393, 358)
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(65, 17)
@@ -417,7 +416,6 @@ Partial Class Form1
         Me.rbtnAD.CheckedState.InnerColor = System.Drawing.Color.White
         Me.rbtnAD.CheckedState.InnerOffset = -4
         Me.rbtnAD.Font = New System.Drawing.Font("Segoe UI Light", 9.75!)
-        Me.rbtnAD.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
         Me.rbtnAD.Location = New System.Drawing.Point(56, 130)
         Me.rbtnAD.Name = "rbtnAD"
         Me.rbtnAD.Size = New System.Drawing.Size(244, 21)
@@ -437,7 +435,6 @@ Partial Class Form1
         Me.rbtnGlobal.CheckedState.InnerColor = System.Drawing.Color.White
         Me.rbtnGlobal.CheckedState.InnerOffset = -4
         Me.rbtnGlobal.Font = New System.Drawing.Font("Segoe UI Light", 9.75!)
-        Me.rbtnGlobal.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
         Me.rbtnGlobal.Location = New System.Drawing.Point(56, 97)
         Me.rbtnGlobal.Name = "rbtnGlobal"
         Me.rbtnGlobal.Size = New System.Drawing.Size(288, 21)
@@ -453,7 +450,6 @@ Partial Class Form1
         Me.label6.AutoSize = True
         Me.label6.BackColor = System.Drawing.Color.Transparent
         Me.label6.Font = New System.Drawing.Font("Segoe UI Semibold", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.label6.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
         Me.label6.Location = New System.Drawing.Point(31, 28)
         Me.label6.Name = "label6"
         Me.label6.Size = New System.Drawing.Size(183, 30)
@@ -465,7 +461,6 @@ Partial Class Form1
         Me.Label20.AutoSize = True
         Me.Label20.BackColor = System.Drawing.Color.Transparent
         Me.Label20.Font = New System.Drawing.Font("Segoe UI", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.Label20.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
         Me.Label20.Location = New System.Drawing.Point(40, 178)
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(134, 20)
@@ -478,7 +473,6 @@ Partial Class Form1
         Me.Label19.AutoSize = True
         Me.Label19.BackColor = System.Drawing.Color.Transparent
         Me.Label19.Font = New System.Drawing.Font("Segoe UI", 11.25!, System.Drawing.FontStyle.Bold)
-        Me.Label19.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
         Me.Label19.Location = New System.Drawing.Point(40, 463)
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(123, 20)
@@ -490,7 +484,6 @@ Partial Class Form1
         Me.Label15.AutoSize = True
         Me.Label15.BackColor = System.Drawing.Color.Transparent
         Me.Label15.Font = New System.Drawing.Font("Segoe UI Light", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.Label15.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
         Me.Label15.Location = New System.Drawing.Point(55, 530)
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(58, 17)
@@ -502,7 +495,6 @@ Partial Class Form1
         Me.Label16.AutoSize = True
         Me.Label16.BackColor = System.Drawing.Color.Transparent
         Me.Label16.Font = New System.Drawing.Font("Segoe UI Light", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.Label16.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
         Me.Label16.Location = New System.Drawing.Point(54, 567)
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(98, 17)
@@ -514,7 +506,6 @@ Partial Class Form1
         Me.label10.AutoSize = True
         Me.label10.BackColor = System.Drawing.Color.Transparent
         Me.label10.Font = New System.Drawing.Font("Segoe UI Light", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.label10.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
         Me.label10.Location = New System.Drawing.Point(55, 356)
         Me.label10.Name = "label10"
         Me.label10.Size = New System.Drawing.Size(60, 17)
@@ -549,7 +540,6 @@ Partial Class Form1
         Me.Label23.AutoSize = True
         Me.Label23.BackColor = System.Drawing.Color.Transparent
         Me.Label23.Font = New System.Drawing.Font("Segoe UI Light", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.Label23.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
         Me.Label23.Location = New System.Drawing.Point(385, 650)
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(216, 17)
@@ -561,7 +551,6 @@ Partial Class Form1
         Me.Label18.AutoSize = True
         Me.Label18.BackColor = System.Drawing.Color.Transparent
         Me.Label18.Font = New System.Drawing.Font("Segoe UI Light", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.Label18.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
         Me.Label18.Location = New System.Drawing.Point(55, 650)
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(77, 17)
@@ -573,7 +562,6 @@ Partial Class Form1
         Me.Label21.AutoSize = True
         Me.Label21.BackColor = System.Drawing.Color.Transparent
         Me.Label21.Font = New System.Drawing.Font("Segoe UI Light", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.Label21.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
         Me.Label21.Location = New System.Drawing.Point(55, 273)
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(96, 17)
@@ -585,7 +573,6 @@ Partial Class Form1
         Me.label9.AutoSize = True
         Me.label9.BackColor = System.Drawing.Color.Transparent
         Me.label9.Font = New System.Drawing.Font("Segoe UI Light", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.label9.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
         Me.label9.Location = New System.Drawing.Point(55, 316)
         Me.label9.Name = "label9"
         Me.label9.Size = New System.Drawing.Size(66, 17)
@@ -597,7 +584,6 @@ Partial Class Form1
         Me.Label17.AutoSize = True
         Me.Label17.BackColor = System.Drawing.Color.Transparent
         Me.Label17.Font = New System.Drawing.Font("Segoe UI Light", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.Label17.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
         Me.Label17.Location = New System.Drawing.Point(55, 609)
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(105, 17)
@@ -609,7 +595,6 @@ Partial Class Form1
         Me.label8.AutoSize = True
         Me.label8.BackColor = System.Drawing.Color.Transparent
         Me.label8.Font = New System.Drawing.Font("Segoe UI Light", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.label8.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
         Me.label8.Location = New System.Drawing.Point(55, 232)
         Me.label8.Name = "label8"
         Me.label8.Size = New System.Drawing.Size(89, 17)
@@ -621,7 +606,6 @@ Partial Class Form1
         Me.label7.AutoSize = True
         Me.label7.BackColor = System.Drawing.Color.Transparent
         Me.label7.Font = New System.Drawing.Font("Segoe UI Light", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.label7.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
         Me.label7.Location = New System.Drawing.Point(33, 65)
         Me.label7.Name = "label7"
         Me.label7.Size = New System.Drawing.Size(758, 17)
