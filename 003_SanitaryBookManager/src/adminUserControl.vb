@@ -49,7 +49,8 @@ Public Class adminUserControl
                     Dim sql As String = "DELETE FROM users WHERE id = @id AND is_admin_helper = 1"
                     Using delete As New MySql.Data.MySqlClient.MySqlCommand(sql, conn)
                         delete.Parameters.AddWithValue("@id", DatabaseId)
-                        delete.ExecuteNonQuery()
+                        ' Nothing deleted gives no seat back (the Catch shows why).
+                        If delete.ExecuteNonQuery() = 0 Then Throw New InvalidOperationException("This group member was not found.")
                     End Using
                     ' With no licence key on record, no seat is released.
                     If licensekey = "" Then
@@ -68,16 +69,14 @@ Public Class adminUserControl
 
                 End Using
 
-                ' --- Notify and restart ---
+                ' --- Notify ---
                 MessageBox.Show("The user has been deleted and the license has been released..", "Ok", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
 
-                ' The event is raised before Application.Restart, because the restart closes the
-                ' current instance.
+                ' The host reloads its list on this event.
                 RaiseEvent Deleted(Me, EventArgs.Empty)
-                Application.Restart()
             Catch ex As Exception
-                ' Any failure shows its message and skips both the Deleted event and the restart.
+                ' Any failure shows its message and skips the Deleted event.
                 MessageBox.Show("Error: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
         End If
