@@ -45,8 +45,9 @@ Public Class AdminMain
     End Sub
 
     ''' <summary>
-    ''' Lists the active recipients of LoggedInGroupID. A NULL is_active counts as active here, the
-    ''' same as in the add checks, so both sides agree on which rows are live.
+    ''' Lists the active recipients of the owner that Add and Save and Disable mail use. A NULL
+    ''' is_active counts as active here, the same as in the add checks, so both sides agree on which
+    ''' rows are live.
     ''' </summary>
     Private Sub LoadAdminEmails()
         ' Drawing is paused while the list refills, and the Finally block always resumes it, even
@@ -64,12 +65,12 @@ Public Class AdminMain
                 Dim sql As String =
                     "SELECT id, full_name, email " &
                     "FROM health_book_admin_recipients " &
-                    "WHERE group_id=@gid " &
+                    "WHERE owner_user_id=@ownerUserId " &
                     "AND IFNULL(is_active, 1)=1 " &
                     "ORDER BY full_name ASC, email ASC"
 
                 Using cmd As New MySqlCommand(sql, conn)
-                    cmd.Parameters.AddWithValue("@gid", LoggedInGroupID)
+                    cmd.Parameters.AddWithValue("@ownerUserId", If(IsLocalDatabase, 0, LoggedInUserID))
 
                     Using rdr As MySqlDataReader = cmd.ExecuteReader()
                         While rdr.Read()
@@ -103,7 +104,7 @@ Public Class AdminMain
         End Try
     End Sub
 
-    Private Function IsValidEmailAddress(email As String) As Boolean
+    Friend Shared Function IsValidEmailAddress(email As String) As Boolean
         Try
             Dim addr As New System.Net.Mail.MailAddress(email)
             Return String.Equals(addr.Address, email.Trim(), StringComparison.OrdinalIgnoreCase)
