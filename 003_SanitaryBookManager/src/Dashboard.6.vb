@@ -69,7 +69,7 @@ Partial Public Class Dashboard
                 ' The banner stays hidden unless a newer version is confirmed. Any failure in the
                 ' request, the parse or the "version" lookup is swallowed and leaves it hidden.
                 Me.panelUpdateBanner.Visible = False
-                Dim versionUrl As String = "https://dravevex.example/updates/appcast.json"
+                Dim versionUrl As String = My.Settings.AppcastUrl
 
                 Using client As New HttpClient()
                     Dim json As String = Await client.GetStringAsync(versionUrl)

@@ -276,7 +276,7 @@ Partial Public Class DashboardNew
             ' Any failure of the version check leaves the update label and button hidden.
             Try
                 Label11.Visible = False
-                Dim jsonUrl As String = "https://software-updates.example/updates/appcast.json"
+                Dim jsonUrl As String = My.Settings.AppcastUrl
 
 
                 Using client As New HttpClient()

@@ -63,7 +63,7 @@ Partial Public Class Settings
         chcforupdate.Text = "Checking for updates..."
 
         Try
-            Dim appcastUrl = "https://dravevex.org/updates/appcast.json"
+            Dim appcastUrl = My.Settings.AppcastUrl
 
             Dim app = Await FetchAppcastAsync(appcastUrl)
             If app Is Nothing OrElse String.IsNullOrWhiteSpace(app.version) Then

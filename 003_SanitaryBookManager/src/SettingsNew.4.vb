@@ -303,7 +303,7 @@ Partial Public Class SettingsNew
 
         Dim startedElevated As Boolean = False
         Try
-            Dim feedUrl As String = "https://updates.example/updates/appcast.json"
+            Dim feedUrl As String = My.Settings.AppcastUrl
             Dim updateInfo = Await FetchAppcastAsync(feedUrl)
 
             If updateInfo Is Nothing OrElse String.IsNullOrWhiteSpace(updateInfo.version) Then

@@ -163,6 +163,18 @@ Namespace My
                 Me("GlobalServer") = value
             End Set
         End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://updates.example/updates/appcast.json")>  _
+        Public Property AppcastUrl() As String
+            Get
+                Return CType(Me("AppcastUrl"),String)
+            End Get
+            Set
+                Me("AppcastUrl") = value
+            End Set
+        End Property
     End Class
 End Namespace
 
