@@ -615,10 +615,6 @@ Partial Public Class DashboardNew
 
         settingsForm.Show(Me) ' Opens Settings owned by the dashboard
 
-        ' The panel visibility below is set after this click, so those settings are the ones that
-        ' remain.
-        SettingsNew.Guna2Button1.PerformClick()
-
         ' Direct switch to the desired panel
         SettingsNew.tab1.Visible = False
         SettingsNew.t2.Visible = False
@@ -635,6 +631,9 @@ Partial Public Class DashboardNew
         SettingsNew.aboutpanel.Visible = False
 
         SettingsNew.Panel2.Visible = True
+
+        ' Clicked once its panel shows: a button on a hidden panel ignores PerformClick.
+        SettingsNew.Guna2Button1.PerformClick()
 
     End Sub
 

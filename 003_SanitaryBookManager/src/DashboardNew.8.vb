@@ -297,6 +297,7 @@ Partial Public Class DashboardNew
                         Label11.Text = $"A new version is now available {latestVersion}"
                         Label11.Visible = True
                         updatebtn.Visible = True
+                        UpdateNotif.Show(Me)
 
 
                     End If
