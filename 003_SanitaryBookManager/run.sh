@@ -32,8 +32,9 @@ XML
 fi
 # Mono 6.8 saves each user setting still at its built-in default as an empty value (the next start reads
 # Language as ""), while a value present in user.config survives saves: the settings with a non-empty
-# default (My/Settings.settings) get it here where they are missing or empty.
-for SETTING in Language=en days=180 ad=False update=True; do
+# default (My/Settings.settings) get it here where they are missing or empty; the appcast feed
+# (My.Settings.AppcastUrl) is pointed at a local feed on this machine.
+for SETTING in Language=en days=180 ad=False update=True AppcastUrl=http://127.0.0.1:8765/appcast.json; do
     export NAME="${SETTING%%=*}" VALUE="${SETTING#*=}"
     perl -0pi -e 's#(name="$ENV{NAME}"[^>]*>\s*<value)(>\s*</value>|\s*/>)#$1>$ENV{VALUE}</value>#;
         s#(<Sanitary_Book_Manager.My.MySettings>)#$1\n      <setting name="$ENV{NAME}" serializeAs="String">\n        <value>$ENV{VALUE}</value>\n      </setting>#
