@@ -63,7 +63,6 @@ Partial Public Class Dashboard
     ''' </summary>
     Private Sub LoadEmployeesLocal()
         database_load.Controls.Clear()
-        linkLabel2da.Visible = True
         Dim dbServer As String = RegistrySecureSettings.ReadStringSecure("DbServer", My.Settings.GlobalServer)
         Dim dbPort As Integer = RegistrySecureSettings.ReadIntSecure("DbPort", 3306)
         Dim dbName As String = RegistrySecureSettings.ReadStringSecure("DbName", "obvevan_healty_book")
@@ -160,8 +159,8 @@ Partial Public Class Dashboard
                             ' added.
                             AddHandler sqldatabaselist.Clicked, AddressOf UserControl_Clicked
                             AddHandler sqldatabaselist.Clicked, AddressOf UserControl1_Clicked
-                            ' A deletion reloads through ReloadEmployeeList, which always calls
-                            ' LoadEmployees.
+                            ' A deletion reloads through ReloadEmployeeList, which picks this
+                            ' loader in local mode.
                             AddHandler sqldatabaselist.Deleted, AddressOf ReloadEmployeeList
                             AddHandler sqldatabaselist.EditRequested, AddressOf UserControl_EditRequested
                             AddHandler sqldatabaselist.ViewProfileRequested, AddressOf OnViewProfileRequested
@@ -190,7 +189,7 @@ Partial Public Class Dashboard
         Dim ucl = DirectCast(sender, sqldatabaselist)
         Dim prof As New ProfilView()
         prof.HealthBookId = ucl.DatabaseId
-        prof.ShowDialog()
+        prof.ShowDialog(Me)
     End Sub
     ''' <summary>
     ''' Opens the profile non-modally, then fills the failed-inspection history for the same id.
@@ -199,7 +198,7 @@ Partial Public Class Dashboard
         Dim ucl = DirectCast(sender, sqldatabaselist)
         Dim prof As New ProfilView()
         prof.HealthBookId = ucl.DatabaseId
-        prof.Show()
+        prof.Show(Me)
         Dim userControl2 As sqldatabaselist = DirectCast(sender, sqldatabaselist)
         LoadFailedSanitary(ucl.DatabaseId)
     End Sub
@@ -523,9 +522,9 @@ Partial Public Class Dashboard
         End Try
     End Sub
     ''' <summary>
-    ''' Always reloads the group-scoped list through LoadEmployees.
+    ''' Reloads the list the current mode shows: user 0's books locally, the group's otherwise.
     ''' </summary>
     Private Sub ReloadEmployeeList(sender As Object, e As EventArgs)
-        LoadEmployees()
+        If IsLocalDatabase Then LoadEmployeesLocal() Else LoadEmployees()
     End Sub
 End Class

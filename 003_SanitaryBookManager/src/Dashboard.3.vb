@@ -159,7 +159,7 @@ Partial Public Class Dashboard
         OpenEditForm()
     End Sub
 
-    Private Sub exportpdf_btn_Click(sender As Object, e As EventArgs)
+    Private Sub exportpdf_btn_Click(sender As Object, e As EventArgs) Handles Guna2Button2.Click
         Using saveFileDialog As New SaveFileDialog()
             saveFileDialog.Filter = "PDF file|*.pdf"
             saveFileDialog.Title = "Save as PDF"
@@ -228,8 +228,10 @@ Partial Public Class Dashboard
         doc.Close()
     End Sub
 
-    Private Sub add_employer_Click(sender As Object, e As EventArgs)
-
+    Private Sub add_employer_Click(sender As Object, e As EventArgs) Handles add_new.Click
+        Add_Employee.ShowDialog(Me)
+        ' The list then shows the books added meanwhile.
+        guna2Button3_Click(sender, e)
     End Sub
 
     ''' <summary>
@@ -305,7 +307,7 @@ Partial Public Class Dashboard
 
 
     ' Tab 1 need to mirror Tab 2
-    Private Sub label1_Click(sender As Object, e As EventArgs) Handles label1da.Click, lblUpdateInfo.Click, Label9.Click
+    Private Sub label1_Click(sender As Object, e As EventArgs) Handles label1da.Click, lblUpdateInfo.Click, Label9.Click, Label6.Click
         ' Both branches refresh the data before the tab is shown, and the count is updated after
         ' the refresh.
         If IsLocalDatabase Then
@@ -408,7 +410,9 @@ Partial Public Class Dashboard
             Return
         End If
 
-        Dim edit As EditEmployeeForm
+        Dim edit As New EditEmployeeForm()
+        edit.edit_book_id = currentlySelected.DatabaseId
+        edit.ShowDialog(Me)
     End Sub
 
     ''' <summary>
@@ -582,7 +586,7 @@ Partial Public Class Dashboard
                 Dim useLocal As Boolean = False
                 ' Any exception while reading the setting falls back to the group query.
                 Try
-                    useLocal = Module2.UseLocalHealthBooks
+                    useLocal = IsLocalDatabase
                 Catch
                     useLocal = False
                 End Try

@@ -6,7 +6,7 @@ Imports MySql.Data.MySqlClient
 Partial Public Class Dashboard
     Inherits System.Windows.Forms.Form
 
-    Private Sub Guna2Button9_Click(sender As Object, e As EventArgs) Handles Guna2Button9.Click
+    Private Sub Guna2Button9_Click(sender As Object, e As EventArgs) Handles Guna2Button9.Click, btnExportExpired.Click
         Dim sfd As New SaveFileDialog()
         sfd.Filter = "PDF files (*.pdf)|*.pdf"
         sfd.FileName = "Filtered_List.pdf"
@@ -483,6 +483,15 @@ Partial Public Class Dashboard
         ' The list is filled first so UpdateTotalCount counts the freshly loaded rows.
         ShowAllEmployees()
         UpdateTotalCount()
+    End Sub
+
+    Private Sub Guna2Button4_Click(sender As Object, e As EventArgs) Handles Guna2Button4.Click
+        Dim details As New FDetails(LoggedInUserID)
+        details.Show(Me)
+    End Sub
+
+    Private Sub Guna2Button5_Click(sender As Object, e As EventArgs) Handles Guna2Button5.Click
+        Result.Show(Me)
     End Sub
 
     Private Sub Guna2Button10_Click(sender As Object, e As EventArgs) Handles Guna2Button10.Click

@@ -141,8 +141,21 @@ Partial Public Class Dashboard
             End If
         End If
 
+        ' Licence days left from the account's expiry, as DashboardNew reads it.
+        Try
+            Using conn As New MySqlConnection(GetConnectionString()), cmd As New MySqlCommand("SELECT expires_on FROM users WHERE id = @uid", conn)
+                conn.Open()
+                cmd.Parameters.AddWithValue("@uid", LoggedInUserID)
+                Dim expiresOn = cmd.ExecuteScalar()
+                If expiresOn IsNot Nothing AndAlso Not IsDBNull(expiresOn) Then Label23.Text = (CDate(expiresOn).Date - Date.Today).Days.ToString()
+            End Using
+        Catch ex As Exception
+            MessageBox.Show("Error: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+
         If Label23.Text < 20 Then
             notif_panel.Visible = True
+            notif_txt.Text &= Label23.Text
 
             AddNotification(LoggedInUserID, "warning", "Please check you licence")
 
@@ -181,6 +194,33 @@ Partial Public Class Dashboard
     End Sub
 
     ''' <summary>
+    ''' DashboardNew's check: on a shared server, a device_id that is no longer this device's (another
+    ''' sign-in, or a logout elsewhere) logs this session out. Failures are swallowed.
+    ''' </summary>
+    Private Sub forceLogoutTimer_Tick(sender As Object, e As EventArgs) Handles forceLogoutTimer.Tick
+        If Not IsLocalDatabase Then
+            Try
+                Using conn As New MySqlConnection(GetConnectionString())
+                    conn.Open()
+                    Using cmd As New MySqlCommand("SELECT device_id FROM users WHERE id=@uid", conn)
+                        cmd.Parameters.AddWithValue("@uid", LoggedInUserID)
+                        Dim activeDeviceID As String = If(cmd.ExecuteScalar()?.ToString(), "")
+                        If activeDeviceID <> DashboardNew.GetDeviceID() Then
+                            forceLogoutTimer.Stop()
+                            MessageBox.Show("You have been logged out due to login from another device.", "Forced Logout", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                            Application.Restart()
+                        End If
+                    End Using
+                End Using
+            Catch ex As Exception
+
+            End Try
+        Else
+            forceLogoutTimer.Stop()
+        End If
+    End Sub
+
+    ''' <summary>
     ''' The first probe runs once the form is shown, and then repeats every 300000 ms (5 minutes).
     ''' </summary>
     Private Async Sub Dashboard_Shown(sender As Object, e As EventArgs) Handles Me.Shown
@@ -194,7 +234,7 @@ Partial Public Class Dashboard
 
     Private Async Function ProbeConnectivity() As Task
         Dim serverIp As String = My.Settings.GlobalServer
-        Dim mysqlConn As String = "Server=" & serverIp & ";Port=3306;Database=dzigalor_healty_book;Uid=<db_user>;Pwd=<password>;SslMode=Preferred;AllowPublicKeyRetrieval=True;Connection Timeout=3;"
+        Dim mysqlConn As String = GetConnectionString(True) & "Connection Timeout=3;"
 
         Dim pingMs As Integer? = Await NetHealth.PingHostAsync(serverIp, 1200)
         Dim db = Await NetHealth.MeasureMySqlAsync(mysqlConn, 3)
@@ -223,8 +263,16 @@ Partial Public Class Dashboard
         HideNetBanner()
     End Function
 
-    Private Sub statuspanel_Paint(sender As Object, e As PaintEventArgs) Handles statuspanel.Paint
+    Private Sub statuspanel_Paint(sender As Object, e As PaintEventArgs) Handles statuspanel.Paint, orgpanel.Paint
 
+    End Sub
+
+    Private Sub linkLabel1_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles linkLabel1.LinkClicked
+        Try
+            Process.Start(New ProcessStartInfo With {.FileName = "https://" & linkLabel1.Text, .UseShellExecute = True})
+        Catch ex As Exception
+            MessageBox.Show("Browser error: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 
     Private Sub Guna2Button14_Click_1(sender As Object, e As EventArgs) Handles Guna2Button14.Click
