@@ -12,6 +12,8 @@ Partial Class Dashboard
     Friend WithEvents add_new As Guna.UI2.WinForms.Guna2Button
     Friend WithEvents Guna2Button2 As Guna.UI2.WinForms.Guna2Button
     Friend WithEvents btnExportExpired As Guna.UI2.WinForms.Guna2Button
+    Friend WithEvents print_btn As Guna.UI2.WinForms.Guna2Button
+    Friend WithEvents edit_btn As Guna.UI2.WinForms.Guna2Button
     Private WithEvents Guna2Button3 As Guna.UI2.WinForms.Guna2Button
     Private WithEvents lblUpdateInfo As Label
     Friend WithEvents orgpanel As Panel

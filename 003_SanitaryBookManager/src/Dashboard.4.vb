@@ -408,7 +408,7 @@ Partial Public Class Dashboard
         Settings.Show()
     End Sub
 
-    Private Sub print_btn_Click(sender As Object, e As EventArgs)
+    Private Sub print_btn_Click(sender As Object, e As EventArgs) Handles print_btn.Click
         If My.Settings.Language = "sr" Then
             ' Printing needs a selection, because the PrintPage handler reads the selected entry
             ' directly.
@@ -496,7 +496,7 @@ Partial Public Class Dashboard
     End Sub
 
 
-    Private Sub edit_btn_Click(sender As Object, e As EventArgs)
+    Private Sub edit_btn_Click(sender As Object, e As EventArgs) Handles edit_btn.Click
 
         ' Export needs a selected entry, because the default file name is built from its full
         ' name.
@@ -540,7 +540,6 @@ Partial Public Class Dashboard
 
 
                 dlg.FileName = currentlySelected.fullname.Text.Replace(" ", "_") & ".pdf"
-                If dlg.ShowDialog() <> DialogResult.OK Then Return
 
                 ' 3) Prikupljamo sve kontrole tipa sqldatabaselist iz flowPanela
                 Dim allCtrls = database_load.Controls.OfType(Of sqldatabaselist)().ToList()
@@ -552,7 +551,8 @@ Partial Public Class Dashboard
                 database_load.Controls.Add(currentlySelected)
 
                 ' 5) Exportujemo tačno ono što vidimo (FlowLayoutPanel + Guna2Panels)
-                ExportFlowPanelToPdf(dlg.FileName)
+                ' The file edit_btn_Click already asked for.
+                ExportFlowPanelToPdf(filePath)
 
                 ' 6) Vraćamo sve kontrole (lista ostaje ista)
                 database_load.Controls.Clear()

@@ -93,6 +93,8 @@ Partial Class Dashboard
         add_new = New Guna.UI2.WinForms.Guna2Button()
         Guna2Button2 = New Guna.UI2.WinForms.Guna2Button()
         btnExportExpired = New Guna.UI2.WinForms.Guna2Button()
+        print_btn = New Guna.UI2.WinForms.Guna2Button()
+        edit_btn = New Guna.UI2.WinForms.Guna2Button()
         Guna2Button3 = New Guna.UI2.WinForms.Guna2Button()
         lblUpdateInfo = New Label()
         forceLogoutTimer = New Timer(components)
@@ -1270,6 +1272,32 @@ Partial Class Dashboard
         btnExportExpired.Text = "Export as PDF (Expired user)"
         btnExportExpired.Visible = False
         ' 
+        ' print_btn
+        ' 
+        print_btn.BackColor = SystemColors.Control
+        print_btn.BorderRadius = 9
+        print_btn.FillColor = Color.Gainsboro
+        print_btn.Font = New Font("Segoe UI", 9F)
+        print_btn.ForeColor = Color.Black
+        print_btn.Location = New Point(512, 161)
+        print_btn.Name = "print_btn"
+        print_btn.Size = New Size(139, 44)
+        print_btn.TabIndex = 85
+        print_btn.Text = "Print"
+        ' 
+        ' edit_btn
+        ' 
+        edit_btn.BackColor = SystemColors.Control
+        edit_btn.BorderRadius = 9
+        edit_btn.FillColor = Color.Gainsboro
+        edit_btn.Font = New Font("Segoe UI", 9F)
+        edit_btn.ForeColor = Color.Black
+        edit_btn.Location = New Point(654, 161)
+        edit_btn.Name = "edit_btn"
+        edit_btn.Size = New Size(170, 44)
+        edit_btn.TabIndex = 85
+        edit_btn.Text = "Export as PDF (Selected user)"
+        ' 
         ' Guna2Button3
         ' 
         Guna2Button3.AutoRoundedCorners = True
@@ -1805,6 +1833,8 @@ Partial Class Dashboard
         Controls.Add(notif_panel)
         Controls.Add(Guna2Button9)
         Controls.Add(btnExportExpired)
+        Controls.Add(print_btn)
+        Controls.Add(edit_btn)
         Controls.Add(Guna2Button10)
         Controls.Add(notifico)
         Controls.Add(Guna2Button2)
