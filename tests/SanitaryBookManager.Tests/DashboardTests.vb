@@ -29,7 +29,7 @@ Public Class DashboardTests
             Try
                 OnOwnThread(
                     Sub()
-                        Using login As New Form1(), dialogs As New Dialogs()
+                        Using login As New Form1(), dialogs As New DialogAnswers()
                             login.Show()
                             login.login_metod.SelectedIndex = 0
                             login.cmbmail.Text = user.Email
@@ -42,7 +42,7 @@ Public Class DashboardTests
                             Assert.Equal({"Ana Ilic"}, Rows(dashboard).Select(Function(r) r.fullname.Text))
                             Assert.Equal({"1", "1 (100%)", "1-1 of 1 items", "Test User"}, {dashboard.lblTotalBooks.Text, dashboard.lblValidBooks.Text, dashboard.lblItemsInfo.Text, dashboard.lblusername.Text})
                             Assert.Equal({"45", Date.Today.AddDays(45).ToString("dd.MM.yyyy")}, {dashboard.Label12.Text, dashboard.Label29.Text})
-                            Assert.DoesNotContain(dialogs.Seen.OfType(Of String)(), Function(message) message.StartsWith("Error"))
+                            Assert.DoesNotContain(dialogs.Messages, Function(message) message.StartsWith("Error"))
                             Leave(dashboard)
                         End Using
                     End Sub)
@@ -152,7 +152,7 @@ Public Class DashboardTests
                 profile.Dispose()
 
                 row.btnedituser.PerformClick()
-                Assert.Equal(row.DatabaseId, dialogs.Seen.OfType(Of EditEmployeeForm)().Single().edit_book_id)
+                Assert.Equal(row.DatabaseId, dialogs.Forms.OfType(Of EditEmployeeForm)().Single().edit_book_id)
 
                 row.delete_user_btn.PerformClick()
                 Assert.Empty(Rows(dashboard))
@@ -326,7 +326,7 @@ Public Class DashboardTests
 
     ''' <summary>A user in a group of its own with the books addBooks gives it, signed in; its dashboard is shown as the
     ''' login shows it and loaded, then the steps run with the dialogs answered.</summary>
-    Private Shared Sub WithDashboard(addBooks As Action(Of Integer), steps As Action(Of DashboardNew, Dialogs, Integer))
+    Private Shared Sub WithDashboard(addBooks As Action(Of Integer), steps As Action(Of DashboardNew, DialogAnswers, Integer))
         Using user As New TestUser()
             Execute("UPDATE users SET group_id = id, expires_on = @p1 WHERE id = @p0", user.Id, Date.Today.AddDays(90))
             Try
@@ -336,7 +336,7 @@ Public Class DashboardTests
                         LoggedInUserID = user.Id
                         LoggedInGroupID = user.Id
                         LoggedInFullName = "Test User"
-                        Using dialogs As New Dialogs()
+                        Using dialogs As New DialogAnswers()
                             Dim dashboard As New DashboardNew()
                             dashboard.Show()
                             Loaded(dashboard)
@@ -474,48 +474,5 @@ Public Class DashboardTests
             Return output.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
         End Using
     End Function
-
-    ''' <summary>
-    ''' While it lives, the dialogs of its thread are answered: a message box with Yes, a file dialog (Mono's own form)
-    ''' with FileName, any other form is closed; Seen keeps each message box text and each other form.
-    ''' </summary>
-    Private Class Dialogs
-        Implements IDisposable
-
-        Public ReadOnly Seen As New List(Of Object)
-        Public FileName As String
-        Private ReadOnly timer As New System.Windows.Forms.Timer With {.Interval = 100}
-        Private ReadOnly handled As New HashSet(Of Form)
-
-        Public Sub New()
-            AddHandler timer.Tick,
-                Sub()
-                    For Each dialog In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso Not f.InvokeRequired).ToList()
-                        Dim text = dialog.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                        Dim controls = All(dialog)
-                        Dim fileButton = controls.OfType(Of Button)().FirstOrDefault(Function(b) dialog.GetType().Assembly IsNot GetType(DashboardNew).Assembly AndAlso b.Text.Replace("&", "") = "Save")
-                        If text IsNot Nothing Then
-                            If handled.Add(dialog) Then Seen.Add(text.GetValue(dialog))
-                            dialog.DialogResult = DialogResult.Yes
-                        ElseIf fileButton IsNot Nothing Then
-                            controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = FileName
-                            fileButton.PerformClick()
-                        Else
-                            If handled.Add(dialog) Then Seen.Add(dialog)
-                            dialog.Close()
-                        End If
-                    Next
-                End Sub
-            timer.Start()
-        End Sub
-
-        Private Shared Function All(parent As Control) As IEnumerable(Of Control)
-            Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) All(c).Prepend(c))
-        End Function
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            timer.Dispose()
-        End Sub
-    End Class
 
 End Class

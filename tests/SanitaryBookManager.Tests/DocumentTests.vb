@@ -167,9 +167,8 @@ Public Class DocumentTests
             Dim rows = list.flpRows.Controls.OfType(Of ucWaterAnalysisRow)().ToList()
             Assert.Equal({"Newer", "Older"}, rows.Select(Function(r) r.lblDocName.Text))
 
-            Dim opened As New List(Of Form)
-            Click(Sub() GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(rows(0).lblDocName, {EventArgs.Empty}), Nothing, opened)
-            Dim archive = opened.OfType(Of Archive)().Single()
+            Dim opened = DialogAnswers.During(Sub() GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(rows(0).lblDocName, {EventArgs.Empty}))
+            Dim archive = opened.Forms.OfType(Of Archive)().Single()
             Assert.StartsWith("Newer  (v1.0.1) | 40 days left", archive.Controls.Find("lblActiveDocTitle", True).Single().Text)
         End Using
     End Sub
@@ -232,39 +231,10 @@ Public Class DocumentTests
                 userId, documentType, name, daysLeft)
     End Sub
 
+    ''' <summary>Clicks the button while its dialogs are answered, a file dialog with fileName; returns how many
+    ''' message boxes it showed.</summary>
     Private Shared Function Click(button As Button, Optional fileName As String = Nothing) As Integer
-        Return Click(AddressOf button.PerformClick, fileName, New List(Of Form))
-    End Function
-
-    ''' <summary>
-    ''' Runs the action while an open-file dialog (Mono's own form) opens fileName and every other dialog is closed
-    ''' (and kept in opened). Returns how many message boxes were closed.
-    ''' </summary>
-    Private Shared Function Click(action As Action, fileName As String, opened As List(Of Form)) As Integer
-        Dim messageBoxes = 0
-        Using timer As New Timer With {.Interval = 200}
-            AddHandler timer.Tick,
-                Sub()
-                    For Each dialog In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso f.Visible).ToList()
-                        Dim controls = All(dialog)
-                        If dialog.GetType().Name = "DialogForm" Then
-                            controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = fileName
-                            controls.OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
-                        Else
-                            opened.Add(dialog)
-                            If dialog.GetType().Name = "MessageBoxForm" Then messageBoxes += 1
-                            dialog.Close()
-                        End If
-                    Next
-                End Sub
-            timer.Start()
-            action()
-        End Using
-        Return messageBoxes
-    End Function
-
-    Private Shared Function All(parent As Control) As IEnumerable(Of Control)
-        Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) All(c).Prepend(c))
+        Return DialogAnswers.During(AddressOf button.PerformClick, fileName).Messages.Count
     End Function
 
     ''' <summary>Answers SMTP on 127.0.0.1 at the port, accepts every mail and keeps its recipients.</summary>

@@ -1,6 +1,5 @@
 Imports System.Drawing
 Imports System.IO
-Imports System.Reflection
 Imports System.Text
 Imports System.Windows.Forms
 Imports Sanitary_Book_Manager
@@ -262,46 +261,5 @@ Public Class EmployeeTests
     Private Shared Function Find(form As Form, name As String) As Control
         Return form.Controls.Find(name, True).Single()
     End Function
-
-End Class
-
-''' <summary>
-''' While it lives, the program's dialogs are answered: a message box with Yes (its text is kept in Messages),
-''' a file dialog (Mono's own form) with fileName, any other dialog (print preview) is closed.
-''' </summary>
-Public Class DialogAnswers
-    Implements IDisposable
-
-    Public ReadOnly Messages As New List(Of String)
-    Private ReadOnly timer As New Timer With {.Interval = 200}
-
-    Public Sub New(Optional fileName As String = Nothing)
-        AddHandler timer.Tick,
-            Sub()
-                For Each dialog In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
-                    Dim controls = All(dialog)
-                    Dim text = dialog.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                    Dim fileButton = controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Save" OrElse b.Text.Replace("&", "") = "Open")
-                    If text IsNot Nothing Then
-                        Messages.Add(CStr(text.GetValue(dialog)))
-                        dialog.DialogResult = DialogResult.Yes
-                    ElseIf fileButton IsNot Nothing Then
-                        controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = fileName
-                        fileButton.PerformClick()
-                    Else
-                        dialog.Close()
-                    End If
-                Next
-            End Sub
-        timer.Start()
-    End Sub
-
-    Private Shared Function All(parent As Control) As IEnumerable(Of Control)
-        Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) All(c).Prepend(c))
-    End Function
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        timer.Dispose()
-    End Sub
 
 End Class

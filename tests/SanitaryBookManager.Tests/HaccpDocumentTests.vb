@@ -181,46 +181,14 @@ Public Class HaccpDocumentTests
     End Sub
 
     ''' <summary>
-    ''' Runs the action while an open-file dialog (Mono's own form) opens fileName, a question is answered Yes and every
-    ''' other dialog is closed, after drive has worked in one of the program's; returns the dialogs closed.
+    ''' Runs the action with its dialogs answered (a file dialog opens fileName, a question is answered Yes), after drive
+    ''' has worked in a form of the program's it shows; returns the other forms it showed.
     ''' </summary>
     Private Shared Function Click(action As Action, Optional fileName As String = Nothing, Optional drive As Action(Of Form) = Nothing) As List(Of Form)
-        Dim opened As New List(Of Form)
-        Using timer As New Timer With {.Interval = 200}
-            AddHandler timer.Tick,
-                Sub()
-                    For Each dialog In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso Not opened.Contains(f)).ToList()
-                        Dim controls = All(dialog)
-                        Dim own = dialog.GetType().Assembly Is GetType(Form).Assembly
-                        Dim open = controls.OfType(Of Button)().FirstOrDefault(Function(b) own AndAlso b.Text = "Open")
-                        Dim yes = controls.OfType(Of Button)().FirstOrDefault(Function(b) own AndAlso b.Text.Replace("&", "") = "Yes")
-                        If open IsNot Nothing Then
-                            controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = fileName
-                            open.PerformClick()
-                        ElseIf yes IsNot Nothing Then
-                            yes.PerformClick()
-                        Else
-                            opened.Add(dialog)
-                            If own OrElse drive Is Nothing Then
-                                dialog.Close()
-                            Else
-                                ' Outside the tick, so that the dialogs it opens are answered in turn.
-                                dialog.BeginInvoke(Sub()
-                                                       drive(dialog)
-                                                       dialog.Close()
-                                                   End Sub)
-                            End If
-                        End If
-                    Next
-                End Sub
-            timer.Start()
-            action()
-        End Using
-        Return opened
-    End Function
-
-    Private Shared Function All(parent As Control) As IEnumerable(Of Control)
-        Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) All(c).Prepend(c))
+        Return DialogAnswers.During(action, fileName, If(drive Is Nothing, Nothing, Sub(dialog As Form)
+                                                                                        drive(dialog)
+                                                                                        dialog.Close()
+                                                                                    End Sub)).Forms
     End Function
 
 End Class

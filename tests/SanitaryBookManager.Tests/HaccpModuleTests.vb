@@ -280,40 +280,11 @@ Public Class HaccpModuleTests
     End Sub
 
     ''' <summary>
-    ''' Runs the action while its dialogs are answered: a message box is closed (its text returned), a file dialog
-    ''' (Mono's own form) opens fileName, another dialog is handed once to fill, or closed without one.
+    ''' Runs the action while its dialogs are answered (a file dialog opens fileName, another dialog is handed once to
+    ''' fill, or closed without one) and returns the texts of its message boxes.
     ''' </summary>
     Private Shared Function Answering(action As Action, Optional fill As Action(Of Form) = Nothing, Optional fileName As String = Nothing) As List(Of String)
-        Dim messages As New List(Of String)
-        Dim seen As New HashSet(Of Form)
-        Using timer As New Timer With {.Interval = 200}
-            AddHandler timer.Tick,
-                Sub()
-                    For Each dialog In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso f.Visible).ToList()
-                        Dim text = dialog.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                        Dim controls = All(dialog)
-                        If text IsNot Nothing Then
-                            messages.Add(CStr(text.GetValue(dialog)))
-                            dialog.Close()
-                        ElseIf dialog.GetType().Name = "DialogForm" Then
-                            controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = fileName
-                            controls.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "Open").PerformClick()
-                        ElseIf fill Is Nothing Then
-                            dialog.Close()
-                        ElseIf seen.Add(dialog) Then
-                            ' Filled after this tick, so the timer goes on closing the message boxes its save shows.
-                            dialog.BeginInvoke(fill, dialog)
-                        End If
-                    Next
-                End Sub
-            timer.Start()
-            action()
-        End Using
-        Return messages
-    End Function
-
-    Private Shared Function All(parent As Control) As IEnumerable(Of Control)
-        Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) All(c).Prepend(c))
+        Return DialogAnswers.During(action, fileName, fill).Messages
     End Function
 
 End Class

@@ -131,19 +131,8 @@ Public Class HelpDeskTests
 
     ''' <summary>Clicks the link and returns "title: text" of the viewer it opens.</summary>
     Private Shared Function ViewerAfter(link As LinkLabel) As String
-        Dim shown As String = Nothing
-        Using timer As New Timer With {.Interval = 200}
-            AddHandler timer.Tick,
-                Sub()
-                    For Each viewer In Application.OpenForms.OfType(Of frmTicketMessagesViewer)().ToList()
-                        shown = viewer.MessageTitle & ": " & viewer.txtMessage.Text
-                        viewer.Close()
-                    Next
-                End Sub
-            timer.Start()
-            GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(link, {New LinkLabelLinkClickedEventArgs(link.Links(0))})
-        End Using
-        Return shown
+        Return WhileDialogOpen(Sub() GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(link, {New LinkLabelLinkClickedEventArgs(link.Links(0))}),
+                               Function(viewer As frmTicketMessagesViewer) viewer.MessageTitle & ": " & viewer.txtMessage.Text)
     End Function
 
     Private Shared Function AddTicket(userId As Integer, title As String, status As String, reply As String, days As Integer) As String

@@ -32,7 +32,7 @@ Public Class LicensingTests
                                   VALUES (@p0, 'Ana', 'Ilic', '2026-01-02', '2026-07-02', 'Valid', 'said ""ok""; fine', 1); SELECT LAST_INSERT_ID();", user.Id)
             Execute("INSERT INTO health_books (user_id, first_name, last_name) VALUES (@p0, 'Other', 'Owner')", other.Id)
             Try
-                Using form As New TrialOver(user.Id, Date.Today.AddDays(-1)), dialogs = AnswerDialogs(csv)
+                Using form As New TrialOver(user.Id, Date.Today.AddDays(-1)), dialogs As New DialogAnswers(csv)
                     form.Show()
                     DownloadButton(form).PerformClick()
                 End Using
@@ -49,7 +49,7 @@ Public Class LicensingTests
 
     Private Shared Function DownloadEnabled(expiresOn As Date) As Boolean
         ' Past the window, Load says so in a message box.
-        Using form As New TrialOver(1, expiresOn), dialogs = AnswerDialogs(Nothing)
+        Using form As New TrialOver(1, expiresOn), dialogs As New DialogAnswers()
             form.Show()
             Return DownloadButton(form).Enabled
         End Using
@@ -57,32 +57,6 @@ Public Class LicensingTests
 
     Private Shared Function DownloadButton(form As TrialOver) As Button
         Return CType(form.Controls.Find("downloadalldata", True).Single(), Button)
-    End Function
-
-    ''' <summary>
-    ''' While the returned timer lives, a save dialog (Mono's own form) saves to fileName and a message box is closed.
-    ''' </summary>
-    Private Shared Function AnswerDialogs(fileName As String) As Timer
-        Dim timer As New Timer With {.Interval = 200}
-        AddHandler timer.Tick,
-            Sub()
-                For Each dialog In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
-                    Dim controls = All(dialog)
-                    Dim save = controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text = "Save")
-                    If save Is Nothing Then
-                        dialog.Close()
-                    Else
-                        controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = fileName
-                        save.PerformClick()
-                    End If
-                Next
-            End Sub
-        timer.Start()
-        Return timer
-    End Function
-
-    Private Shared Function All(parent As Control) As IEnumerable(Of Control)
-        Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) All(c).Prepend(c))
     End Function
 
 End Class

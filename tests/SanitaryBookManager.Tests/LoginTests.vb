@@ -275,25 +275,11 @@ Public Class LoginTests
         Return CType(GetType(Form1).GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(form), T)
     End Function
 
-    ''' <summary>Closes each dialog this thread opens during the action, as a user would, and returns what each said
-    ''' (a message box its text, another form its title).</summary>
+    ''' <summary>What each dialog the action opens said, answered as a user would: a message box its text, another
+    ''' form its title.</summary>
     Private Shared Function DialogsDuring(action As Action) As List(Of String)
-        Dim seen As New List(Of String)
-        Dim closed As New HashSet(Of Form)
-        Using timer As New System.Windows.Forms.Timer With {.Interval = 100}
-            AddHandler timer.Tick,
-                Sub()
-                    For Each dialog In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso Not f.InvokeRequired).ToList()
-                        Dim text = dialog.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                        If closed.Add(dialog) Then seen.Add(If(text Is Nothing, dialog.Text, CStr(text.GetValue(dialog))))
-                        ' A dialog still opening ignores Close, so it is closed again on the next tick.
-                        dialog.Close()
-                    Next
-                End Sub
-            timer.Start()
-            action()
-        End Using
-        Return seen
+        Dim dialogs = DialogAnswers.During(action)
+        Return dialogs.Messages.Concat(dialogs.Forms.Select(Function(f) f.Text)).ToList()
     End Function
 
     ''' <summary>Runs xdotool on the display and returns the lines it printed (Mono sets no _NET_WM_PID, so windows

@@ -92,24 +92,6 @@ Public Class ResultsAndFailureDetailsTests
         Return form.FlowPanelResults.Controls.Cast(Of ResultItemControl)().Select(Function(item) item.HbId).ToArray()
     End Function
 
-    ''' <summary>Runs the action that shows a modal form of type T, reads it once it has loaded, and closes it.</summary>
-    Private Shared Function WhileDialogOpen(Of T As Form, TResult)(action As Action, read As Func(Of T, TResult)) As TResult
-        Dim result As TResult
-        Dim timer As New Windows.Forms.Timer With {.Interval = 200}
-        AddHandler timer.Tick,
-            Sub()
-                Dim dialog = Application.OpenForms.OfType(Of T)().FirstOrDefault()
-                If dialog Is Nothing Then Return
-                timer.Stop()
-                result = read(dialog)
-                dialog.Close()
-            End Sub
-        timer.Start()
-        action()
-        timer.Dispose()
-        Return result
-    End Function
-
     ''' <summary>Raises the control's Click as a mouse click on it does.</summary>
     Private Shared Sub Click(control As Control)
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {EventArgs.Empty})

@@ -116,19 +116,12 @@ Public Class SanitaryExaminationTests
     Public Sub ShowOpensTheSelectedExamination()
         Dim bookId = NewBook("Valid", 30)
         Examination(bookId, "Positive")
-        Dim view As SanitaryExaminationView = Nothing
-        Using form As New SanitaryExaminationForm With {.HealthBookId = bookId}, timer As New Timer With {.Interval = 200}
-            AddHandler timer.Tick, Sub()
-                                       Dim shown = Application.OpenForms.OfType(Of SanitaryExaminationView)().FirstOrDefault()
-                                       If shown Is Nothing Then Exit Sub
-                                       view = shown
-                                       shown.Close()
-                                   End Sub
+        Using form As New SanitaryExaminationForm With {.HealthBookId = bookId}
             form.Show()
-            timer.Start()
-            form.Guna2Button3.PerformClick()
+            Dim shown = WhileDialogOpen(AddressOf form.Guna2Button3.PerformClick,
+                                        Function(view As SanitaryExaminationView) {"lblEmployee", "lblProtocolNumber", "lblThroatResult"}.Select(Function(n) view.Controls.Find(n, True).Single().Text).ToArray())
+            Assert.Equal({"Ana Ilic", "P-1", "Positive"}, shown)
         End Using
-        Assert.Equal({"Ana Ilic", "P-1", "Positive"}, {"lblEmployee", "lblProtocolNumber", "lblThroatResult"}.Select(Function(n) view.Controls.Find(n, True).Single().Text))
     End Sub
 
     <Fact>
