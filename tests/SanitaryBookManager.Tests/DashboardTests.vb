@@ -1,8 +1,6 @@
 Imports System.Collections.Concurrent
 Imports System.Diagnostics
 Imports System.IO
-Imports System.Net
-Imports System.Net.Sockets
 Imports System.Reflection
 Imports System.Runtime.ExceptionServices
 Imports System.Text
@@ -189,51 +187,43 @@ Public Class DashboardTests
 
     <Fact>
     Public Sub ExpiryMailsReachTheHoldersAndTheAdminWithThePdfAndTheLogIsSavedSharedAndCleared()
-        Dim useGlobal As Boolean, host As String = "", port As Integer, login As String = "", password As String = "", ssl As Boolean
-        MailConfig.LoadSmtpSettings(useGlobal, host, port, login, password, ssl)
-        Dim adminMail As String = Sanitary_Book_Manager.My.Settings.admin_mail
-        Dim listener As New TcpListener(IPAddress.Loopback, 0)
-        listener.Start()
-        Dim mails = ReceiveMails(listener)
         Dim saved As String = Path.Combine(Path.GetTempPath(), "sbm-" & Guid.NewGuid().ToString("N") & ".txt")
-        Try
-            MailConfig.SaveSmtpSettings(False, "127.0.0.1", CType(listener.LocalEndpoint, IPEndPoint).Port, "", "", False)
-            Sanitary_Book_Manager.My.Settings.admin_mail = "admin@example.test"
-            WithDashboard(
-                Sub(userId)
-                    For Each days In {5, 20, 60}
-                        Execute("UPDATE health_books SET user_email = @p1 WHERE id = @p0", AddBook(userId, "Day" & days, days), $"day{days}@example.test")
-                    Next
-                End Sub,
-                Sub(dashboard, dialogs, user)
-                    Raise(dashboard.label3da, "OnClick", EventArgs.Empty)
-                    dashboard.btnsendalert.PerformClick()
-                    Assert.False(dashboard.btnsendalert.Enabled)
-                    Pump(Function() dashboard.log_list.Items.Count = 3, 60000)
-                    Dim log = dashboard.log_list.Items.Cast(Of Object)().Select(Function(i) i.ToString()).ToList()
-                    Assert.Equal({"✅ [SEND] Day5 Ilic - day5@example.test", "✅ [SEND] Day20 Ilic - day20@example.test", "✅ Expiration PDF sent to administrator."}, log)
-                    Assert.Equal({"admin@example.test", "day20@example.test", "day5@example.test"}, mails.Keys.OrderBy(Function(k) k))
-                    Assert.Contains("filename=Expiring_Users_Report.pdf", mails("admin@example.test"), StringComparison.OrdinalIgnoreCase)
+        Using sink As New SmtpSink(), mailSettings As New SavedMailSettings(sink.Port)
+            Try
+                Sanitary_Book_Manager.My.Settings.admin_mail = "admin@example.test"
+                WithDashboard(
+                    Sub(userId)
+                        For Each days In {5, 20, 60}
+                            Execute("UPDATE health_books SET user_email = @p1 WHERE id = @p0", AddBook(userId, "Day" & days, days), $"day{days}@example.test")
+                        Next
+                    End Sub,
+                    Sub(dashboard, dialogs, user)
+                        Raise(dashboard.label3da, "OnClick", EventArgs.Empty)
+                        dashboard.btnsendalert.PerformClick()
+                        Assert.False(dashboard.btnsendalert.Enabled)
+                        Pump(Function() dashboard.log_list.Items.Count = 3, 60000)
+                        Dim log = dashboard.log_list.Items.Cast(Of Object)().Select(Function(i) i.ToString()).ToList()
+                        Assert.Equal({"✅ [SEND] Day5 Ilic - day5@example.test", "✅ [SEND] Day20 Ilic - day20@example.test", "✅ Expiration PDF sent to administrator."}, log)
+                        Assert.Equal({"admin@example.test", "day20@example.test", "day5@example.test"}, sink.Recipients.OrderBy(Function(k) k))
+                        Assert.Contains("filename=Expiring_Users_Report.pdf", sink.Mails.Single(Function(m) m.Recipients.Contains("admin@example.test")).Text, StringComparison.OrdinalIgnoreCase)
 
-                    Dim drafts As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "Outlook", "Drafts")
-                    Dim before = If(Directory.Exists(drafts), Directory.GetFiles(drafts), {})
-                    Member(Of Button)(dashboard, "sharelog").PerformClick()
-                    Dim draft = File.ReadAllLines(Directory.GetFiles(drafts).Except(before).Single())
-                    Assert.Equal("Subject: Application log", draft(0))
-                    Assert.Equal(log, File.ReadAllLines(draft(1).Substring("Attachment: ".Length)))
+                        Dim drafts As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "Outlook", "Drafts")
+                        Dim before = If(Directory.Exists(drafts), Directory.GetFiles(drafts), {})
+                        Member(Of Button)(dashboard, "sharelog").PerformClick()
+                        Dim draft = File.ReadAllLines(Directory.GetFiles(drafts).Except(before).Single())
+                        Assert.Equal("Subject: Application log", draft(0))
+                        Assert.Equal(log, File.ReadAllLines(draft(1).Substring("Attachment: ".Length)))
 
-                    dialogs.FileName = saved
-                    Member(Of Button)(dashboard, "download_log").PerformClick()
-                    Assert.Equal(log, File.ReadAllLines(saved))
-                    Member(Of Button)(dashboard, "clearlog").PerformClick()
-                    Assert.Empty(dashboard.log_list.Items)
-                End Sub)
-        Finally
-            listener.Stop()
-            MailConfig.SaveSmtpSettings(useGlobal, host, port, login, password, ssl)
-            Sanitary_Book_Manager.My.Settings.admin_mail = adminMail
-            File.Delete(saved)
-        End Try
+                        dialogs.FileName = saved
+                        Member(Of Button)(dashboard, "download_log").PerformClick()
+                        Assert.Equal(log, File.ReadAllLines(saved))
+                        Member(Of Button)(dashboard, "clearlog").PerformClick()
+                        Assert.Empty(dashboard.log_list.Items)
+                    End Sub)
+            Finally
+                File.Delete(saved)
+            End Try
+        End Using
     End Sub
 
     <Fact>
@@ -417,43 +407,6 @@ Public Class DashboardTests
 
     Private Shared Function Member(Of T)(owner As Object, name As String) As T
         Return CType(owner.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(owner), T)
-    End Function
-
-    ''' <summary>Takes every mail sent to the listener, by recipient.</summary>
-    Private Shared Function ReceiveMails(listener As TcpListener) As ConcurrentDictionary(Of String, String)
-        Dim mails As New ConcurrentDictionary(Of String, String)
-        Task.Run(
-            Sub()
-                Try
-                    Do
-                        Using client = listener.AcceptTcpClient(), stream = client.GetStream(),
-                              reader As New StreamReader(stream), writer As New StreamWriter(stream) With {.AutoFlush = True, .NewLine = vbCrLf}
-                            Dim recipient As String = ""
-                            writer.WriteLine("220 test")
-                            Dim line = reader.ReadLine()
-                            Do Until line Is Nothing OrElse line.StartsWith("QUIT", StringComparison.OrdinalIgnoreCase)
-                                If line.StartsWith("RCPT TO:", StringComparison.OrdinalIgnoreCase) Then recipient = line.Substring(8).Trim(" "c, "<"c, ">"c)
-                                If line.Equals("DATA", StringComparison.OrdinalIgnoreCase) Then
-                                    writer.WriteLine("354 end with .")
-                                    Dim mail As New StringBuilder()
-                                    line = reader.ReadLine()
-                                    Do Until line Is Nothing OrElse line = "."
-                                        mail.AppendLine(line)
-                                        line = reader.ReadLine()
-                                    Loop
-                                    mails(recipient) = mail.ToString()
-                                End If
-                                writer.WriteLine("250 ok")
-                                line = reader.ReadLine()
-                            Loop
-                            writer.WriteLine("221 bye")
-                        End Using
-                    Loop
-                Catch ex As SocketException
-                    ' The listener stopped.
-                End Try
-            End Sub)
-        Return mails
     End Function
 
     ''' <summary>Waits for a visible window with this title that is not one of others, and returns its id.</summary>

@@ -1,6 +1,4 @@
 Imports System.IO
-Imports System.Net
-Imports System.Net.Sockets
 Imports System.Reflection
 Imports System.Windows.Forms
 Imports Sanitary_Book_Manager
@@ -176,10 +174,7 @@ Public Class DocumentTests
     <Fact>
     Public Sub ALicenceEndingWithin30DaysIsMailedOnceADayAndAFailedSendIsNotLogged()
         AddRow(user.Id, "operating_licence", "Licence M", 10, "user_mail = 'lic@example.test'")
-        Dim useGlobal As Boolean, host As String = "", port As Integer, login As String = "", password As String = "", ssl As Boolean
-        MailConfig.LoadSmtpSettings(useGlobal, host, port, login, password, ssl)
-        MailConfig.SaveSmtpSettings(False, "127.0.0.1", 2527, "", "", False)
-        Try
+        Using New SavedMailSettings(2527)
             ' Nothing listens on the port yet.
             OperatingLicenceNotifier.CheckAndNotify(user.Id)
             Assert.Equal(0L, Execute("SELECT COUNT(*) FROM notification_log WHERE user_id = @p0", user.Id))
@@ -190,9 +185,7 @@ Public Class DocumentTests
                 Assert.Equal({"lic@example.test"}, sink.Recipients)
             End Using
             Assert.Equal(1L, Execute("SELECT COUNT(*) FROM notification_log WHERE user_id = @p0 AND notify_date = CURDATE()", user.Id))
-        Finally
-            MailConfig.SaveSmtpSettings(useGlobal, host, port, login, password, ssl)
-        End Try
+        End Using
     End Sub
 
     <Fact>
@@ -236,61 +229,5 @@ Public Class DocumentTests
     Private Shared Function Click(button As Button, Optional fileName As String = Nothing) As Integer
         Return DialogAnswers.During(AddressOf button.PerformClick, fileName).Messages.Count
     End Function
-
-    ''' <summary>Answers SMTP on 127.0.0.1 at the port, accepts every mail and keeps its recipients.</summary>
-    Private NotInheritable Class SmtpSink
-        Implements IDisposable
-
-        Private ReadOnly listener As TcpListener
-        Private ReadOnly received As New List(Of String)()
-
-        Public Sub New(port As Integer)
-            listener = New TcpListener(IPAddress.Loopback, port)
-            listener.Start()
-            Call New Threading.Thread(AddressOf Serve) With {.IsBackground = True}.Start()
-        End Sub
-
-        Public ReadOnly Property Recipients As String()
-            Get
-                SyncLock received
-                    Return received.ToArray()
-                End SyncLock
-            End Get
-        End Property
-
-        Private Sub Serve()
-            Try
-                Do
-                    Using client = listener.AcceptTcpClient(), stream = client.GetStream(),
-                          reader As New StreamReader(stream), writer As New StreamWriter(stream) With {.AutoFlush = True, .NewLine = vbCrLf}
-                        writer.WriteLine("220 sink")
-                        Dim line = reader.ReadLine()
-                        While line IsNot Nothing AndAlso Not line.StartsWith("QUIT", StringComparison.OrdinalIgnoreCase)
-                            If line.StartsWith("RCPT", StringComparison.OrdinalIgnoreCase) Then
-                                SyncLock received
-                                    received.Add(line.Substring(line.IndexOf("<"c) + 1).TrimEnd(">"c))
-                                End SyncLock
-                            End If
-                            If line.Equals("DATA", StringComparison.OrdinalIgnoreCase) Then
-                                writer.WriteLine("354 end with .")
-                                Do
-                                    line = reader.ReadLine()
-                                Loop Until line Is Nothing OrElse line = "."
-                            End If
-                            writer.WriteLine("250 ok")
-                            line = reader.ReadLine()
-                        End While
-                        writer.WriteLine("221 bye")
-                    End Using
-                Loop
-            Catch
-                ' The listener was stopped or a client went away.
-            End Try
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            listener.Stop()
-        End Sub
-    End Class
 
 End Class

@@ -1,8 +1,4 @@
-Imports System.IO
-Imports System.Net
-Imports System.Net.Sockets
 Imports System.Reflection
-Imports System.Threading.Tasks
 Imports System.Windows.Forms
 Imports MySql.Data.MySqlClient
 Imports Sanitary_Book_Manager
@@ -14,13 +10,8 @@ Public Class HelpDeskTests
 
     <Fact>
     Public Sub ATicketNeedsATitleAndIsStoredUnderTheUserAndMailedToSupport()
-        Dim useGlobal As Boolean, host As String = Nothing, port As Integer, login As String = Nothing, password As String = Nothing, ssl As Boolean
-        MailConfig.LoadSmtpSettings(useGlobal, host, port, login, password, ssl)
-        Dim listener As New TcpListener(IPAddress.Loopback, 0)
-        listener.Start()
-        Using user As New TestUser(), dialogs As New DialogAnswers()
+        Using sink As New SmtpSink(), mailSettings As New SavedMailSettings(sink.Port), user As New TestUser(), dialogs As New DialogAnswers()
             Try
-                MailConfig.SaveSmtpSettings(False, "127.0.0.1", CType(listener.LocalEndpoint, IPEndPoint).Port, "", "", False)
                 Module1.LoggedInUserID = user.Id
                 Dim form = Sanitary_Book_Manager.My.MyProject.Forms.FeedBack
                 form.txtFullName.Text = "Ana Test"
@@ -38,19 +29,17 @@ Public Class HelpDeskTests
                 Assert.Equal(0L, HelpDesk("SELECT COUNT(*) FROM feedback_tickets WHERE user_id = @p0", user.Id))
 
                 form.txtTitle.Text = "Export empty"
-                Dim mail = ReceiveOneMail(listener)
                 Using confirm As New frmConfirm()
                     confirm.Show()
                     confirm.globalHD.Checked = True
                     confirm.btnsend.PerformClick()
                     Assert.Equal(confirm.TicketID, HelpDesk("SELECT ticket_id FROM feedback_tickets WHERE user_id = @p0 AND title = 'Export empty' AND priority = 'High' AND status = 'Pending'", user.Id))
-                    Assert.Contains("To: support@dravevex.example", mail.Result)
-                    Assert.Contains("Subject: [Feedback][High] Export empty - " & confirm.TicketID, mail.Result)
+                    Dim mail = sink.Mails.Single().Text
+                    Assert.Contains("To: support@dravevex.example", mail)
+                    Assert.Contains("Subject: [Feedback][High] Export empty - " & confirm.TicketID, mail)
                 End Using
                 Assert.Equal("", form.txtTitle.Text)
             Finally
-                listener.Stop()
-                MailConfig.SaveSmtpSettings(useGlobal, host, port, login, password, ssl)
                 HelpDesk("DELETE FROM feedback_tickets WHERE user_id = @p0", user.Id)
                 Sanitary_Book_Manager.My.MyProject.Forms.FeedBack.Dispose()
             End Try
@@ -155,33 +144,6 @@ Public Class HelpDeskTests
                 Return cmd.ExecuteScalar()
             End Using
         End Using
-    End Function
-
-    ''' <summary>Takes one mail over SMTP and returns its lines.</summary>
-    Private Shared Function ReceiveOneMail(listener As TcpListener) As Task(Of String)
-        Return Task.Run(
-            Function()
-                Using client = listener.AcceptTcpClient(), stream = client.GetStream(),
-                      reader As New StreamReader(stream), writer As New StreamWriter(stream) With {.AutoFlush = True, .NewLine = vbCrLf}
-                    Dim mail As New Text.StringBuilder()
-                    writer.WriteLine("220 test")
-                    Dim line = reader.ReadLine()
-                    Do Until line Is Nothing OrElse line.StartsWith("QUIT", StringComparison.OrdinalIgnoreCase)
-                        If line.Equals("DATA", StringComparison.OrdinalIgnoreCase) Then
-                            writer.WriteLine("354 end with .")
-                            line = reader.ReadLine()
-                            Do Until line Is Nothing OrElse line = "."
-                                mail.AppendLine(line)
-                                line = reader.ReadLine()
-                            Loop
-                        End If
-                        writer.WriteLine("250 ok")
-                        line = reader.ReadLine()
-                    Loop
-                    writer.WriteLine("221 bye")
-                    Return mail.ToString()
-                End Using
-            End Function)
     End Function
 
 End Class

@@ -1,11 +1,8 @@
 Imports System.Diagnostics
 Imports System.IO
-Imports System.Net
-Imports System.Net.Sockets
 Imports System.Reflection
 Imports System.Text.RegularExpressions
 Imports System.Threading
-Imports System.Threading.Tasks
 Imports System.Windows.Forms
 Imports Sanitary_Book_Manager
 Imports Xunit
@@ -166,27 +163,16 @@ Public Class LoginTests
 
     <Fact>
     Public Sub ForgotPasswordMailsANewPasswordThatBecomesTheAccounts()
-        Dim useGlobal As Boolean, host As String = Nothing, port As Integer, login As String = Nothing, password As String = Nothing, ssl As Boolean
-        MailConfig.LoadSmtpSettings(useGlobal, host, port, login, password, ssl)
-        Dim listener As New TcpListener(IPAddress.Loopback, 0)
-        listener.Start()
-        Try
-            MailConfig.SaveSmtpSettings(False, "127.0.0.1", CType(listener.LocalEndpoint, IPEndPoint).Port, "", "", False)
-            Dim mail = ReceiveOneMail(listener)
-            Using user As New TestUser(), form As New Form1()
-                form.Show()
-                form.cmbmail.Text = user.Email
+        Using sink As New SmtpSink(), mailSettings As New SavedMailSettings(sink.Port), user As New TestUser(), form As New Form1()
+            form.Show()
+            form.cmbmail.Text = user.Email
 
-                Dim dialogs = DialogsDuring(Sub() GetType(Form1).GetMethod("LinkLabel1_LinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {form, Nothing}))
+            Dim dialogs = DialogsDuring(Sub() GetType(Form1).GetMethod("LinkLabel1_LinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {form, Nothing}))
 
-                Assert.Equal({"A new password has been sent to " & user.Email & "."}, dialogs)
-                Dim newPassword As String = Regex.Match(mail.Result, "new password is: (\w+)").Groups(1).Value
-                Assert.Equal(HashPassword(newPassword), Execute("SELECT password FROM users WHERE id = @p0", user.Id))
-            End Using
-        Finally
-            listener.Stop()
-            MailConfig.SaveSmtpSettings(useGlobal, host, port, login, password, ssl)
-        End Try
+            Assert.Equal({"A new password has been sent to " & user.Email & "."}, dialogs)
+            Dim newPassword As String = Regex.Match(sink.Mails.Single().Text, "new password is: (\w+)").Groups(1).Value
+            Assert.Equal(HashPassword(newPassword), Execute("SELECT password FROM users WHERE id = @p0", user.Id))
+        End Using
     End Sub
 
     <Fact>
@@ -290,33 +276,6 @@ Public Class LoginTests
             run.WaitForExit()
             Return output.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
         End Using
-    End Function
-
-    ''' <summary>Takes one mail over SMTP and returns its lines.</summary>
-    Private Shared Function ReceiveOneMail(listener As TcpListener) As Task(Of String)
-        Return Task.Run(
-            Function()
-                Using client = listener.AcceptTcpClient(), stream = client.GetStream(),
-                      reader As New StreamReader(stream), writer As New StreamWriter(stream) With {.AutoFlush = True, .NewLine = vbCrLf}
-                    Dim mail As New Text.StringBuilder()
-                    writer.WriteLine("220 test")
-                    Dim line = reader.ReadLine()
-                    Do Until line Is Nothing OrElse line.StartsWith("QUIT", StringComparison.OrdinalIgnoreCase)
-                        If line.Equals("DATA", StringComparison.OrdinalIgnoreCase) Then
-                            writer.WriteLine("354 end with .")
-                            line = reader.ReadLine()
-                            Do Until line Is Nothing OrElse line = "."
-                                mail.AppendLine(line)
-                                line = reader.ReadLine()
-                            Loop
-                        End If
-                        writer.WriteLine("250 ok")
-                        line = reader.ReadLine()
-                    Loop
-                    writer.WriteLine("221 bye")
-                    Return mail.ToString()
-                End Using
-            End Function)
     End Function
 
 End Class

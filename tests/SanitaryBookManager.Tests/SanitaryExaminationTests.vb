@@ -1,6 +1,4 @@
 Imports System.IO
-Imports System.Net
-Imports System.Net.Sockets
 Imports System.Reflection
 Imports System.Windows.Forms
 Imports Sanitary_Book_Manager
@@ -12,13 +10,12 @@ Public Class SanitaryExaminationTests
     Implements IDisposable
 
     Private ReadOnly books As New List(Of Integer)
-    Private ReadOnly sink As New MailSink()
-    Private useGlobal As Boolean, host As String, port As Integer, login As String, password As String, ssl As Boolean
+    Private ReadOnly sink As New SmtpSink()
+    Private ReadOnly mailSettings As SavedMailSettings
 
     Public Sub New()
         TestDatabase.UseLocalServer()
-        MailConfig.LoadSmtpSettings(useGlobal, host, port, login, password, ssl)
-        MailConfig.SaveSmtpSettings(False, "127.0.0.1", sink.Port, "", "", False)
+        mailSettings = New SavedMailSettings(sink.Port)
     End Sub
 
     <Fact>
@@ -82,7 +79,7 @@ Public Class SanitaryExaminationTests
 
         Assert.Equal("Valid|FIT|Dr. Petrovic", Execute("SELECT CONCAT_WS('|', b.status, e.fitness_status, e.doctor_name) FROM health_books b JOIN sanitary_examinations e ON e.health_book_id = b.id WHERE b.id = @p0", bookId))
         Assert.StartsWith("Marked as valid", CStr(Execute("SELECT comment FROM health_book_history WHERE health_book_id = @p0", bookId)))
-        Dim mail = sink.Mails.Single()
+        Dim mail = sink.Mails.Single().Text
         Assert.Contains("To: ana@example.test", mail)
         Assert.Contains("marked as VALID", mail)
     End Sub
@@ -96,14 +93,14 @@ Public Class SanitaryExaminationTests
         Assess(positiveId, "Fit for work")
         Assert.Equal("Invalid|1|Throat swab: Positive|[INVALID] Throat swab: Positive",
                      Execute("SELECT CONCAT_WS('|', status, total_failure, comment, (SELECT GROUP_CONCAT(comment) FROM health_book_history WHERE health_book_id = @p0)) FROM health_books WHERE id = @p0", positiveId))
-        Assert.Contains("are not negative", sink.Mails.First())
+        Assert.Contains("are not negative", sink.Mails.First().Text)
 
         ' All negative but pending: Invalid, and the mail says the results are negative.
         Dim pendingId = NewBook("Valid", 30)
         Examination(pendingId, "Negative")
         Assess(pendingId, "Pending")
         Assert.Equal("Invalid|1", Execute("SELECT CONCAT_WS('|', status, total_failure) FROM health_books WHERE id = @p0", pendingId))
-        Assert.Contains("All required microbiological test results are negative, but", sink.Mails.Last())
+        Assert.Contains("All required microbiological test results are negative, but", sink.Mails.Last().Text)
 
         ' An expired book keeps its status.
         Dim expiredId = NewBook("Expired", -1)
@@ -195,7 +192,7 @@ Public Class SanitaryExaminationTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        MailConfig.SaveSmtpSettings(useGlobal, host, port, login, password, ssl)
+        mailSettings.Dispose()
         sink.Dispose()
         For Each id In books
             Execute("DELETE c FROM sanitary_clinical_findings c JOIN sanitary_examinations e ON e.id = c.examination_id WHERE e.health_book_id = @p0", id)
@@ -204,68 +201,5 @@ Public Class SanitaryExaminationTests
                      DELETE FROM health_book_results WHERE health_book_id = @p0; DELETE FROM health_books WHERE id = @p0", id)
         Next
     End Sub
-
-    ''' <summary>Answers SMTP on 127.0.0.1 at a free port and keeps each mail's text.</summary>
-    Private NotInheritable Class MailSink
-        Implements IDisposable
-
-        Private ReadOnly listener As New TcpListener(IPAddress.Loopback, 0)
-        Private ReadOnly received As New List(Of String)
-
-        Public Sub New()
-            listener.Start()
-            Call New Threading.Thread(AddressOf Serve) With {.IsBackground = True}.Start()
-        End Sub
-
-        Public ReadOnly Property Port As Integer
-            Get
-                Return CType(listener.LocalEndpoint, IPEndPoint).Port
-            End Get
-        End Property
-
-        Public ReadOnly Property Mails As String()
-            Get
-                SyncLock received
-                    Return received.ToArray()
-                End SyncLock
-            End Get
-        End Property
-
-        Private Sub Serve()
-            Try
-                Do
-                    Using client = listener.AcceptTcpClient(), stream = client.GetStream(),
-                          reader As New StreamReader(stream), writer As New StreamWriter(stream) With {.AutoFlush = True, .NewLine = vbCrLf}
-                        Dim mail As New Text.StringBuilder()
-                        writer.WriteLine("220 sink")
-                        Dim line = reader.ReadLine()
-                        Do Until line Is Nothing OrElse line.StartsWith("QUIT", StringComparison.OrdinalIgnoreCase)
-                            If line.Equals("DATA", StringComparison.OrdinalIgnoreCase) Then
-                                writer.WriteLine("354 end with .")
-                                line = reader.ReadLine()
-                                Do Until line Is Nothing OrElse line = "."
-                                    mail.AppendLine(line)
-                                    line = reader.ReadLine()
-                                Loop
-                                SyncLock received
-                                    received.Add(mail.ToString())
-                                End SyncLock
-                            End If
-                            writer.WriteLine("250 ok")
-                            line = reader.ReadLine()
-                        Loop
-                        writer.WriteLine("221 bye")
-                    End Using
-                Loop
-            Catch ex As SocketException
-                ' The listener was stopped.
-            End Try
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            listener.Stop()
-        End Sub
-
-    End Class
 
 End Class

@@ -1,10 +1,7 @@
 Imports System.Drawing
 Imports System.IO
-Imports System.Net
-Imports System.Net.Sockets
 Imports System.Reflection
 Imports System.Threading
-Imports System.Threading.Tasks
 Imports System.Windows.Forms
 Imports Sanitary_Book_Manager
 Imports Xunit
@@ -18,22 +15,20 @@ Public Class SettingsTests
     Private ReadOnly user As New TestUser()
     Private ReadOnly image As String = Path.Combine(Path.GetTempPath(), "settings-test-" & Guid.NewGuid().ToString("N") & ".png")
     Private ReadOnly settings As Sanitary_Book_Manager.My.MySettings = Sanitary_Book_Manager.My.Settings
-    Private ReadOnly saved As String() = {settings.admin_mail, settings.CustomSanitaryMessage, settings.CustomSanitaryMessage1}
-    Private useGlobal As Boolean, host As String = "", port As Integer, login As String = "", password As String = "", ssl As Boolean
+    Private ReadOnly saved As String() = {settings.CustomSanitaryMessage, settings.CustomSanitaryMessage1}
+    Private ReadOnly mailSettings As New SavedMailSettings()
 
     Public Sub New()
         Module1.LoggedInUserID = user.Id
-        MailConfig.LoadSmtpSettings(useGlobal, host, port, login, password, ssl)
         Using bitmap As New Bitmap(16, 16)
             bitmap.Save(image, Imaging.ImageFormat.Png)
         End Using
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        MailConfig.SaveSmtpSettings(useGlobal, host, port, login, password, ssl)
-        settings.admin_mail = saved(0)
-        settings.CustomSanitaryMessage = saved(1)
-        settings.CustomSanitaryMessage1 = saved(2)
+        mailSettings.Dispose()
+        settings.CustomSanitaryMessage = saved(0)
+        settings.CustomSanitaryMessage1 = saved(1)
         settings.update = True
         settings.Save()
         Execute("DELETE FROM company_settings WHERE user_id = @p0", user.Id)
@@ -50,21 +45,16 @@ Public Class SettingsTests
             Click(form.btntestsend)
             Assert.Equal("Client mode requires SMTP Host.", dialogs.Messages.Last())
 
-            Dim sink As New TcpListener(IPAddress.Loopback, 0)
-            sink.Start()
-            Try
-                Dim recipient = ReceiveOneMail(sink)
+            Using sink As New SmtpSink()
                 form.txtSmtpHost.Text = "127.0.0.1"
-                form.txtSmtpPort.Text = CType(sink.LocalEndpoint, IPEndPoint).Port.ToString()
+                form.txtSmtpPort.Text = sink.Port.ToString()
                 form.chkSmtpSsl.Checked = False
                 form.txtFromAddress.Text = "admin@example.test"
                 Click(form.edit_save)
                 Click(form.btntestsend)
                 Assert.Equal({"Mail settings saved.", "Test email sent successfully."}, dialogs.Messages.Skip(1))
-                Assert.Equal("admin@example.test", recipient.Result)
-            Finally
-                sink.Stop()
-            End Try
+                Assert.Equal({"admin@example.test"}, sink.Recipients)
+            End Using
         End Using
 
         Using again As New SettingsNew()
@@ -195,22 +185,17 @@ Public Class SettingsTests
     Public Sub TheOldSettingsSaveTheMailSettingsAndSendTheTestMail()
         Using form As New Settings(), dialogs As New DialogAnswers()
             form.Show()
-            Dim sink As New TcpListener(IPAddress.Loopback, 0)
-            sink.Start()
-            Try
-                Dim recipient = ReceiveOneMail(sink)
+            Using sink As New SmtpSink()
                 form.chkUseLocalSmtp.Checked = True
                 form.txtSmtpHost.Text = "127.0.0.1"
-                form.txtSmtpPort.Text = CType(sink.LocalEndpoint, IPEndPoint).Port.ToString()
+                form.txtSmtpPort.Text = sink.Port.ToString()
                 form.chkSmtpSsl.Checked = False
                 form.txtFromAddress.Text = "boss@example.test"
                 Click(form.edit_save)
                 Click(form.btntestsend)
                 Assert.Equal({"Mail settings saved.", "Test email sent successfully."}, dialogs.Messages)
-                Assert.Equal("boss@example.test", recipient.Result)
-            Finally
-                sink.Stop()
-            End Try
+                Assert.Equal({"boss@example.test"}, sink.Recipients)
+            End Using
         End Using
         Assert.False(MailConfig.IsGlobalMail())
         Assert.Equal("boss@example.test", settings.admin_mail)
@@ -260,32 +245,6 @@ Public Class SettingsTests
 
     Private Shared Function Member(Of T)(form As Form, name As String) As T
         Return CType(form.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(form), T)
-    End Function
-
-    ''' <summary>Takes one mail over SMTP and returns its recipient.</summary>
-    Private Shared Function ReceiveOneMail(listener As TcpListener) As Task(Of String)
-        Return Task.Run(
-            Function()
-                Using client = listener.AcceptTcpClient(), stream = client.GetStream(),
-                      reader As New StreamReader(stream), writer As New StreamWriter(stream) With {.AutoFlush = True, .NewLine = vbCrLf}
-                    Dim recipient As String = Nothing
-                    writer.WriteLine("220 test")
-                    Dim line = reader.ReadLine()
-                    Do Until line Is Nothing OrElse line.StartsWith("QUIT", StringComparison.OrdinalIgnoreCase)
-                        If line.StartsWith("RCPT", StringComparison.OrdinalIgnoreCase) Then recipient = line.Substring(line.IndexOf("<"c) + 1).TrimEnd(">"c)
-                        If line.Equals("DATA", StringComparison.OrdinalIgnoreCase) Then
-                            writer.WriteLine("354 end with .")
-                            Do
-                                line = reader.ReadLine()
-                            Loop Until line Is Nothing OrElse line = "."
-                        End If
-                        writer.WriteLine("250 ok")
-                        line = reader.ReadLine()
-                    Loop
-                    writer.WriteLine("221 bye")
-                    Return recipient
-                End Using
-            End Function)
     End Function
 
 End Class

@@ -1,9 +1,5 @@
-Imports System.IO
-Imports System.Net
-Imports System.Net.Sockets
 Imports System.Reflection
 Imports System.Threading
-Imports System.Threading.Tasks
 Imports System.Windows.Forms
 Imports Sanitary_Book_Manager
 Imports Xunit
@@ -59,13 +55,7 @@ Public Class TaskAndNotificationTests
 
     <Fact>
     Public Sub ARunningTaskCountsDownThenFinishesAndMailsTheAdminOnce()
-        Dim useGlobal As Boolean, smtpHost As String = Nothing, port As Integer, login As String = Nothing, password As String = Nothing, ssl As Boolean
-        MailConfig.LoadSmtpSettings(useGlobal, smtpHost, port, login, password, ssl)
-        Dim adminMail = Sanitary_Book_Manager.My.Settings.admin_mail
-        Dim listener As New TcpListener(IPAddress.Loopback, 0)
-        listener.Start()
-        Try
-            MailConfig.SaveSmtpSettings(False, "127.0.0.1", CType(listener.LocalEndpoint, IPEndPoint).Port, "", "", False)
+        Using sink As New SmtpSink(), mailSettings As New SavedMailSettings(sink.Port)
             Sanitary_Book_Manager.My.Settings.admin_mail = "admin@example.test"
             Assert.Equal("1 hour 30 min", ShowCard(AddTask(Date.Now.AddMinutes(90.5), EmailOption)).lblTimeLeft.Text)
 
@@ -73,24 +63,19 @@ Public Class TaskAndNotificationTests
             Dim id = AddTask(Date.Now.AddSeconds(2), EmailOption)
             Dim cards = {ShowCard(id), ShowCard(id)}
             Assert.Equal("Running", cards(0).lblStatus.Text)
-            Dim mail = ReceiveOneMail(listener)
             Thread.Sleep(2500)
             For Each card In cards
                 card.RefreshTime()
             Next
 
-            Assert.True(mail.Wait(10000))
-            Assert.Contains("RCPT TO:<admin@example.test>", mail.Result)
-            Assert.Contains("Subject: Task finished: Task", mail.Result)
+            Assert.True(SpinWait.SpinUntil(Function() sink.Mails.Any(), 10000))
+            Assert.Contains("admin@example.test", sink.Mails(0).Recipients)
+            Assert.Contains("Subject: Task finished: Task", sink.Mails(0).Text)
             Thread.Sleep(1000)
-            Assert.False(listener.Pending())
+            Assert.Single(sink.Mails)
             Assert.Equal({"Finished", "Finished"}, cards.Select(Function(c) c.lblTimeLeft.Text))
             Assert.Equal("Finished|1", Execute("SELECT CONCAT(status, '|', email_sent) FROM tasks WHERE id = @p0", id))
-        Finally
-            listener.Stop()
-            MailConfig.SaveSmtpSettings(useGlobal, smtpHost, port, login, password, ssl)
-            Sanitary_Book_Manager.My.Settings.admin_mail = adminMail
-        End Try
+        End Using
     End Sub
 
     <Fact>
@@ -182,33 +167,6 @@ Public Class TaskAndNotificationTests
     Private Shared Sub Click(control As Control)
         GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control, {EventArgs.Empty})
     End Sub
-
-    ''' <summary>Takes one mail over SMTP and returns the whole conversation.</summary>
-    Private Shared Function ReceiveOneMail(listener As TcpListener) As Task(Of String)
-        Return Task.Factory.StartNew(
-            Function()
-                Using client = listener.AcceptTcpClient(), stream = client.GetStream(),
-                      reader As New StreamReader(stream), writer As New StreamWriter(stream) With {.AutoFlush = True, .NewLine = vbCrLf}
-                    Dim mail As New Text.StringBuilder()
-                    writer.WriteLine("220 test")
-                    Dim line = reader.ReadLine()
-                    Do Until line Is Nothing OrElse line.StartsWith("QUIT", StringComparison.OrdinalIgnoreCase)
-                        mail.AppendLine(line)
-                        writer.WriteLine(If(line = "DATA", "354 end with .", "250 ok"))
-                        If line = "DATA" Then
-                            Do Until line Is Nothing OrElse line = "."
-                                line = reader.ReadLine()
-                                mail.AppendLine(line)
-                            Loop
-                            writer.WriteLine("250 ok")
-                        End If
-                        line = reader.ReadLine()
-                    Loop
-                    writer.WriteLine("221 bye")
-                    Return mail.ToString()
-                End Using
-            End Function, TaskCreationOptions.LongRunning)
-    End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Module1.IsLocalDatabase = False
