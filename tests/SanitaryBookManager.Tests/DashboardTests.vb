@@ -1,5 +1,4 @@
 Imports System.Collections.Concurrent
-Imports System.Diagnostics
 Imports System.IO
 Imports System.Reflection
 Imports System.Runtime.ExceptionServices
@@ -250,38 +249,18 @@ Public Class DashboardTests
     <Fact>
     Public Sub LogoutEndsTheSessionAndTheProgramStartsAgainAtTheLogin()
         ' The program itself, as a user runs it: the restart is a new process.
-        Dim home As String = Path.Combine(Path.GetTempPath(), "sbm-" & Guid.NewGuid().ToString("N"))
-        Dim root As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", ".."))
-        Dim start As New ProcessStartInfo("sh", """" & Path.Combine(root, "003_SanitaryBookManager", "run.sh") & """") With {.UseShellExecute = False}
-        start.EnvironmentVariables("HOME") = home
         ' Windows this process still shows are not the program's.
         Dim others As String() = Xdotool("search --onlyvisible --name ^(LoginForm|Test.User|Logout|Yes)$")
-        Using user As New TestUser(), program As Process = Process.Start(start)
+        Using user As New TestUser(), program As New ProgramRun()
             Execute("UPDATE users SET group_id = id WHERE id = @p0", user.Id)
-            Try
-                Dim login As String = WaitForWindow("LoginForm", others)
-                Xdotool($"mousemove --window {login} 187 289 click 1 type {user.Email}")
-                Xdotool($"mousemove --window {login} 187 335 click 1 type {TestUser.Password}")
-                Xdotool($"mousemove --window {login} 180 452 click 1")
-                WaitForWindow("Test.User", others)
-                Xdotool($"mousemove --window {WaitForWindow("Logout", others)} 10 10 click 1")
-                Xdotool($"mousemove --window {WaitForWindow("Yes", others)} 10 10 click 1")
+            SignInThroughTheWindow(WaitForWindow("LoginForm", others), user)
+            WaitForWindow("Test.User", others)
+            Xdotool($"mousemove --window {WaitForWindow("Logout", others)} 10 10 click 1")
+            Xdotool($"mousemove --window {WaitForWindow("Yes", others)} 10 10 click 1")
 
-                Assert.True(program.WaitForExit(60000), "the program did not end")
-                WaitForWindow("LoginForm", others)
-                Assert.IsType(Of DBNull)(Execute("SELECT device_id FROM users WHERE id = @p0", user.Id))
-            Finally
-                If Not program.HasExited Then program.Kill()
-                ' The restarted program runs with the same HOME.
-                For Each running In Directory.GetDirectories("/proc").Select(Function(d) Path.GetFileName(d)).Where(Function(d) d.All(AddressOf Char.IsDigit))
-                    Try
-                        If File.ReadAllText($"/proc/{running}/environ").Contains("HOME=" & home & vbNullChar) Then Process.GetProcessById(CInt(running)).Kill()
-                    Catch ex As Exception
-                        ' Ended meanwhile, or another user's.
-                    End Try
-                Next
-                Directory.Delete(home, True)
-            End Try
+            Assert.True(program.Program.WaitForExit(60000), "the program did not end")
+            WaitForWindow("LoginForm", others)
+            Assert.IsType(Of DBNull)(Execute("SELECT device_id FROM users WHERE id = @p0", user.Id))
         End Using
     End Sub
 
@@ -407,25 +386,6 @@ Public Class DashboardTests
 
     Private Shared Function Member(Of T)(owner As Object, name As String) As T
         Return CType(owner.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(owner), T)
-    End Function
-
-    ''' <summary>Waits for a visible window with this title that is not one of others, and returns its id.</summary>
-    Private Shared Function WaitForWindow(title As String, others As String()) As String
-        Dim found As String = Nothing
-        Assert.True(SpinWait.SpinUntil(Function()
-                                           found = Xdotool($"search --onlyvisible --name ^{title}$").Except(others).FirstOrDefault()
-                                           Return found IsNot Nothing
-                                       End Function, 60000), "no window " & title)
-        Return found
-    End Function
-
-    ''' <summary>Runs xdotool on the display and returns the lines it printed (Mono sets no _NET_WM_PID).</summary>
-    Private Shared Function Xdotool(arguments As String) As String()
-        Using run As Process = Process.Start(New ProcessStartInfo("xdotool", arguments) With {.UseShellExecute = False, .RedirectStandardOutput = True})
-            Dim output As String = run.StandardOutput.ReadToEnd()
-            run.WaitForExit()
-            Return output.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
-        End Using
     End Function
 
 End Class

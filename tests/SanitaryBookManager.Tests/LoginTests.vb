@@ -20,34 +20,18 @@ Public Class LoginTests
     <Fact>
     Public Sub SignInTakesTheSessionShowsTheDashboardAndHidesTheLogin()
         ' The program itself, driven as a user drives it: the dashboard's load goes on in the program's message loop.
-        Dim home As String = Path.Combine(Path.GetTempPath(), "sbm-" & Guid.NewGuid().ToString("N"))
-        Dim root As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", ".."))
-        Dim start As New ProcessStartInfo("sh", """" & Path.Combine(root, "003_SanitaryBookManager", "run.sh") & """") With {.UseShellExecute = False}
-        start.EnvironmentVariables("HOME") = home
         ' Login windows this process still shows are not the program's.
         Dim others As String() = Xdotool("search --onlyvisible --name ^LoginForm$")
-        Using user As New TestUser(), program As Process = Process.Start(start)
+        Using user As New TestUser(), program As New ProgramRun()
             Execute("UPDATE users SET group_id = id, device_id = 'OTHER-PC' WHERE id = @p0", user.Id)
-            Try
-                Dim login As String = Nothing
-                Assert.True(SpinWait.SpinUntil(Function()
-                                                   login = Xdotool("search --onlyvisible --name ^LoginForm$").Except(others).FirstOrDefault()
-                                                   Return login IsNot Nothing
-                                               End Function, 60000), "no login window")
-                Xdotool($"mousemove --window {login} 187 289 click 1 type {user.Email}")
-                Xdotool($"mousemove --window {login} 187 335 click 1 type {TestUser.Password}")
-                Xdotool($"mousemove --window {login} 180 452 click 1")
+            Dim login As String = WaitForWindow("LoginForm", others)
+            SignInThroughTheWindow(login, user)
 
-                Assert.True(SpinWait.SpinUntil(Function() Xdotool("search --onlyvisible --name ^Test.User$").Any(), 60000), "no dashboard with the user's name")
-                Assert.DoesNotContain(login, Xdotool("search --onlyvisible --name ^LoginForm$"))
-                Using dashboard As New DashboardNew()
-                    Assert.Equal(dashboard.GetDeviceID(), Execute("SELECT device_id FROM users WHERE id = @p0", user.Id))
-                End Using
-            Finally
-                If Not program.HasExited Then program.Kill()
-                program.WaitForExit()
-                Directory.Delete(home, True)
-            End Try
+            WaitForWindow("Test.User")
+            Assert.DoesNotContain(login, Xdotool("search --onlyvisible --name ^LoginForm$"))
+            Using dashboard As New DashboardNew()
+                Assert.Equal(dashboard.GetDeviceID(), Execute("SELECT device_id FROM users WHERE id = @p0", user.Id))
+            End Using
         End Using
     End Sub
 
@@ -266,16 +250,6 @@ Public Class LoginTests
     Private Shared Function DialogsDuring(action As Action) As List(Of String)
         Dim dialogs = DialogAnswers.During(action)
         Return dialogs.Messages.Concat(dialogs.Forms.Select(Function(f) f.Text)).ToList()
-    End Function
-
-    ''' <summary>Runs xdotool on the display and returns the lines it printed (Mono sets no _NET_WM_PID, so windows
-    ''' are found by name).</summary>
-    Private Shared Function Xdotool(arguments As String) As String()
-        Using run As Process = Process.Start(New ProcessStartInfo("xdotool", arguments) With {.UseShellExecute = False, .RedirectStandardOutput = True})
-            Dim output As String = run.StandardOutput.ReadToEnd()
-            run.WaitForExit()
-            Return output.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
-        End Using
     End Function
 
 End Class

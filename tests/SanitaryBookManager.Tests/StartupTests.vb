@@ -1,7 +1,4 @@
-Imports System.Diagnostics
-Imports System.IO
 Imports System.Reflection
-Imports System.Threading
 Imports System.Windows.Forms
 Imports Sanitary_Book_Manager
 Imports Xunit
@@ -15,13 +12,9 @@ Public Class StartupTests
 
     <Fact>
     Public Sub StartingTheProgramShowsTheLoginWindow()
-        Dim root As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", ".."))
-        Dim program As Process = Process.Start(New ProcessStartInfo("sh", """" & Path.Combine(root, "003_SanitaryBookManager", "run.sh") & """") With {.UseShellExecute = False})
-        Try
-            Assert.True(SpinWait.SpinUntil(Function() FindWindows("LoginForm") <> "", 60000), "no LoginForm window")
-        Finally
-            If Not program.HasExited Then program.Kill()
-        End Try
+        Using New ProgramRun()
+            WaitForWindow("LoginForm")
+        End Using
     End Sub
 
     <Fact>
@@ -44,15 +37,6 @@ Public Class StartupTests
     Private Shared Function EmptyValue(type As Type) As Object
         If type Is GetType(String) Then Return ""
         Return If(type.IsValueType, Activator.CreateInstance(type), Nothing)
-    End Function
-
-    ''' <summary>The ids of the visible windows with this title, as xdotool finds them (Mono sets no _NET_WM_PID).</summary>
-    Private Shared Function FindWindows(title As String) As String
-        Using xdotool As Process = Process.Start(New ProcessStartInfo("xdotool", "search --onlyvisible --name ^" & title & "$") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-            Dim output As String = xdotool.StandardOutput.ReadToEnd()
-            xdotool.WaitForExit()
-            Return output.Trim()
-        End Using
     End Function
 
 End Class
