@@ -1459,9 +1459,9 @@ Partial Class Dashboard
         Guna2Button13.Font = New Font("Segoe UI", 9.75F, FontStyle.Bold, GraphicsUnit.Point, CByte(238))
         Guna2Button13.ForeColor = Color.Black
         Guna2Button13.Image = CType(resources.GetObject("Guna2Button13.Image"), Image)
-        Guna2Button13.Location = New Point(469, -3)
+        Guna2Button13.Location = New Point(460, -3)
         Guna2Button13.Name = "Guna2Button13"
-        Guna2Button13.Size = New Size(0, 46)
+        Guna2Button13.Size = New Size(40, 46)
         Guna2Button13.TabIndex = 81
         Guna2Button13.TextAlign = HorizontalAlignment.Left
         ToolTip1.SetToolTip(Guna2Button13, "Clear all notificatons")
@@ -1509,9 +1509,9 @@ Partial Class Dashboard
         notifcentar.Controls.Add(Guna2Button13)
         notifcentar.Controls.Add(Guna2Button12)
         notifcentar.Controls.Add(Label3)
-        notifcentar.Location = New Point(1231, 183)
+        notifcentar.Location = New Point(769, 183)
         notifcentar.Name = "notifcentar"
-        notifcentar.Size = New Size(85, 665)
+        notifcentar.Size = New Size(547, 665)
         notifcentar.TabIndex = 112
         notifcentar.Visible = False
         ' 
@@ -1519,7 +1519,7 @@ Partial Class Dashboard
         ' 
         marginapanel.Anchor = AnchorStyles.Top Or AnchorStyles.Bottom
         marginapanel.BackColor = Color.FromArgb(CByte(128), CByte(128), CByte(255))
-        marginapanel.Location = New Point(-241, -5)
+        marginapanel.Location = New Point(0, -5)
         marginapanel.Name = "marginapanel"
         marginapanel.Size = New Size(11, 863)
         marginapanel.TabIndex = 83
@@ -1529,9 +1529,9 @@ Partial Class Dashboard
         FlowPanelNotif.Anchor = AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Right
         FlowPanelNotif.AutoScroll = True
         FlowPanelNotif.BackColor = Color.WhiteSmoke
-        FlowPanelNotif.Location = New Point(-462, 43)
+        FlowPanelNotif.Location = New Point(0, 43)
         FlowPanelNotif.Name = "FlowPanelNotif"
-        FlowPanelNotif.Size = New Size(566, 622)
+        FlowPanelNotif.Size = New Size(547, 622)
         FlowPanelNotif.TabIndex = 82
         ' 
         ' Guna2Button12
@@ -1546,9 +1546,9 @@ Partial Class Dashboard
         Guna2Button12.FillColor = Color.WhiteSmoke
         Guna2Button12.Font = New Font("Segoe UI", 9.75F, FontStyle.Bold, GraphicsUnit.Point, CByte(238))
         Guna2Button12.ForeColor = Color.Black
-        Guna2Button12.Location = New Point(510, -1)
+        Guna2Button12.Location = New Point(505, -1)
         Guna2Button12.Name = "Guna2Button12"
-        Guna2Button12.Size = New Size(0, 42)
+        Guna2Button12.Size = New Size(40, 42)
         Guna2Button12.TabIndex = 81
         Guna2Button12.Text = "X"
         ' 
@@ -1558,7 +1558,7 @@ Partial Class Dashboard
         Label3.BackColor = Color.WhiteSmoke
         Label3.Font = New Font("Segoe UI Semibold", 15.75F, FontStyle.Bold, GraphicsUnit.Point, CByte(238))
         Label3.ForeColor = SystemColors.ControlDarkDark
-        Label3.Location = New Point(-256, 0)
+        Label3.Location = New Point(206, 0)
         Label3.Name = "Label3"
         Label3.Size = New Size(341, 43)
         Label3.TabIndex = 49
