@@ -4,6 +4,7 @@ Imports System.Reflection
 Imports System.Runtime.ExceptionServices
 Imports System.Text
 Imports System.Threading
+Imports System.Threading.Tasks
 Imports System.Windows.Forms
 Imports Sanitary_Book_Manager
 Imports Xunit
@@ -133,6 +134,29 @@ Public Class OldDashboardTests
                 End Using
             End Sub)
         File.Delete(pdf)
+    End Sub
+
+    <Fact>
+    Public Sub TheStatusLineWarnsWhileTheGlobalServerCannotBeReached()
+        WithDashboard(
+            Sub(dashboard, userId)
+                Dim probe As MethodInfo = GetType(Dashboard).GetMethod("ProbeConnectivity", BindingFlags.NonPublic Or BindingFlags.Instance)
+                ' Mono posts every form's awaits to the thread that made the first control; run without that context.
+                Dim context = SynchronizationContext.Current
+                SynchronizationContext.SetSynchronizationContext(Nothing)
+                Try
+                    ' Loopback, where no database listens.
+                    Sanitary_Book_Manager.My.Settings.GlobalServer = "127.0.0.2"
+                    Assert.True(CType(probe.Invoke(dashboard, Nothing), Task).Wait(30000))
+                    Assert.Contains("No stable connection", dashboard.Label14.Text)
+                    TestDatabase.UseLocalServer()
+                    Assert.True(CType(probe.Invoke(dashboard, Nothing), Task).Wait(30000))
+                    Assert.Equal("     Connected with dravevex database", dashboard.Label14.Text)
+                Finally
+                    TestDatabase.UseLocalServer()
+                    SynchronizationContext.SetSynchronizationContext(context)
+                End Try
+            End Sub)
     End Sub
 
     ''' <summary>
