@@ -380,12 +380,4 @@ Public Class DashboardTests
         Return Rows(dashboard).Where(Function(r) r.Visible).ToList()
     End Function
 
-    Private Shared Sub Raise(control As Control, method As String, e As EventArgs)
-        GetType(Control).GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {e})
-    End Sub
-
-    Private Shared Function Member(Of T)(owner As Object, name As String) As T
-        Return CType(owner.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(owner), T)
-    End Function
-
 End Class

@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Reflection
 Imports System.Windows.Forms
 Imports Sanitary_Book_Manager
 Imports Xunit
@@ -165,7 +164,7 @@ Public Class DocumentTests
             Dim rows = list.flpRows.Controls.OfType(Of ucWaterAnalysisRow)().ToList()
             Assert.Equal({"Newer", "Older"}, rows.Select(Function(r) r.lblDocName.Text))
 
-            Dim opened = DialogAnswers.During(Sub() GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(rows(0).lblDocName, {EventArgs.Empty}))
+            Dim opened = DialogAnswers.During(Sub() Raise(rows(0).lblDocName, "OnClick", EventArgs.Empty))
             Dim archive = opened.Forms.OfType(Of Archive)().Single()
             Assert.StartsWith("Newer  (v1.0.1) | 40 days left", archive.Controls.Find("lblActiveDocTitle", True).Single().Text)
         End Using

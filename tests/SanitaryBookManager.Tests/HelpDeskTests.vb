@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports System.Windows.Forms
 Imports MySql.Data.MySqlClient
 Imports Sanitary_Book_Manager
@@ -113,15 +112,13 @@ Public Class HelpDeskTests
 
     Private Shared Sub ClickStars(stars As Control, count As Integer)
         Dim e As New MouseEventArgs(MouseButtons.Left, 1, stars.Width * count \ 5 - 2, stars.Height \ 2, 0)
-        For Each name In {"OnMouseDown", "OnMouseUp"}
-            GetType(Control).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(stars, {e})
-        Next
+        Raise(stars, "OnMouseDown", e)
+        Raise(stars, "OnMouseUp", e)
     End Sub
 
     ''' <summary>Clicks the link and returns "title: text" of the viewer it opens.</summary>
     Private Shared Function ViewerAfter(link As LinkLabel) As String
-        Return WhileDialogOpen(Sub() GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(link, {New LinkLabelLinkClickedEventArgs(link.Links(0))}),
-                               Function(viewer As frmTicketMessagesViewer) viewer.MessageTitle & ": " & viewer.txtMessage.Text)
+        Return WhileDialogOpen(Sub() Click(link), Function(viewer As frmTicketMessagesViewer) viewer.MessageTitle & ": " & viewer.txtMessage.Text)
     End Function
 
     Private Shared Function AddTicket(userId As Integer, title As String, status As String, reply As String, days As Integer) As String

@@ -2,7 +2,6 @@ Imports System.Diagnostics
 Imports System.IO
 Imports System.Reflection
 Imports System.Text.RegularExpressions
-Imports System.Threading
 Imports System.Windows.Forms
 Imports Sanitary_Book_Manager
 Imports Xunit
@@ -45,10 +44,7 @@ Public Class LoginTests
             Assert.True(errorText.Visible)
             Assert.True(form.Visible)
             Dim shown = Stopwatch.StartNew()
-            Assert.True(SpinWait.SpinUntil(Function()
-                                               Application.DoEvents()
-                                               Return Not errorText.Visible
-                                           End Function, 5000))
+            Assert.True(PumpUntil(Function() Not errorText.Visible, 5000))
             Assert.InRange(shown.ElapsedMilliseconds, 2500, 5000)
         End Using
     End Sub
@@ -213,10 +209,7 @@ Public Class LoginTests
             again.Show()
             Assert.False(again.newbanner.Visible)
 
-            Assert.True(SpinWait.SpinUntil(Function()
-                                               Application.DoEvents()
-                                               Return Not updated.newbanner.Visible
-                                           End Function, 5000))
+            Assert.True(PumpUntil(Function() Not updated.newbanner.Visible, 5000))
         End Using
     End Sub
 
@@ -240,10 +233,6 @@ Public Class LoginTests
         File.WriteAllLines(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ActiveDirectory.txt"),
                            {"test.local|svc|svc-pass|Service|", "test.local|" & Environment.UserName & "|x|Test Windows User|sbm-users"})
     End Sub
-
-    Private Shared Function Member(Of T)(form As Form1, name As String) As T
-        Return CType(GetType(Form1).GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(form), T)
-    End Function
 
     ''' <summary>What each dialog the action opens said, answered as a user would: a message box its text, another
     ''' form its title.</summary>

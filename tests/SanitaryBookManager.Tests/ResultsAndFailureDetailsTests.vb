@@ -1,5 +1,3 @@
-Imports System.Reflection
-Imports System.Threading
 Imports System.Windows.Forms
 Imports Sanitary_Book_Manager
 Imports Xunit
@@ -90,18 +88,6 @@ Public Class ResultsAndFailureDetailsTests
     Private Shared Function Search(form As Result, text As String) As Integer()
         form.searchtxt.Text = text
         Return form.FlowPanelResults.Controls.Cast(Of ResultItemControl)().Select(Function(item) item.HbId).ToArray()
-    End Function
-
-    ''' <summary>Raises the control's Click as a mouse click on it does.</summary>
-    Private Shared Sub Click(control As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {EventArgs.Empty})
-    End Sub
-
-    Private Shared Function PumpUntil(condition As Func(Of Boolean)) As Boolean
-        Return SpinWait.SpinUntil(Function()
-                                      Application.DoEvents()
-                                      Return condition()
-                                  End Function, 10000)
     End Function
 
 End Class

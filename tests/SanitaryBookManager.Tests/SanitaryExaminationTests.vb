@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Reflection
 Imports System.Windows.Forms
 Imports Sanitary_Book_Manager
 Imports Xunit
@@ -180,15 +179,12 @@ Public Class SanitaryExaminationTests
 
     ''' <summary>Clicks a tab label and lets its loading finish.</summary>
     Private Shared Sub Click(label As Label)
-        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(label, {EventArgs.Empty})
+        Raise(label, "OnClick", EventArgs.Empty)
         Pump()
     End Sub
 
     Private Shared Sub Pump()
-        Dim until = Date.Now.AddMilliseconds(300)
-        While Date.Now < until
-            Application.DoEvents()
-        End While
+        PumpUntil(Function() False, 300)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

@@ -1,7 +1,5 @@
 Imports System.Drawing
 Imports System.IO
-Imports System.Reflection
-Imports System.Threading
 Imports System.Windows.Forms
 Imports Sanitary_Book_Manager
 Imports Xunit
@@ -91,10 +89,7 @@ Public Class SettingsTests
         Using form As New SettingsNew(), dialogs As New DialogAnswers(image)
             form.Show()
             Click(form.LinkLabel1)
-            Assert.True(SpinWait.SpinUntil(Function()
-                                               Application.DoEvents()
-                                               Return dialogs.Messages.Contains("Profile picture has been successfully updated.")
-                                           End Function, 10000))
+            Assert.True(PumpUntil(Function() dialogs.Messages.Contains("Profile picture has been successfully updated."), 10000))
             Click(form.Guna2Button6)
             form.txtCompanyName.Text = "Acme Foods"
             Click(form.Guna2Button2)
@@ -140,10 +135,7 @@ Public Class SettingsTests
 
             ' No feed answers here, so the check fails.
             Click(form.Guna2Button1)
-            Assert.True(SpinWait.SpinUntil(Function()
-                                               Application.DoEvents()
-                                               Return form.Guna2Button1.Enabled
-                                           End Function, 20000))
+            Assert.True(PumpUntil(Function() form.Guna2Button1.Enabled, 20000))
             Assert.StartsWith("Update failed:", dialogs.Messages.Single())
             Assert.False(form.Panel2.Visible)
         End Using
@@ -232,19 +224,6 @@ Public Class SettingsTests
             Click(form.Guna2Button4)
             Return dialogs.Messages.Single()
         End Using
-    End Function
-
-    ''' <summary>Raises the control's Click (a link's LinkClicked) as a user's click does.</summary>
-    Private Shared Sub Click(control As Control)
-        If TypeOf control Is LinkLabel Then
-            GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {New LinkLabelLinkClickedEventArgs(CType(control, LinkLabel).Links(0))})
-        Else
-            GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {EventArgs.Empty})
-        End If
-    End Sub
-
-    Private Shared Function Member(Of T)(form As Form, name As String) As T
-        Return CType(form.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(form), T)
     End Function
 
 End Class

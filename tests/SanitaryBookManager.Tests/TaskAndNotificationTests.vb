@@ -108,10 +108,7 @@ Public Class TaskAndNotificationTests
         list.Controls.Clear()
         ShowCard(id).cmbstatus.SelectedItem = "Stop"
 
-        SpinWait.SpinUntil(Function()
-                               Application.DoEvents()
-                               Return False
-                           End Function, 3000)
+        PumpUntil(Function() False, 3000)
 
         Assert.Equal("Stopped|0", Execute("SELECT CONCAT(status, '|', email_sent) FROM tasks WHERE id = @p0", id))
     End Sub
@@ -163,10 +160,6 @@ Public Class TaskAndNotificationTests
             End Using
         End Using
     End Function
-
-    Private Shared Sub Click(control As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control, {EventArgs.Empty})
-    End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Module1.IsLocalDatabase = False

@@ -1,8 +1,6 @@
 Imports System.IO
 Imports System.Net
-Imports System.Reflection
 Imports System.Text
-Imports System.Threading
 Imports System.Windows.Forms
 Imports Sanitary_Book_Manager
 Imports Xunit
@@ -87,11 +85,8 @@ Public Class UpdateTests
     Private Function Check(button As Control, busy As Control, version As String, sha256 As String) As String()
         appcast = $"{{""version"":""{version}"",""url"":""{settings.AppcastUrl.Replace("appcast.json", "update.zip")}"",""sha256"":""{sha256}"",""mandatory"":false}}"
         Using dialogs As New DialogAnswers()
-            GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(button, {EventArgs.Empty})
-            Assert.True(SpinWait.SpinUntil(Function()
-                                               Application.DoEvents()
-                                               Return busy.Enabled
-                                           End Function, 20000))
+            Click(button)
+            Assert.True(PumpUntil(Function() busy.Enabled, 20000))
             Return dialogs.Messages.ToArray()
         End Using
     End Function
