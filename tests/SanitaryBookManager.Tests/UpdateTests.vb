@@ -51,7 +51,9 @@ Public Class UpdateTests
 
     <Fact>
     Public Sub TheRunningVersionIsTheLatestAndANewerOneIsOfferedButRefusedWithAWrongHash()
-        Dim running = Sanitary_Book_Manager.My.MyProject.Application.Info.Version
+        ' The program's assembly version, which its My.Application.Info reads: under the test host Info takes the
+        ' assembly of its first caller, so a first call from here would make it this assembly's for every later test.
+        Dim running = GetType(Form1).Assembly.GetName().Version
         Dim newer As String = $"{running.Major}.{running.Minor + 1}.0.0"
         Using form As New SettingsNew()
             form.Show()
@@ -68,7 +70,7 @@ Public Class UpdateTests
 
     <Fact>
     Public Sub TheOldSettingsRefuseAWrongHashAndDeleteTheDownload()
-        Dim newer As String = $"{Sanitary_Book_Manager.My.MyProject.Application.Info.Version.Major + 1}.0.0.0"
+        Dim newer As String = $"{GetType(Form1).Assembly.GetName().Version.Major + 1}.0.0.0"
         Using form As New Settings()
             form.Show()
             Assert.Equal("Update failed:" & vbCrLf & "Security check failed. The update file is not valid.",
