@@ -8,9 +8,9 @@ Imports System.Windows.Forms
 Imports Sanitary_Book_Manager
 Imports Xunit
 
-' Jobs D1-D8, D12 and D13 (the main window, DashboardNew) through its own handlers, on the local database. Each
-' dashboard lives on a thread of its own, so its load, timers and awaited work stop with that thread. Needs a
-' display (xvfb-run) with xdotool.
+' Jobs D1-D8, D12 and D13 (the main window, DashboardNew) through its own handlers, on the local database, and L1's
+' sign-in in the program itself before its logout. Each dashboard lives on a thread of its own, so its load, timers
+' and awaited work stop with that thread. Needs a display (xvfb-run) with xdotool.
 Public Class DashboardTests
 
     Public Sub New()
@@ -247,14 +247,19 @@ Public Class DashboardTests
     End Sub
 
     <Fact>
-    Public Sub LogoutEndsTheSessionAndTheProgramStartsAgainAtTheLogin()
-        ' The program itself, as a user runs it: the restart is a new process.
-        ' Windows this process still shows are not the program's.
+    Public Sub SignInTakesTheSessionHidingTheLoginAndLogoutEndsItAndTheProgramStartsAgainAtTheLogin()
+        ' The program itself, driven as a user drives it: the dashboard's load goes on in the program's message loop,
+        ' and the restart is a new process. Windows this process still shows are not the program's.
         Dim others As String() = Xdotool("search --onlyvisible --name ^(LoginForm|Test.User|Logout|Yes)$")
         Using user As New TestUser(), program As New ProgramRun()
-            Execute("UPDATE users SET group_id = id WHERE id = @p0", user.Id)
-            SignInThroughTheWindow(WaitForWindow("LoginForm", others), user)
+            Execute("UPDATE users SET group_id = id, device_id = 'OTHER-PC' WHERE id = @p0", user.Id)
+            Dim login As String = WaitForWindow("LoginForm", others)
+            SignInThroughTheWindow(login, user)
             WaitForWindow("Test.User", others)
+            Assert.DoesNotContain(login, Xdotool("search --onlyvisible --name ^LoginForm$"))
+            Using dashboard As New DashboardNew()
+                Assert.Equal(dashboard.GetDeviceID(), Execute("SELECT device_id FROM users WHERE id = @p0", user.Id))
+            End Using
             Xdotool($"mousemove --window {WaitForWindow("Logout", others)} 10 10 click 1")
             Xdotool($"mousemove --window {WaitForWindow("Yes", others)} 10 10 click 1")
 

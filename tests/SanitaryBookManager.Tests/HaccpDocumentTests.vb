@@ -22,19 +22,6 @@ Public Class HaccpDocumentTests
     End Sub
 
     <Fact>
-    Public Sub PlansAndRecordsAddedWithAddNewAppearInTheirLists()
-        Dim plans = ShowList("haccp", "HACCP Plan")
-        AddNew(plans, "Plan A")
-        AddNew(plans, "Plan B")
-        Assert.Equal({"Plan B", "Plan A"}, Names(plans))
-
-        Dim records = ShowList("haccp_records", "HACCP Records")
-        AddNew(records, "Record A")
-        Assert.Equal({"Record A"}, Names(records))
-        Assert.Equal(Path.GetFileName(pdf), Rows(records).Single().lblFile.Text)
-    End Sub
-
-    <Fact>
     Public Sub SearchShowsOnlyTheMatchingNames()
         AddRow("haccp", "Cooling plan", 1, user.Id)
         AddRow("haccp", "Cooking plan", 1, user.Id)
@@ -98,17 +85,19 @@ Public Class HaccpDocumentTests
     End Sub
 
     <Fact>
-    Public Sub APlanSavedAgainArchivesTheOldVersionAndARecordTakesTheNextVersion()
+    Public Sub PlansAndRecordsAddedWithAddNewAppearNewestFirstAndOneSavedAgainTakesTheNextVersionThePlanArchivingItsOld()
         Dim plans = ShowList("haccp", "HACCP Plan")
+        AddNew(plans, "Plan A")
         AddNew(plans, "Plan S")
         AddNew(plans, "Plan S")
         Dim records = ShowList("haccp_records", "HACCP Records")
         AddNew(records, "Record S")
         AddNew(records, "Record S")
 
-        Assert.Equal({"Plan S"}, Names(plans))
+        Assert.Equal({"Plan S", "Plan A"}, Names(plans))
         Assert.Equal({"Record S"}, Names(records))
-        Assert.Equal("haccp 1:1,haccp 2:0,haccp_records 1:0,haccp_records 2:0",
+        Assert.Equal(Path.GetFileName(pdf), Rows(records).Single().lblFile.Text)
+        Assert.Equal("haccp 1:0,haccp 1:1,haccp 2:0,haccp_records 1:0,haccp_records 2:0",
                      Execute("SELECT GROUP_CONCAT(document_type, ' ', doc_version, ':', is_archived ORDER BY id) FROM water_analysis WHERE user_id = @p0", user.Id))
     End Sub
 

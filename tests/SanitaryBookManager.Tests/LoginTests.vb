@@ -6,32 +6,14 @@ Imports System.Windows.Forms
 Imports Sanitary_Book_Manager
 Imports Xunit
 
-' Jobs L1-L6 (the login window, Form1) through its own handlers; a sign-in that reaches the dashboard in the program
-' itself. Needs a display (xvfb-run) with xdotool, 003 built (Debug) and the local database; the Active Directory
-' stand-in reads the ActiveDirectory.txt these tests write beside them.
+' Jobs L1-L6 (the login window, Form1) through its own handlers; the sign-in in the program itself is DashboardTests'
+' before its logout. Needs a display (xvfb-run) and the local database; the Active Directory stand-in reads the
+' ActiveDirectory.txt these tests write beside them.
 Public Class LoginTests
 
     Public Sub New()
         TestDatabase.UseLocalServer()
         Sanitary_Book_Manager.My.Settings.ad = False
-    End Sub
-
-    <Fact>
-    Public Sub SignInTakesTheSessionShowsTheDashboardAndHidesTheLogin()
-        ' The program itself, driven as a user drives it: the dashboard's load goes on in the program's message loop.
-        ' Login windows this process still shows are not the program's.
-        Dim others As String() = Xdotool("search --onlyvisible --name ^LoginForm$")
-        Using user As New TestUser(), program As New ProgramRun()
-            Execute("UPDATE users SET group_id = id, device_id = 'OTHER-PC' WHERE id = @p0", user.Id)
-            Dim login As String = WaitForWindow("LoginForm", others)
-            SignInThroughTheWindow(login, user)
-
-            WaitForWindow("Test.User")
-            Assert.DoesNotContain(login, Xdotool("search --onlyvisible --name ^LoginForm$"))
-            Using dashboard As New DashboardNew()
-                Assert.Equal(dashboard.GetDeviceID(), Execute("SELECT device_id FROM users WHERE id = @p0", user.Id))
-            End Using
-        End Using
     End Sub
 
     <Fact>
