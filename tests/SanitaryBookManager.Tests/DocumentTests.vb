@@ -13,10 +13,7 @@ Public Class DocumentTests
     Private ReadOnly pdf As String = Path.Combine(Path.GetTempPath(), "sbm-" & Guid.NewGuid().ToString("N") & ".pdf")
 
     Public Sub New()
-        Execute("UPDATE users SET group_id = id WHERE id = @p0", user.Id)
-        Module1.LoggedInUserID = user.Id
-        Module1.LoggedInGroupID = user.Id
-        Module2.LoggedInDisplayName = "Test User"
+        user.SignInWithAGroupOfItsOwn()
         File.WriteAllText(pdf, "%PDF-1.4 test")
     End Sub
 

@@ -242,13 +242,6 @@ Public Class EmployeeTests
                             endDate.AddDays(-180), endDate, status))
     End Function
 
-    ''' <summary>An examination with its microbiology: nose, stool and parasites negative, the throat as given.</summary>
-    Private Shared Function Examination(bookId As Integer, throatResult As String) As Integer
-        Dim examId = CInt(Execute("INSERT INTO sanitary_examinations (health_book_id, examination_date, protocol_number) VALUES (@p0, CURDATE(), 'P-1'); SELECT LAST_INSERT_ID();", bookId))
-        Execute("INSERT INTO sanitary_microbiology (examination_id, nose_result, throat_result, stool_culture_result, parasites_result) VALUES (@p0, 'Negative', @p1, 'Negative', 'Negative')", examId, throatResult)
-        Return examId
-    End Function
-
     Private Shared Sub DeleteBooks(where As String, ParamArray values As Object())
         Dim books As String = "SELECT id FROM health_books WHERE " & where
         Execute("DELETE m FROM sanitary_microbiology m JOIN sanitary_examinations e ON e.id = m.examination_id WHERE e.health_book_id IN (" & books & ")", values)

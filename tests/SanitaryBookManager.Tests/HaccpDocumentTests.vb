@@ -14,10 +14,7 @@ Public Class HaccpDocumentTests
     Private ReadOnly host As New Form With {.Width = 1200, .Height = 700}
 
     Public Sub New()
-        Execute("UPDATE users SET group_id = id WHERE id = @p0", user.Id)
-        Module1.LoggedInUserID = user.Id
-        Module1.LoggedInGroupID = user.Id
-        Module2.LoggedInDisplayName = "Test User"
+        user.SignInWithAGroupOfItsOwn()
         File.WriteAllText(pdf, "%PDF-1.4 test")
     End Sub
 

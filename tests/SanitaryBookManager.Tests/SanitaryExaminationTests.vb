@@ -170,13 +170,6 @@ Public Class SanitaryExaminationTests
         Return id
     End Function
 
-    ''' <summary>An examination (protocol P-1) with nose, stool and parasites negative, the throat as given.</summary>
-    Private Shared Function Examination(bookId As Integer, throatResult As String) As Integer
-        Dim examId = CInt(Execute("INSERT INTO sanitary_examinations (health_book_id, examination_date, protocol_number) VALUES (@p0, CURDATE(), 'P-1'); SELECT LAST_INSERT_ID();", bookId))
-        Execute("INSERT INTO sanitary_microbiology (examination_id, nose_result, throat_result, stool_culture_result, parasites_result) VALUES (@p0, 'Negative', @p1, 'Negative', 'Negative')", examId, throatResult)
-        Return examId
-    End Function
-
     ''' <summary>Clicks a tab label and lets its loading finish.</summary>
     Private Shared Sub Click(label As Label)
         Raise(label, "OnClick", EventArgs.Empty)

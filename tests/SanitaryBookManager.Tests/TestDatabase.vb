@@ -26,6 +26,14 @@ Public Module TestDatabase
         End Using
     End Function
 
+    ''' <summary>An examination of the book (protocol P-1) with its microbiology: nose, stool and parasites negative, the
+    ''' throat as given.</summary>
+    Public Function Examination(bookId As Integer, throatResult As String) As Integer
+        Dim examId = CInt(Execute("INSERT INTO sanitary_examinations (health_book_id, examination_date, protocol_number) VALUES (@p0, CURDATE(), 'P-1'); SELECT LAST_INSERT_ID();", bookId))
+        Execute("INSERT INTO sanitary_microbiology (examination_id, nose_result, throat_result, stool_culture_result, parasites_result) VALUES (@p0, 'Negative', @p1, 'Negative', 'Negative')", examId, throatResult)
+        Return examId
+    End Function
+
 End Module
 
 ''' <summary>A user row of the test's own (password hashed as the program hashes it), deleted on Dispose.</summary>
@@ -39,6 +47,14 @@ Public Class TestUser
     Public Sub New()
         Id = CInt(Execute("INSERT INTO users (email, password, full_name) VALUES (@p0, @p1, 'Test User'); SELECT LAST_INSERT_ID();",
                           Email, Module1.HashPassword(Password)))
+    End Sub
+
+    ''' <summary>Makes the user a group of its own and signs it in as the program does (user, group, display name).</summary>
+    Public Sub SignInWithAGroupOfItsOwn()
+        Execute("UPDATE users SET group_id = id WHERE id = @p0", Id)
+        Module1.LoggedInUserID = Id
+        Module1.LoggedInGroupID = Id
+        Module2.LoggedInDisplayName = "Test User"
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
