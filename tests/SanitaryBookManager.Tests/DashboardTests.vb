@@ -1,7 +1,5 @@
-Imports System.Collections.Concurrent
 Imports System.IO
 Imports System.Reflection
-Imports System.Runtime.ExceptionServices
 Imports System.Text
 Imports System.Threading
 Imports System.Windows.Forms
@@ -200,7 +198,7 @@ Public Class DashboardTests
                         Raise(dashboard.label3da, "OnClick", EventArgs.Empty)
                         dashboard.btnsendalert.PerformClick()
                         Assert.False(dashboard.btnsendalert.Enabled)
-                        Pump(Function() dashboard.log_list.Items.Count = 3, 60000)
+                        Assert.True(PumpUntil(Function() dashboard.log_list.Items.Count = 3, 60000))
                         Dim log = dashboard.log_list.Items.Cast(Of Object)().Select(Function(i) i.ToString()).ToList()
                         Assert.Equal({"✅ [SEND] Day5 Ilic - day5@example.test", "✅ [SEND] Day20 Ilic - day20@example.test", "✅ Expiration PDF sent to administrator."}, log)
                         Assert.Equal({"admin@example.test", "day20@example.test", "day5@example.test"}, sink.Recipients.OrderBy(Function(k) k))
@@ -234,14 +232,14 @@ Public Class DashboardTests
                     ' Loopback, where no database listens.
                     Sanitary_Book_Manager.My.Settings.GlobalServer = "127.0.0.2"
                     Dim probing = CType(probe.Invoke(dashboard, Nothing), Task)
-                    Pump(Function() probing.IsCompleted)
+                    Assert.True(PumpUntil(Function() probing.IsCompleted, 30000))
                     Assert.True(dashboard.ShowNetBanner.Visible)
                     Assert.Contains("No stable connection", Member(Of Label)(dashboard, "Label19").Text)
                 Finally
                     TestDatabase.UseLocalServer()
                 End Try
                 Dim again = CType(probe.Invoke(dashboard, Nothing), Task)
-                Pump(Function() again.IsCompleted)
+                Assert.True(PumpUntil(Function() again.IsCompleted, 30000))
                 Assert.False(dashboard.ShowNetBanner.Visible)
             End Sub)
     End Sub
@@ -326,7 +324,7 @@ Public Class DashboardTests
 
     ''' <summary>Waits for the dashboard's load to finish: it fills the page sizes last.</summary>
     Private Shared Sub Loaded(dashboard As DashboardNew)
-        Pump(Function() dashboard.cmbPageSize.Items.Count = 4, 60000)
+        Assert.True(PumpUntil(Function() dashboard.cmbPageSize.Items.Count = 4, 60000))
     End Sub
 
     ''' <summary>Stops the dashboard's session timers and hides it; closing it would end the process.</summary>
@@ -334,47 +332,6 @@ Public Class DashboardTests
         dashboard.forceLogoutTimer.Stop()
         dashboard.netTimer.Stop()
         dashboard.Hide()
-    End Sub
-
-    ''' <summary>Runs the steps on a thread of their own whose await continuations Pump runs: Mono's WinForms context
-    ''' would send them to the process's first UI thread.</summary>
-    Private Shared Sub OnOwnThread(steps As Action)
-        Dim failure As ExceptionDispatchInfo = Nothing
-        Dim thread As New Thread(Sub()
-                                     WindowsFormsSynchronizationContext.AutoInstall = False
-                                     SynchronizationContext.SetSynchronizationContext(New Continuations())
-                                     Try
-                                         steps()
-                                     Catch ex As Exception
-                                         failure = ExceptionDispatchInfo.Capture(ex)
-                                     Finally
-                                         WindowsFormsSynchronizationContext.AutoInstall = True
-                                     End Try
-                                 End Sub)
-        thread.SetApartmentState(ApartmentState.STA)
-        thread.Start()
-        thread.Join()
-        failure?.Throw()
-    End Sub
-
-    Private Class Continuations
-        Inherits SynchronizationContext
-
-        Public ReadOnly Queue As New ConcurrentQueue(Of Action)
-
-        Public Overrides Sub Post(d As SendOrPostCallback, state As Object)
-            Queue.Enqueue(Sub() d(state))
-        End Sub
-    End Class
-
-    Private Shared Sub Pump(condition As Func(Of Boolean), Optional timeout As Integer = 30000)
-        Dim continuations = CType(SynchronizationContext.Current, Continuations)
-        Assert.True(SpinWait.SpinUntil(Function()
-                                           Application.DoEvents()
-                                           Dim work As Action = Nothing
-                                           If continuations.Queue.TryDequeue(work) Then work()
-                                           Return condition()
-                                       End Function, timeout))
     End Sub
 
     Private Shared Function Rows(dashboard As DashboardNew) As IEnumerable(Of sqldatabaselist)

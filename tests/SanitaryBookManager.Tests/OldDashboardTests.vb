@@ -1,8 +1,6 @@
 Imports System.Diagnostics
 Imports System.IO
 Imports System.Reflection
-Imports System.Runtime.ExceptionServices
-Imports System.Text
 Imports System.Threading
 Imports System.Threading.Tasks
 Imports System.Windows.Forms
@@ -11,7 +9,7 @@ Imports Xunit
 
 ' The older main window (Dashboard, reached from the old Settings' Back): jobs D4, D6, D8 and D13 that issue 11
 ' joined, through its own handlers, on the local database. Each dashboard is shown on a thread of its own, so its
-' load timers stop with that thread. Needs a display (xvfb-run) and, for printing, the CUPS-PDF printer.
+' load, timers and awaited work stop with that thread. Needs a display (xvfb-run) and, for printing, the CUPS-PDF printer.
 Public Class OldDashboardTests
 
     Public Sub New()
@@ -31,7 +29,7 @@ Public Class OldDashboardTests
                     dashboard.Guna2Button2.PerformClick()
                     Assert.Equal("PDF is successfully created: " & all, dialogs.Messages.Last())
                 End Using
-                Raise(Find(dashboard, "label2da"), "OnClick", EventArgs.Empty)
+                Raise(Member(Of Control)(dashboard, "label2da"), "OnClick", EventArgs.Empty)
                 Using dialogs As New DialogAnswers(expired)
                     dashboard.btnExportExpired.PerformClick()
                     Assert.Equal("PDF exported successfully!", dialogs.Messages.Last())
@@ -141,20 +139,18 @@ Public Class OldDashboardTests
         WithDashboard(
             Sub(dashboard, userId)
                 Dim probe As MethodInfo = GetType(Dashboard).GetMethod("ProbeConnectivity", BindingFlags.NonPublic Or BindingFlags.Instance)
-                ' Mono posts every form's awaits to the thread that made the first control; run without that context.
-                Dim context = SynchronizationContext.Current
-                SynchronizationContext.SetSynchronizationContext(Nothing)
                 Try
                     ' Loopback, where no database listens.
                     Sanitary_Book_Manager.My.Settings.GlobalServer = "127.0.0.2"
-                    Assert.True(CType(probe.Invoke(dashboard, Nothing), Task).Wait(30000))
+                    Dim probing = CType(probe.Invoke(dashboard, Nothing), Task)
+                    Assert.True(PumpUntil(Function() probing.IsCompleted, 30000))
                     Assert.Contains("No stable connection", dashboard.Label14.Text)
                     TestDatabase.UseLocalServer()
-                    Assert.True(CType(probe.Invoke(dashboard, Nothing), Task).Wait(30000))
+                    Dim again = CType(probe.Invoke(dashboard, Nothing), Task)
+                    Assert.True(PumpUntil(Function() again.IsCompleted, 30000))
                     Assert.Equal("     Connected with dravevex database", dashboard.Label14.Text)
                 Finally
                     TestDatabase.UseLocalServer()
-                    SynchronizationContext.SetSynchronizationContext(context)
                 End Try
             End Sub)
     End Sub
@@ -168,31 +164,22 @@ Public Class OldDashboardTests
             Execute("UPDATE users SET group_id = id, expires_on = @p1, device_id = @p2 WHERE id = @p0", user.Id, Date.Today.AddDays(45), Sanitary_Book_Manager.My.MyProject.Forms.DashboardNew.GetDeviceID())
             AddBook(user.Id, "Ana Ilic", 90)
             AddBook(user.Id, "Gone Jovic", -5)
-            Dim failure As ExceptionDispatchInfo = Nothing
-            Dim thread As New Thread(
-                Sub()
-                    Try
+            Try
+                OnOwnThread(
+                    Sub()
                         LoggedInUserID = user.Id
                         LoggedInGroupID = user.Id
                         Using dashboard As New Dashboard()
                             dashboard.Show()
-                            Assert.True(SpinWait.SpinUntil(Function()
-                                                               Application.DoEvents()
-                                                               Return Rows(dashboard).Count() = 2
-                                                           End Function, 60000))
+                            Assert.True(PumpUntil(Function() Rows(dashboard).Count() = 2, 60000))
                             steps(dashboard, user.Id)
                             dashboard.forceLogoutTimer.Stop()
                             dashboard.netTimer.Stop()
                         End Using
-                    Catch ex As Exception
-                        failure = ExceptionDispatchInfo.Capture(ex)
-                    End Try
-                End Sub)
-            thread.SetApartmentState(ApartmentState.STA)
-            thread.Start()
-            thread.Join()
-            Execute("DELETE FROM health_books WHERE user_id = @p0", user.Id)
-            failure?.Throw()
+                    End Sub)
+            Finally
+                Execute("DELETE FROM health_books WHERE user_id = @p0", user.Id)
+            End Try
         End Using
     End Sub
 
@@ -203,16 +190,8 @@ Public Class OldDashboardTests
     End Sub
 
     Private Shared Function Rows(dashboard As Dashboard) As IEnumerable(Of sqldatabaselist)
-        Return Find(dashboard, "database_load").Controls.OfType(Of sqldatabaselist)()
+        Return Member(Of Control)(dashboard, "database_load").Controls.OfType(Of sqldatabaselist)()
     End Function
-
-    Private Shared Function Find(dashboard As Dashboard, name As String) As Control
-        Return dashboard.Controls.Find(name, True).Single()
-    End Function
-
-    Private Shared Sub Raise(target As Object, method As String, e As EventArgs)
-        target.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {e})
-    End Sub
 
     ''' <summary>The file's text through Ghostscript (which the PDF printer uses).</summary>
     Private Shared Function PdfText(pdf As String) As String
