@@ -248,12 +248,18 @@ Public Class DashboardTests
     Public Sub SignInTakesTheSessionHidingTheLoginAndLogoutEndsItAndTheProgramStartsAgainAtTheLogin()
         ' The program itself, driven as a user drives it: the dashboard's load goes on in the program's message loop,
         ' and the restart is a new process. Windows this process still shows are not the program's.
-        Dim others As String() = Xdotool("search --onlyvisible --name ^(LoginForm|Test.User|Logout|Yes)$")
+        Dim others As String() = Xdotool("search --onlyvisible --name ^(LoginForm|Test.User|Logout|Yes|OK)$")
+        ' On a machine without SBMService the dashboard's first load installs it and says so.
+        Dim installsTheService As Boolean = Not SBMServiceInstaller.ServiceExists()
         Using user As New TestUser(), program As New ProgramRun()
             Execute("UPDATE users SET group_id = id, device_id = 'OTHER-PC' WHERE id = @p0", user.Id)
             Dim login As String = WaitForWindow("LoginForm", others)
             SignInThroughTheWindow(login, user)
             WaitForWindow("Test.User", others)
+            If installsTheService Then
+                WaitForWindow("SBM.Service", others)
+                Xdotool($"mousemove --window {WaitForWindow("OK", others)} 10 10 click 1")
+            End If
             Assert.DoesNotContain(login, Xdotool("search --onlyvisible --name ^LoginForm$"))
             Using dashboard As New DashboardNew()
                 Assert.Equal(dashboard.GetDeviceID(), Execute("SELECT device_id FROM users WHERE id = @p0", user.Id))
