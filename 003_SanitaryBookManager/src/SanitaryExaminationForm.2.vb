@@ -84,6 +84,21 @@ Partial Public Class SanitaryExaminationForm
 
     End Sub
 
+    ' The caption takes the user to its box.
+    Private Sub Label12_Click(sender As Object, e As EventArgs) Handles Label12.Click
+        txtNoseProtocol.Focus()
+    End Sub
+
+    ''' <summary>
+    ''' Runs on every repaint of the list and keeps each row as wide as the list leaves it, as
+    ''' AddMicrobiologyRowFromDatabase sizes a new row.
+    ''' </summary>
+    Private Sub flpMicrobiology_Paint(sender As Object, e As PaintEventArgs) Handles flpMicrobiology.Paint
+        For Each row As UC_MicrobiologyRow In flpMicrobiology.Controls.OfType(Of UC_MicrobiologyRow)()
+            row.Width = flpMicrobiology.ClientSize.Width - 5
+        Next
+    End Sub
+
     ''' <summary>
     ''' The item texts are compared literally in cmbFitnessStatus_SelectedIndexChanged and
     ''' SaveMedicalAssessment, so a new wording must be changed in all three places.

@@ -393,25 +393,23 @@ Partial Class SanitaryExaminationView
         '
         'lblNoseResult
         '
-        Me.lblNoseResult.AutoSize = True
         Me.lblNoseResult.BackColor = System.Drawing.Color.Transparent
         Me.lblNoseResult.Font = New System.Drawing.Font("Segoe UI", 12.0!)
         Me.lblNoseResult.ForeColor = System.Drawing.Color.Black
         Me.lblNoseResult.Location = New System.Drawing.Point(798, 140)
         Me.lblNoseResult.Name = "lblNoseResult"
-        Me.lblNoseResult.Size = New System.Drawing.Size(81, 21)
+        Me.lblNoseResult.Size = New System.Drawing.Size(110, 28)
         Me.lblNoseResult.TabIndex = 76
         Me.lblNoseResult.Text = "Employee:"
         '
         'lblThroatResult
         '
-        Me.lblThroatResult.AutoSize = True
         Me.lblThroatResult.BackColor = System.Drawing.Color.Transparent
         Me.lblThroatResult.Font = New System.Drawing.Font("Segoe UI", 12.0!)
         Me.lblThroatResult.ForeColor = System.Drawing.Color.Black
         Me.lblThroatResult.Location = New System.Drawing.Point(798, 172)
         Me.lblThroatResult.Name = "lblThroatResult"
-        Me.lblThroatResult.Size = New System.Drawing.Size(81, 21)
+        Me.lblThroatResult.Size = New System.Drawing.Size(110, 28)
         Me.lblThroatResult.TabIndex = 76
         Me.lblThroatResult.Text = "Employee:"
         '
@@ -439,13 +437,12 @@ Partial Class SanitaryExaminationView
         '
         'lblStoolResult
         '
-        Me.lblStoolResult.AutoSize = True
         Me.lblStoolResult.BackColor = System.Drawing.Color.Transparent
         Me.lblStoolResult.Font = New System.Drawing.Font("Segoe UI", 12.0!)
         Me.lblStoolResult.ForeColor = System.Drawing.Color.Black
         Me.lblStoolResult.Location = New System.Drawing.Point(798, 202)
         Me.lblStoolResult.Name = "lblStoolResult"
-        Me.lblStoolResult.Size = New System.Drawing.Size(81, 21)
+        Me.lblStoolResult.Size = New System.Drawing.Size(110, 28)
         Me.lblStoolResult.TabIndex = 76
         Me.lblStoolResult.Text = "Employee:"
         '
@@ -474,13 +471,12 @@ Partial Class SanitaryExaminationView
         '
         'Label19
         '
-        Me.Label19.AutoSize = True
         Me.Label19.BackColor = System.Drawing.Color.Transparent
         Me.Label19.Font = New System.Drawing.Font("Segoe UI", 12.0!)
         Me.Label19.ForeColor = System.Drawing.Color.Black
         Me.Label19.Location = New System.Drawing.Point(798, 232)
         Me.Label19.Name = "Label19"
-        Me.Label19.Size = New System.Drawing.Size(81, 21)
+        Me.Label19.Size = New System.Drawing.Size(110, 28)
         Me.Label19.TabIndex = 76
         Me.Label19.Text = "Employee:"
         '

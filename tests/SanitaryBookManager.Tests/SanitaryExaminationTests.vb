@@ -24,6 +24,8 @@ Public Class SanitaryExaminationTests
             form.Show()
             form.Guna2Button1.PerformClick()
             Assert.True(form.MICROBIOLOGICALpanel.Visible)
+            Click(form.Label12)
+            Assert.True(form.txtNoseProtocol.Focused)
             form.Guna2Button4.PerformClick()
             Assert.Equal("Please enter the protocol number and all four results.", dialogs.Messages.Last())
 
@@ -41,6 +43,10 @@ Public Class SanitaryExaminationTests
             Assert.False(form.MICROBIOLOGICALpanel.Visible)
             Assert.Equal({"Negative", "Positive", "Negative", "Pending"},
                          form.flpMicrobiology.Controls.OfType(Of UC_MicrobiologyRow)().Select(Function(r) r.ResultValue))
+            ' The rows keep the list's width when it changes.
+            form.flpMicrobiology.Width -= 100
+            form.flpMicrobiology.Refresh()
+            Assert.All(form.flpMicrobiology.Controls.OfType(Of UC_MicrobiologyRow)(), Sub(r) Assert.Equal(form.flpMicrobiology.ClientSize.Width - 5, r.Width))
         End Using
         Assert.Equal("P-7|Institute of Public Health|N-7|Negative|T-7|Positive|Negative|Pending",
                      Execute("SELECT CONCAT_WS('|', e.protocol_number, e.institution_name, m.nose_protocol, m.nose_result, m.throat_protocol, m.throat_result,
@@ -115,8 +121,15 @@ Public Class SanitaryExaminationTests
         Using form As New SanitaryExaminationForm With {.HealthBookId = bookId}
             form.Show()
             Dim shown = WhileDialogOpen(AddressOf form.Guna2Button3.PerformClick,
-                                        Function(view As SanitaryExaminationView) {"lblEmployee", "lblProtocolNumber", "lblThroatResult"}.Select(Function(n) view.Controls.Find(n, True).Single().Text).ToArray())
-            Assert.Equal({"Ana Ilic", "P-1", "Positive"}, shown)
+                                        Function(view As SanitaryExaminationView)
+                                            view.Refresh()
+                                            ' Mono draws no text in a result label whose border leaves less room than the text.
+                                            Dim result = view.Controls.Find("lblThroatResult", True).Single()
+                                            Dim needed = TextRenderer.MeasureText(result.Text, result.Font)
+                                            Dim fits = needed.Width <= result.ClientSize.Width AndAlso needed.Height <= result.ClientSize.Height
+                                            Return {"lblEmployee", "lblProtocolNumber", "lblThroatResult"}.Select(Function(n) view.Controls.Find(n, True).Single().Text).Append(fits.ToString()).ToArray()
+                                        End Function)
+            Assert.Equal({"Ana Ilic", "P-1", "Positive", "True"}, shown)
         End Using
     End Sub
 
