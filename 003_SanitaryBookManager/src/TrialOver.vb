@@ -205,7 +205,7 @@ Public Class TrialOver
 
     End Sub
 
-    Private Sub Guna2Button1tr_Click(sender As Object, e As EventArgs) Handles Guna2Button1tr.Click
+    Private Sub Guna2Button1tr_Click(sender As Object, e As EventArgs) Handles Guna2Button1tr.Click, Guna2ControlBox1.Click
         End
     End Sub
 End Class

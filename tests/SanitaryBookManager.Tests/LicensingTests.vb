@@ -19,6 +19,20 @@ Public Class LicensingTests
     End Sub
 
     <Fact>
+    Public Sub ClosingTrialOverWithItsXEndsTheProgram()
+        Dim others As String() = Xdotool("search --onlyvisible --name ^(LoginForm|TrialOver)$")
+        Using user As New TestUser(), program As New ProgramRun()
+            Execute("UPDATE users SET expires_on = @p1 WHERE id = @p0", user.Id, Date.Today.AddDays(-1))
+            SignInThroughTheWindow(WaitForWindow("LoginForm", others), user)
+            ' The control box, top right of the window.
+            Dim trial As String = WaitForWindow("TrialOver", others)
+            Dim width As Integer = CInt(Xdotool($"getwindowgeometry --shell {trial}").Single(Function(l) l.StartsWith("WIDTH=")).Substring(6))
+            Xdotool($"mousemove --window {trial} {width - 28} 28 click 1")
+            Assert.True(program.Program.WaitForExit(30000), "the program did not end")
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub DownloadIsOpenFifteenDaysAfterExpiryAndDisabledAfter()
         Assert.True(DownloadEnabled(Date.Today.AddDays(-15)))
         Assert.False(DownloadEnabled(Date.Today.AddDays(-16)))
