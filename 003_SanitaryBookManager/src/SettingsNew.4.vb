@@ -44,6 +44,10 @@ Partial Public Class SettingsNew
 
     End Sub
 
+    Private Sub Guna2Button3_Click(sender As Object, e As EventArgs) Handles Guna2Button3.Click
+        Me.Close()
+    End Sub
+
     Private Sub SettingsNew_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         DashboardNew.Guna2Button9.PerformClick()
     End Sub

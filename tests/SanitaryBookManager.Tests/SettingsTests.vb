@@ -124,6 +124,15 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
+    Public Sub TheMailTabsCloseClosesTheWindow()
+        Using form As New SettingsNew()
+            form.Show()
+            Click(Member(Of Control)(form, "Guna2Button3"))
+            Assert.True(form.IsDisposed)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TheUpdatePanelHidesWhenTheCheckEndsAndItsLabelOpensNoOtherTab()
         Using form As New SettingsNew(), dialogs As New DialogAnswers()
             form.Show()
