@@ -262,11 +262,15 @@ Public Class Add_Employee
     End Sub
 
     Private Sub ClearForm()
-        ' JMBG, address, city, phone and the picture path keep their values.
+        ' The picture path keeps its value.
         firstname_txt.Clear()
         lastname_txt.Clear()
         client_email_txt.Clear()
         comment_box.Clear()
+        jmbg_txt.Clear()
+        address_txt.Clear()
+        city_txt.Clear()
+        phonenumber_txt.Clear()
 
         picturebox_img.Image = Nothing
         ' Setting Value raises ValueChanged and refills enddate_txt for the next save.

@@ -32,6 +32,8 @@ Public Class EmployeeTests
                     FillEmployee(form, name, "1234567890123")
                     form.edit_saveed.PerformClick()
                 Next
+                ' Nothing of the last person is left for the next one.
+                Assert.All({"jmbg_txt", "address_txt", "city_txt", "phonenumber_txt"}, Sub(box) Assert.Equal("", Member(Of Control)(form, box).Text))
 
                 Assert.Equal("Ana|00387 61 234 567|Valid|Created,Marko|00387 61 234 567|Valid|Created",
                              Execute("SELECT GROUP_CONCAT(b.first_name, '|', b.phone_number, '|', b.status, '|', h.comment ORDER BY b.id)
