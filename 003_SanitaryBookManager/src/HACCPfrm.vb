@@ -148,6 +148,7 @@ ORDER BY wa.created_at DESC, wa.id DESC
                             uc.lblRecordDate.Text = Convert.ToDateTime(reader("created_at")).ToString("dd.MM.yyyy HH:mm")
                             uc.lblStatus.Text = reader("status").ToString()
                             uc.lblPriority.Text = reader("priority").ToString()
+                            uc.lblOperater.Text = reader("operator").ToString()
                             ' A NULL or an empty file_name both show "No file".
                             uc.lblFile.Text = If(IsDBNull(reader("file_name")) OrElse reader("file_name").ToString() = "", "No file", reader("file_name").ToString())
 
@@ -237,6 +238,7 @@ ORDER BY wa.created_at DESC, wa.id DESC
                             uc.lblRecordDate.Text = Convert.ToDateTime(reader("created_at")).ToString("dd.MM.yyyy HH:mm")
                             uc.lblStatus.Text = reader("status").ToString()
                             uc.lblPriority.Text = reader("priority").ToString()
+                            uc.lblOperater.Text = reader("operator").ToString()
                             uc.lblFile.Text = If(IsDBNull(reader("file_name")) OrElse reader("file_name").ToString() = "", "No file", reader("file_name").ToString())
 
                             AddHandler uc.OpenArchive, AddressOf Row_OpenArchive
@@ -401,6 +403,7 @@ ORDER BY wa.created_at DESC, wa.id DESC
                                 uc.lblStatus.Text = reader("status").ToString()
                             End If
                             uc.lblPriority.Text = reader("priority").ToString()
+                            uc.lblOperater.Text = reader("operator").ToString()
                             uc.lblFile.Text = If(IsDBNull(reader("file_name")) OrElse reader("file_name").ToString() = "", "No file", reader("file_name").ToString())
 
                             AddHandler uc.OpenArchive, AddressOf Row_OpenArchive
@@ -486,6 +489,7 @@ ORDER BY wa.created_at DESC, wa.id DESC
                             End If
 
                             uc.lblPriority.Text = reader("priority").ToString()
+                            uc.lblOperater.Text = reader("operator").ToString()
                             uc.lblFile.Text = If(IsDBNull(reader("file_name")) OrElse reader("file_name").ToString() = "", "No file", reader("file_name").ToString())
 
                             AddHandler uc.OpenArchive, AddressOf Row_OpenArchive

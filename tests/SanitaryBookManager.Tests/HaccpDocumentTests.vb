@@ -92,6 +92,7 @@ Public Class HaccpDocumentTests
         AddNew(records, "Record S")
 
         Assert.Equal({"Plan S", "Plan A"}, Names(plans))
+        Assert.Equal({"Op Plan S", "Op Plan A"}, Rows(plans).Select(Function(r) r.lblOperater.Text))
         Assert.Equal({"Record S"}, Names(records))
         Assert.Equal(Path.GetFileName(pdf), Rows(records).Single().lblFile.Text)
         Assert.Equal("haccp 1:0,haccp 1:1,haccp 2:0,haccp_records 1:0,haccp_records 2:0",
@@ -139,6 +140,7 @@ Public Class HaccpDocumentTests
         If form.haccp_plan_panel.Visible Then
             form.hdocname.Text = name
             form.hprioritet.SelectedItem = "High"
+            form.hoperater.Text = "Op " & name
             Click(AddressOf form.Guna2Button1.PerformClick, pdf)
             Click(AddressOf form.Guna2Button4.PerformClick)
         Else
