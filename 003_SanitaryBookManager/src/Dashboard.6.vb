@@ -207,6 +207,9 @@ Partial Public Class Dashboard
                         Dim activeDeviceID As String = If(cmd.ExecuteScalar()?.ToString(), "")
                         If activeDeviceID <> DashboardNew.GetDeviceID() Then
                             forceLogoutTimer.Stop()
+                            For Each board As DashboardNew In Application.OpenForms.OfType(Of DashboardNew)()
+                                board.forceLogoutTimer.Stop()
+                            Next
                             MessageBox.Show("You have been logged out due to login from another device.", "Forced Logout", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                             Application.Restart()
                         End If

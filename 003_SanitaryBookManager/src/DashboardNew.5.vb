@@ -240,6 +240,10 @@ Partial Public Class DashboardNew
                             ' keeps ticking while the dialog is open and would stack further
                             ' checks and dialogs.
                             forceLogoutTimer.Stop()
+                            ' The older Dashboard, when open, checks the same session: one box, one restart.
+                            For Each board As Dashboard In Application.OpenForms.OfType(Of Dashboard)()
+                                board.forceLogoutTimer.Stop()
+                            Next
                             MessageBox.Show("You have been logged out due to login from another device.", "Forced Logout", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                             Application.Restart()
                         End If
