@@ -1,6 +1,3 @@
-Imports System.IO
-Imports System.Net
-Imports System.Net.Sockets
 Imports MySql.Data.MySqlClient
 Imports Xunit
 
@@ -21,7 +18,7 @@ Public Class HealthBookNotificationWorkerTests
         AddBook("cy@example.test", -1)
         AddBook("not-an-address", 3)
 
-        Using sink As New SmtpSink()
+        Using sink As New SmtpSink(2526)
             HealthBookNotificationWorker.Run(_owner, AddressOf _log.Add)
             HealthBookNotificationWorker.Run(_owner, AddressOf _log.Add)
 
@@ -73,63 +70,5 @@ Public Class HealthBookNotificationWorkerTests
             command.ExecuteNonQuery()
         End Using
     End Sub
-
-    ''' <summary>
-    ''' Answers SMTP on 127.0.0.1:2526, accepts every mail and keeps its recipients.
-    ''' </summary>
-    Private NotInheritable Class SmtpSink
-        Implements IDisposable
-
-        Private ReadOnly _listener As New TcpListener(IPAddress.Loopback, 2526)
-        Private ReadOnly _recipients As New List(Of String)()
-
-        Public Sub New()
-            _listener.Start()
-            Dim thread As New Threading.Thread(AddressOf Serve) With {.IsBackground = True}
-            thread.Start()
-        End Sub
-
-        Public ReadOnly Property Recipients As String()
-            Get
-                SyncLock _recipients
-                    Return _recipients.ToArray()
-                End SyncLock
-            End Get
-        End Property
-
-        Private Sub Serve()
-            Try
-                Do
-                    Using client = _listener.AcceptTcpClient(), stream = client.GetStream(),
-                          reader As New StreamReader(stream), writer As New StreamWriter(stream) With {.AutoFlush = True, .NewLine = vbCrLf}
-                        writer.WriteLine("220 sink")
-                        Dim line = reader.ReadLine()
-                        While line IsNot Nothing AndAlso Not line.StartsWith("QUIT", StringComparison.OrdinalIgnoreCase)
-                            If line.StartsWith("RCPT", StringComparison.OrdinalIgnoreCase) Then
-                                SyncLock _recipients
-                                    _recipients.Add(line.Substring(line.IndexOf("<"c) + 1).TrimEnd(">"c))
-                                End SyncLock
-                            End If
-                            If line.Equals("DATA", StringComparison.OrdinalIgnoreCase) Then
-                                writer.WriteLine("354 end with .")
-                                Do
-                                    line = reader.ReadLine()
-                                Loop Until line Is Nothing OrElse line = "."
-                            End If
-                            writer.WriteLine("250 ok")
-                            line = reader.ReadLine()
-                        End While
-                        writer.WriteLine("221 bye")
-                    End Using
-                Loop
-            Catch
-                ' The listener was stopped or a client went away.
-            End Try
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            _listener.Stop()
-        End Sub
-    End Class
 
 End Class

@@ -2,7 +2,6 @@ Imports System.IO
 Imports System.Net
 Imports System.Net.Sockets
 Imports System.Text
-Imports Sanitary_Book_Manager
 
 ''' <summary>Answers SMTP on 127.0.0.1 at the port (a free one unless given), accepts every mail and keeps each.</summary>
 Public NotInheritable Class SmtpSink
@@ -83,28 +82,6 @@ Public NotInheritable Class SmtpSink
 
     Public Sub Dispose() Implements IDisposable.Dispose
         listener.Stop()
-    End Sub
-
-End Class
-
-''' <summary>
-''' The program's mail settings (MailConfig's SMTP and My.Settings.admin_mail) as they were, put back on Dispose;
-''' given a port, the SMTP settings point meanwhile at 127.0.0.1 there, without login or SSL.
-''' </summary>
-Public NotInheritable Class SavedMailSettings
-    Implements IDisposable
-
-    Private useGlobal As Boolean, host As String, port As Integer, login As String, password As String, ssl As Boolean
-    Private ReadOnly adminMail As String = Sanitary_Book_Manager.My.Settings.admin_mail
-
-    Public Sub New(Optional localPort As Integer = 0)
-        MailConfig.LoadSmtpSettings(useGlobal, host, port, login, password, ssl)
-        If localPort > 0 Then MailConfig.SaveSmtpSettings(False, "127.0.0.1", localPort, "", "", False)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        MailConfig.SaveSmtpSettings(useGlobal, host, port, login, password, ssl)
-        Sanitary_Book_Manager.My.Settings.admin_mail = adminMail
     End Sub
 
 End Class
