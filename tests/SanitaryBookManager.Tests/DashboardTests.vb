@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Reflection
 Imports System.Text
 Imports System.Threading
 Imports System.Windows.Forms
@@ -227,19 +226,16 @@ Public Class DashboardTests
     Public Sub TheBannerShowsWhenTheGlobalServerCannotBeReachedAndHidesWhenItCan()
         WithDashboard(Sub(userId) Return,
             Sub(dashboard, dialogs, user)
-                Dim probe As MethodInfo = GetType(DashboardNew).GetMethod("ProbeConnectivity", BindingFlags.NonPublic Or BindingFlags.Instance)
                 Try
                     ' Loopback, where no database listens.
                     Sanitary_Book_Manager.My.Settings.GlobalServer = "127.0.0.2"
-                    Dim probing = CType(probe.Invoke(dashboard, Nothing), Task)
-                    Assert.True(PumpUntil(Function() probing.IsCompleted, 30000))
+                    Assert.True(Probed(dashboard))
                     Assert.True(dashboard.ShowNetBanner.Visible)
                     Assert.Contains("No stable connection", Member(Of Label)(dashboard, "Label19").Text)
                 Finally
                     TestDatabase.UseLocalServer()
                 End Try
-                Dim again = CType(probe.Invoke(dashboard, Nothing), Task)
-                Assert.True(PumpUntil(Function() again.IsCompleted, 30000))
+                Assert.True(Probed(dashboard))
                 Assert.False(dashboard.ShowNetBanner.Visible)
             End Sub)
     End Sub

@@ -1,6 +1,5 @@
 Imports System.Diagnostics
 Imports System.IO
-Imports System.Reflection
 Imports System.Threading
 Imports System.Threading.Tasks
 Imports System.Windows.Forms
@@ -138,16 +137,13 @@ Public Class OldDashboardTests
     Public Sub TheStatusLineWarnsWhileTheGlobalServerCannotBeReached()
         WithDashboard(
             Sub(dashboard, userId)
-                Dim probe As MethodInfo = GetType(Dashboard).GetMethod("ProbeConnectivity", BindingFlags.NonPublic Or BindingFlags.Instance)
                 Try
                     ' Loopback, where no database listens.
                     Sanitary_Book_Manager.My.Settings.GlobalServer = "127.0.0.2"
-                    Dim probing = CType(probe.Invoke(dashboard, Nothing), Task)
-                    Assert.True(PumpUntil(Function() probing.IsCompleted, 30000))
+                    Assert.True(Probed(dashboard))
                     Assert.Contains("No stable connection", dashboard.Label14.Text)
                     TestDatabase.UseLocalServer()
-                    Dim again = CType(probe.Invoke(dashboard, Nothing), Task)
-                    Assert.True(PumpUntil(Function() again.IsCompleted, 30000))
+                    Assert.True(Probed(dashboard))
                     Assert.Equal("     Connected with dravevex database", dashboard.Label14.Text)
                 Finally
                     TestDatabase.UseLocalServer()

@@ -2,6 +2,7 @@ Imports System.Collections.Concurrent
 Imports System.Reflection
 Imports System.Runtime.ExceptionServices
 Imports System.Threading
+Imports System.Threading.Tasks
 Imports System.Windows.Forms
 
 ''' <summary>A user's acts on the program's controls, raised through their own event methods, and the waits between.</summary>
@@ -36,6 +37,13 @@ Public Module TestControls
                                       If continuations IsNot Nothing AndAlso continuations.Queue.TryDequeue(work) Then work()
                                       Return condition()
                                   End Function, timeout)
+    End Function
+
+    ''' <summary>Runs the main window's (Dashboard's or DashboardNew's) ProbeConnectivity and pumps until its task ends,
+    ''' at most 30 s; says whether it ended.</summary>
+    Public Function Probed(dashboard As Form) As Boolean
+        Dim probing = CType(dashboard.GetType().GetMethod("ProbeConnectivity", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(dashboard, Nothing), Task)
+        Return PumpUntil(Function() probing.IsCompleted, 30000)
     End Function
 
     ''' <summary>Runs the steps on a thread of their own whose await continuations PumpUntil runs: Mono's WinForms context
