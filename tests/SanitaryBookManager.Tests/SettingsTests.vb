@@ -134,20 +134,24 @@ Public Class SettingsTests
 
     <Fact>
     Public Sub TheUpdatePanelHidesWhenTheCheckEndsAndItsLabelOpensNoOtherTab()
-        Using form As New SettingsNew(), dialogs As New DialogAnswers()
-            form.Show()
-            ' As DashboardNew's update button leaves it: the update tab with its progress panel shown.
-            Click(Member(Of Control)(form, "Label6"))
-            form.Panel2.Visible = True
-            Click(form.Label45)
-            Assert.True(form.updatepanel.Visible AndAlso Not form.mailpanel.Visible)
+        ' The check awaits its download; its continuations run on this test's own thread.
+        OnOwnThread(
+            Sub()
+                Using form As New SettingsNew(), dialogs As New DialogAnswers()
+                    form.Show()
+                    ' As DashboardNew's update button leaves it: the update tab with its progress panel shown.
+                    Click(Member(Of Control)(form, "Label6"))
+                    form.Panel2.Visible = True
+                    Click(form.Label45)
+                    Assert.True(form.updatepanel.Visible AndAlso Not form.mailpanel.Visible)
 
-            ' No feed answers here, so the check fails.
-            Click(form.Guna2Button1)
-            Assert.True(PumpUntil(Function() form.Guna2Button1.Enabled, 20000))
-            Assert.StartsWith("Update failed:", dialogs.Messages.Single())
-            Assert.False(form.Panel2.Visible)
-        End Using
+                    ' No feed answers here, so the check fails.
+                    Click(form.Guna2Button1)
+                    Assert.True(PumpUntil(Function() form.Guna2Button1.Enabled, 20000))
+                    Assert.StartsWith("Update failed:", dialogs.Messages.Single())
+                    Assert.False(form.Panel2.Visible)
+                End Using
+            End Sub)
     End Sub
 
     <Fact>

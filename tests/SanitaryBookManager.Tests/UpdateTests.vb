@@ -51,33 +51,40 @@ Public Class UpdateTests
 
     <Fact>
     Public Sub TheRunningVersionIsTheLatestAndANewerOneIsOfferedButRefusedWithAWrongHash()
-        ' The program's assembly version, which its My.Application.Info reads: under the test host Info takes the
-        ' assembly of its first caller, so a first call from here would make it this assembly's for every later test.
-        Dim running = GetType(Form1).Assembly.GetName().Version
-        Dim newer As String = $"{running.Major}.{running.Minor + 1}.0.0"
-        Using form As New SettingsNew()
-            form.Show()
-            Assert.Equal({"You already have the latest version."}, Check(form.Guna2Button1, form.Guna2Button1, running.ToString(), New String("0"c, 64)))
-            Assert.Equal({$"New version {newer} is available." & vbCrLf & vbCrLf & "Do you want to install it now?",
-                          "Update failed:" & vbCrLf & "Security check failed. The update file is not valid."},
-                         Check(form.Guna2Button1, form.Guna2Button1, newer, New String("0"c, 64)))
-            Assert.False(form.Panel2.Visible)
-        End Using
-        ' Nothing was handed to the updater.
-        Assert.False(File.Exists(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, $"SBM_{newer}.zip")))
-        File.Delete(Path.Combine(Path.GetTempPath(), $"SBM_{newer}.zip"))
+        ' The check awaits the feed; its continuations run on this test's own thread.
+        OnOwnThread(
+            Sub()
+                ' The program's assembly version, which its My.Application.Info reads: under the test host Info takes the
+                ' assembly of its first caller, so a first call from here would make it this assembly's for every later test.
+                Dim running = GetType(Form1).Assembly.GetName().Version
+                Dim newer As String = $"{running.Major}.{running.Minor + 1}.0.0"
+                Using form As New SettingsNew()
+                    form.Show()
+                    Assert.Equal({"You already have the latest version."}, Check(form.Guna2Button1, form.Guna2Button1, running.ToString(), New String("0"c, 64)))
+                    Assert.Equal({$"New version {newer} is available." & vbCrLf & vbCrLf & "Do you want to install it now?",
+                                  "Update failed:" & vbCrLf & "Security check failed. The update file is not valid."},
+                                 Check(form.Guna2Button1, form.Guna2Button1, newer, New String("0"c, 64)))
+                    Assert.False(form.Panel2.Visible)
+                End Using
+                ' Nothing was handed to the updater.
+                Assert.False(File.Exists(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, $"SBM_{newer}.zip")))
+                File.Delete(Path.Combine(Path.GetTempPath(), $"SBM_{newer}.zip"))
+            End Sub)
     End Sub
 
     <Fact>
     Public Sub TheOldSettingsRefuseAWrongHashAndDeleteTheDownload()
-        Dim newer As String = $"{GetType(Form1).Assembly.GetName().Version.Major + 1}.0.0.0"
-        Using form As New Settings()
-            form.Show()
-            Assert.Equal("Update failed:" & vbCrLf & "Security check failed. The update file is not valid.",
-                         Check(form.chcforupdate, form.Guna2Button2, newer, New String("0"c, 64)).Last())
-            Assert.Equal("Check for update", form.chcforupdate.Text)
-        End Using
-        Assert.False(File.Exists(Path.Combine(Path.GetTempPath(), $"SBM_{newer}.zip")))
+        OnOwnThread(
+            Sub()
+                Dim newer As String = $"{GetType(Form1).Assembly.GetName().Version.Major + 1}.0.0.0"
+                Using form As New Settings()
+                    form.Show()
+                    Assert.Equal("Update failed:" & vbCrLf & "Security check failed. The update file is not valid.",
+                                 Check(form.chcforupdate, form.Guna2Button2, newer, New String("0"c, 64)).Last())
+                    Assert.Equal("Check for update", form.chcforupdate.Text)
+                End Using
+                Assert.False(File.Exists(Path.Combine(Path.GetTempPath(), $"SBM_{newer}.zip")))
+            End Sub)
     End Sub
 
     ''' <summary>
