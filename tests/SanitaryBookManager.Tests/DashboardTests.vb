@@ -1,6 +1,5 @@
 Imports System.IO
 Imports System.Text
-Imports System.Threading
 Imports System.Windows.Forms
 Imports Sanitary_Book_Manager
 Imports Xunit

@@ -1,7 +1,6 @@
 Imports System.Diagnostics
 Imports System.IO
 Imports System.Threading
-Imports System.Threading.Tasks
 Imports System.Windows.Forms
 Imports Sanitary_Book_Manager
 Imports Xunit
