@@ -301,6 +301,10 @@ Module UpdaterMain
 
         While File.Exists(filePath)
             Try
+                Dim attrs As FileAttributes = File.GetAttributes(filePath)
+                If (attrs And FileAttributes.ReadOnly) = FileAttributes.ReadOnly Then
+                    File.SetAttributes(filePath, attrs And Not FileAttributes.ReadOnly)
+                End If
                 Using stream As New FileStream(filePath, FileMode.Open, FileAccess.ReadWrite, FileShare.None)
                     Return True
                 End Using
