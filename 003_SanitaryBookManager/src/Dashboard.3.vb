@@ -16,7 +16,11 @@ Partial Public Class Dashboard
     Inherits System.Windows.Forms.Form
 
     Private Sub loadlocaldatabase()
+        Dim oldControls As List(Of Control) = database_load.Controls.OfType(Of Control)().ToList()
         database_load.Controls.Clear()
+        For Each oldCtrl As Control In oldControls
+            oldCtrl.Dispose()
+        Next
         ' 🔹 MySQL veza
 
 
@@ -166,8 +170,12 @@ Partial Public Class Dashboard
             saveFileDialog.FileName = "users.pdf"
 
             If saveFileDialog.ShowDialog() = DialogResult.OK Then
-                ExportFlowPanelToPdf(saveFileDialog.FileName)
-                MessageBox.Show("PDF is successfully created: " & saveFileDialog.FileName, "PDF", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Try
+                    ExportFlowPanelToPdf(saveFileDialog.FileName)
+                    MessageBox.Show("PDF is successfully created: " & saveFileDialog.FileName, "PDF", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Catch ex As Exception
+                    MessageBox.Show("Error: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                End Try
             End If
         End Using
     End Sub
@@ -178,54 +186,56 @@ Partial Public Class Dashboard
         ' Create document in A4 size
         Dim doc As New Document(iTextSharp.text.PageSize.A4, 40, 40, 40, 40)
         ' FileMode.Create overwrites an existing file at the chosen path.
-        Dim writer As PdfWriter = PdfWriter.GetInstance(doc, New FileStream(path, FileMode.Create))
-        doc.Open()
+        Using fs As New FileStream(path, FileMode.Create)
+            Dim writer As PdfWriter = PdfWriter.GetInstance(doc, fs)
+            doc.Open()
 
-        ' Page Header
-        Dim titleFont As iTextSharp.text.Font = FontFactory.GetFont("Helvetica-Bold", 16)
-        doc.Add(New Paragraph("Sanitary Book", titleFont))
-        doc.Add(Chunk.NEWLINE)
+            ' Page Header
+            Dim titleFont As iTextSharp.text.Font = FontFactory.GetFont("Helvetica-Bold", 16)
+            doc.Add(New Paragraph("Sanitary Book", titleFont))
+            doc.Add(Chunk.NEWLINE)
 
-        ' Create table with 4 columns
-        Dim table As New PdfPTable(4)
-        table.WidthPercentage = 100
-        ' Relative widths out of 11 units: full name gets 3/11 (about 27%), each date 2/11 (about
-        ' 18%), email 4/11 (about 36%).
-        table.SetWidths(New Single() {3, 2, 2, 4}) ' Adjust the column widths
+            ' Create table with 4 columns
+            Dim table As New PdfPTable(4)
+            table.WidthPercentage = 100
+            ' Relative widths out of 11 units: full name gets 3/11 (about 27%), each date 2/11 (about
+            ' 18%), email 4/11 (about 36%).
+            table.SetWidths(New Single() {3, 2, 2, 4}) ' Adjust the column widths
 
-        ' Table Header
-        Dim headerFont As iTextSharp.text.Font = FontFactory.GetFont("Helvetica-Bold", 12)
-        Dim headers As String() = {"Full name", "Start date", "End date", "Email"}
-        For Each headerText As String In headers
-            Dim cell As New PdfPCell(New Phrase(headerText, headerFont))
-            cell.BackgroundColor = BaseColor.LightGray
-            cell.HorizontalAlignment = Element.ALIGN_CENTER
-            cell.Padding = 5
-            table.AddCell(cell)
-        Next
+            ' Table Header
+            Dim headerFont As iTextSharp.text.Font = FontFactory.GetFont("Helvetica-Bold", 12)
+            Dim headers As String() = {"Full name", "Start date", "End date", "Email"}
+            For Each headerText As String In headers
+                Dim cell As New PdfPCell(New Phrase(headerText, headerFont))
+                cell.BackgroundColor = BaseColor.LightGray
+                cell.HorizontalAlignment = Element.ALIGN_CENTER
+                cell.Padding = 5
+                table.AddCell(cell)
+            Next
 
-        ' Data from FlowLayoutPanel (UserControls)
-        Dim dataFont As iTextSharp.text.Font = FontFactory.GetFont("Helvetica", 10)
-        ' Every row in the panel is exported, including rows hidden by search or tab filters, in
-        ' current panel order.
-        For Each user As sqldatabaselist In database_load.Controls.OfType(Of sqldatabaselist)()
-            ' Exactly four cells per user fill one table row. Adding or skipping a cell would
-            ' shift all later rows across columns.
-            table.AddCell(New Phrase(user.fullname.Text, dataFont))
-            table.AddCell(New Phrase(user.startdata.Text, dataFont))
-            table.AddCell(New Phrase(user.enddata.Text, dataFont))
-            table.AddCell(New Phrase(user.email.Text, dataFont))
-        Next
+            ' Data from FlowLayoutPanel (UserControls)
+            Dim dataFont As iTextSharp.text.Font = FontFactory.GetFont("Helvetica", 10)
+            ' Every row in the panel is exported, including rows hidden by search or tab filters, in
+            ' current panel order.
+            For Each user As sqldatabaselist In database_load.Controls.OfType(Of sqldatabaselist)()
+                ' Exactly four cells per user fill one table row. Adding or skipping a cell would
+                ' shift all later rows across columns.
+                table.AddCell(New Phrase(user.fullname.Text, dataFont))
+                table.AddCell(New Phrase(user.startdata.Text, dataFont))
+                table.AddCell(New Phrase(user.enddata.Text, dataFont))
+                table.AddCell(New Phrase(user.email.Text, dataFont))
+            Next
 
-        doc.Add(table)
+            doc.Add(table)
 
-        ' Add space and a signature line at the end
-        doc.Add(Chunk.NEWLINE)
-        Dim signatureFont As iTextSharp.text.Font = FontFactory.GetFont("Helvetica", 10)
-        doc.Add(New Paragraph("_______________________", signatureFont) With {.Alignment = Element.ALIGN_LEFT})
-        doc.Add(New Paragraph("signature authorization", signatureFont))
+            ' Add space and a signature line at the end
+            doc.Add(Chunk.NEWLINE)
+            Dim signatureFont As iTextSharp.text.Font = FontFactory.GetFont("Helvetica", 10)
+            doc.Add(New Paragraph("_______________________", signatureFont) With {.Alignment = Element.ALIGN_LEFT})
+            doc.Add(New Paragraph("signature authorization", signatureFont))
 
-        doc.Close()
+            doc.Close()
+        End Using
     End Sub
 
     Private Sub add_employer_Click(sender As Object, e As EventArgs) Handles add_new.Click
@@ -454,7 +464,9 @@ Partial Public Class Dashboard
                         If reader.Read() AndAlso Not IsDBNull(reader("picture")) Then
                             Dim imageBytes As Byte() = DirectCast(reader("picture"), Byte())
                             Using ms As New MemoryStream(imageBytes)
-                                picBox.Image = System.Drawing.Image.FromStream(ms)
+                                Using img As System.Drawing.Image = System.Drawing.Image.FromStream(ms)
+                                    picBox.Image = New System.Drawing.Bitmap(img)
+                                End Using
                             End Using
                         Else
                             picBox.Image = Nothing ' ili očisti ako nema slike
