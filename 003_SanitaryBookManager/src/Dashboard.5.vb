@@ -87,6 +87,14 @@ Partial Public Class Dashboard
     End Sub
 
 
+    Private Sub ClearNotificationItems()
+        Dim oldItems = FlowPanelNotif.Controls.OfType(Of Control)().ToArray()
+        FlowPanelNotif.Controls.Clear()
+        For Each c In oldItems
+            c.Dispose()
+        Next
+    End Sub
+
     Private Sub LoadNotifications()
 
         ' In local mode every row is stored under user_id 0. In shared mode rows are filtered by
@@ -94,7 +102,7 @@ Partial Public Class Dashboard
         If IsLocalDatabase Then
             ' The panel is cleared before the connection opens. There is no Try here, so an open
             ' or read error reaches the caller with the list already emptied.
-            FlowPanelNotif.Controls.Clear()
+            ClearNotificationItems()
             Using conn As New MySqlConnection(GetConnectionString())
                 conn.Open()
                 Dim sql As String =
@@ -120,7 +128,7 @@ Partial Public Class Dashboard
             End Using
         Else
 
-            FlowPanelNotif.Controls.Clear()
+            ClearNotificationItems()
             Using conn As New MySqlConnection(GetConnectionString())
                 conn.Open()
                 Dim sql As String =
@@ -147,7 +155,11 @@ Partial Public Class Dashboard
 
 
     Private Sub Guna2Button8_Click(sender As Object, e As EventArgs) Handles notifico.Click
-        LoadNotifications()
+        Try
+            LoadNotifications()
+        Catch ex As Exception
+            MessageBox.Show("Error: " & ex.Message)
+        End Try
         ' Notifications are loaded before the panel is shown, so it never appears with old
         ' content.
         notifcentar.Visible = True
