@@ -285,7 +285,9 @@ Partial Public Class DashboardNew
         End If
 
         Using ms As New MemoryStream(bytes)
-            Return New Bitmap(ms)
+            Using tmp As New Bitmap(ms)
+                Return New Bitmap(tmp)
+            End Using
         End Using
     End Function
 
@@ -421,6 +423,9 @@ Partial Public Class DashboardNew
     Private Sub LoadEmployeesLocal()
         ' The list is cleared before connecting, so after any error it stays empty instead of
         ' showing old rows.
+        For Each oldCtrl As Control In database_load.Controls.Cast(Of Control)().ToList()
+            oldCtrl.Dispose()
+        Next
         database_load.Controls.Clear()
         Dim connStr As String = GetConnectionString()
 
