@@ -477,7 +477,7 @@ Partial Public Class DashboardNew
 
                 ' Entries whose end date cannot be parsed are hidden, not shown, under this
                 ' filter.
-                If Date.TryParse(item.enddata.Text, endDate) Then
+                If TryParseUiDate(item.enddata.Text, endDate) Then
                     ' Llogarite a ka 30 ditan ose m pak nga data mohim
                     Dim daysLeft As Integer = DateDiff(DateInterval.Day, Today, endDate)
 
