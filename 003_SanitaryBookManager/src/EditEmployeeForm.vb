@@ -69,8 +69,9 @@ Public Class EditEmployeeForm
                     Dim pictureData As Byte() = Nothing
                     If picturebox_img.Image IsNot Nothing Then
                         Using ms As New System.IO.MemoryStream()
-                            Dim bmp As New Bitmap(picturebox_img.Image)
-                            bmp.Save(ms, System.Drawing.Imaging.ImageFormat.Jpeg)
+                            Using bmp As New Bitmap(picturebox_img.Image)
+                                bmp.Save(ms, System.Drawing.Imaging.ImageFormat.Jpeg)
+                            End Using
                             pictureData = ms.ToArray()
                         End Using
                     End If
@@ -236,7 +237,9 @@ Public Class EditEmployeeForm
                             If Not IsDBNull(dr("picture")) Then
                                 Dim pictureData As Byte() = DirectCast(dr("picture"), Byte())
                                 Using ms As New MemoryStream(pictureData)
-                                    picturebox_img.Image = Image.FromStream(ms)
+                                    Using img As Image = Image.FromStream(ms)
+                                        picturebox_img.Image = New Bitmap(img)
+                                    End Using
                                 End Using
                             End If
                         End If
@@ -313,7 +316,11 @@ Public Class EditEmployeeForm
         ' Prikazi dijalog za izbor fajla
         If fileDialog.ShowDialog() = DialogResult.OK Then
             ' Ucitaj sliku u PictureBox
-            picturebox_img.Image = Image.FromFile(fileDialog.FileName)
+            Dim oldImage As Image = picturebox_img.Image
+            Using img As Image = Image.FromFile(fileDialog.FileName)
+                picturebox_img.Image = New Bitmap(img)
+            End Using
+            If oldImage IsNot Nothing Then oldImage.Dispose()
             edit_picture1.Text = fileDialog.FileName
         End If
     End Sub
