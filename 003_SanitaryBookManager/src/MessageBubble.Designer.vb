@@ -85,6 +85,7 @@ Partial Class MessageBubble
         Me.Label1.Size = New System.Drawing.Size(495, 60)
         Me.Label1.TabIndex = 53
         Me.Label1.Text = "All members"
+        Me.Label1.Visible = False
         '
         'MessageBubble
         '
