@@ -52,6 +52,15 @@ Public Class MyTask
                 Return
             End If
 
+            ' Start must not come after end
+            If start > [end] Then
+                MessageBox.Show("Start time cannot be after end time.",
+                            "Task",
+                            MessageBoxButtons.OK,
+                            MessageBoxIcon.Warning)
+                Return
+            End If
+
             ' If local DB, userId = 0, otherwise use real logged user
             Dim currentUserId As Integer
             ' A local database stores every task under user id 0.
