@@ -22,7 +22,7 @@ Public Module NetHealth
         Dim sw = Stopwatch.StartNew()
         Try
             Using c As New MySqlConnection(connString)
-                c.Open()
+                Await Task.Run(Sub() c.Open())
                 Using cmd As New MySqlCommand("SELECT 1", c)
                     cmd.CommandTimeout = commandTimeoutSec
                     ' nema ExecuteScalarAsync (nije supportovan na starijim verzijama)
