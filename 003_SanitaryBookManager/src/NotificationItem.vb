@@ -17,6 +17,9 @@ Public Class NotificationItem
 
     Private CreatedTime As DateTime
 
+    ' Set by DeleteNotification when the delete command ran without error
+    Private deleteSucceeded As Boolean
+
     Public Sub New(id As Integer, level As String, message As String, createdAt As DateTime)
         InitializeComponent()
 
@@ -46,20 +49,29 @@ Public Class NotificationItem
         ' No actions needed on Load
     End Sub
 
+    Private Sub NotificationItem_ParentChanged(sender As Object, e As EventArgs) Handles MyBase.ParentChanged
+        refreshTimer.Enabled = (Parent IsNot Nothing)
+    End Sub
+
+    Private Sub NotificationItem_Disposed(sender As Object, e As EventArgs) Handles MyBase.Disposed
+        refreshTimer.Stop()
+        refreshTimer.Dispose()
+    End Sub
+
     Private Function GetFriendlyTime(dt As DateTime) As String
-        ' A time in the future gives a negative span and shows "Just now". CInt rounds half to
-        ' even, so 150 minutes (2.5 hours) shows "2 hours ago".
+        ' A time in the future gives a negative span and shows "Just now". Minutes and hours are
+        ' counted down to whole units, so 150 minutes (2.5 hours) shows "2 hours ago".
         Dim diff As TimeSpan = DateTime.Now - dt
         If diff.TotalSeconds < 60 Then
             Return "Just now"
         ElseIf diff.TotalMinutes < 2 Then
             Return "1 min ago"
         ElseIf diff.TotalMinutes < 60 Then
-            Return CInt(diff.TotalMinutes) & " min ago"
+            Return CInt(Math.Floor(diff.TotalMinutes)) & " min ago"
         ElseIf diff.TotalHours < 2 Then
             Return "1 hour ago"
         ElseIf diff.TotalHours < 24 Then
-            Return CInt(diff.TotalHours) & " hours ago"
+            Return CInt(Math.Floor(diff.TotalHours)) & " hours ago"
         ElseIf diff.TotalDays < 2 Then
             Return "Yesterday"
         Else
@@ -72,6 +84,7 @@ Public Class NotificationItem
 
     ' Delete from database
     Private Sub DeleteNotification(id As Integer)
+        deleteSucceeded = False
         Try
             Using conn As New MySqlConnection(GetConnectionString())
                 conn.Open()
@@ -81,6 +94,7 @@ Public Class NotificationItem
                     cmd.Parameters.AddWithValue("@id", id)
                     cmd.Parameters.AddWithValue("@uid", If(IsLocalDatabase, 0, LoggedInUserID))
                     cmd.ExecuteNonQuery()
+                    deleteSucceeded = True
                 End Using
             End Using
         Catch ex As Exception
@@ -89,15 +103,15 @@ Public Class NotificationItem
     End Sub
 
     ''' <summary>
-    ''' DeleteNotification shows its own errors and never throws, so the parent is always told to
-    ''' remove the control.
+    ''' DeleteNotification shows its own errors and never throws; the parent is told to remove the
+    ''' control only when the delete went through.
     ''' </summary>
     Private Sub Guna2Button1_Click(sender As Object, e As EventArgs) Handles btnDeleteNotification.Click
         ' Delete from DB
         DeleteNotification(NotificationId)
 
         ' Raise event to parent so it can remove this control
-        RaiseEvent NotificationDeleted(Me, EventArgs.Empty)
+        If deleteSucceeded Then RaiseEvent NotificationDeleted(Me, EventArgs.Empty)
     End Sub
 
     Private Sub refreshTimer_Tick(sender As Object, e As EventArgs) Handles refreshTimer.Tick
