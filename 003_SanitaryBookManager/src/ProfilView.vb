@@ -148,7 +148,9 @@ Public Class ProfilView
                         If Not IsDBNull(reader("picture")) Then
                             Dim imgData As Byte() = DirectCast(reader("picture"), Byte())
                             Using ms As New MemoryStream(imgData)
-                                Me.picProfile.Image = Image.FromStream(ms)
+                                Using loadedImage As Image = Image.FromStream(ms)
+                                    Me.picProfile.Image = New Bitmap(loadedImage)
+                                End Using
                             End Using
                         Else
                             Me.picProfile.Image = Nothing
@@ -182,6 +184,9 @@ Public Class ProfilView
     ''' </summary>
     Public Sub LoadHistory()
         ' Očisti prethodne stavke
+        While flpHistory.Controls.Count > 0
+            flpHistory.Controls(0).Dispose()
+        End While
         flpHistory.Controls.Clear()
 
         ' Uzmem ID restrikcije iz prethodne forme
@@ -1837,7 +1842,9 @@ Public Class ProfilView
     ''' Days left follows the same rule as in Load.
     ''' </summary>
     Private Sub LoadProfile1(hbId As Integer)
-        flpHistory.Controls.Clear()
+        While flpHistory.Controls.Count > 0
+            flpHistory.Controls(0).Dispose()
+        End While
 
         Dim server As String = RegistrySecureSettings.ReadStringSecure("DbServer", My.Settings.GlobalServer)
         Dim port As Integer = RegistrySecureSettings.ReadIntSecure("DbPort", 3306)
@@ -1880,7 +1887,9 @@ Public Class ProfilView
                         If Not IsDBNull(rdr("picture")) Then
                             Dim imgData = DirectCast(rdr("picture"), Byte())
                             Using ms As New IO.MemoryStream(imgData)
-                                Me.picProfile.Image = Image.FromStream(ms)
+                                Using loadedImage As Image = Image.FromStream(ms)
+                                    Me.picProfile.Image = New Bitmap(loadedImage)
+                                End Using
                             End Using
                         Else
                             Me.picProfile.Image = Nothing
@@ -2304,11 +2313,11 @@ Public Class ProfilView
                 Exit Sub
             End If
 
-            Dim fileBytes() As Byte = IO.File.ReadAllBytes(ofd.FileName)
             Dim fileName As String = IO.Path.GetFileName(ofd.FileName)
             Dim fileExtension As String = IO.Path.GetExtension(ofd.FileName).ToLower()
 
             Try
+                Dim fileBytes() As Byte = IO.File.ReadAllBytes(ofd.FileName)
                 Using conn As New MySqlConnection(GetConnectionString())
                     conn.Open()
 
