@@ -43,7 +43,9 @@ Public Class Result
                             If Not IsDBNull(rdr("picture")) Then
                                 Dim imgData As Byte() = CType(rdr("picture"), Byte())
                                 Using ms As New MemoryStream(imgData)
-                                    pic = Image.FromStream(ms)
+                                    Using img As Image = Image.FromStream(ms)
+                                        pic = New Bitmap(img)
+                                    End Using
                                 End Using
                             End If
 
@@ -114,7 +116,9 @@ Public Class Result
                                 If Not IsDBNull(rdr("picture")) Then
                                     Dim byteData As Byte() = CType(rdr("picture"), Byte())
                                     Using ms As New MemoryStream(byteData)
-                                        rowPic = Image.FromStream(ms)
+                                        Using img As Image = Image.FromStream(ms)
+                                            rowPic = New Bitmap(img)
+                                        End Using
                                     End Using
                                 End If
 
@@ -162,7 +166,9 @@ Public Class Result
                                 If Not IsDBNull(rdr("picture")) Then
                                     Dim byteData As Byte() = CType(rdr("picture"), Byte())
                                     Using ms As New MemoryStream(byteData)
-                                        rowPic = Image.FromStream(ms)
+                                        Using img As Image = Image.FromStream(ms)
+                                            rowPic = New Bitmap(img)
+                                        End Using
                                     End Using
                                 End If
 
