@@ -18,8 +18,9 @@ Public Class ResultItemControl
     ''' anywhere opens the viewer.
     ''' </summary>
     Private Sub ResultItemControl_Click(sender As Object, e As EventArgs) Handles Me.Click, PicUser.Click, LblName.Click
-        Dim frm As New frmResultViewer(Me.HbId)
-        frm.ShowDialog()
+        Using frm As New frmResultViewer(Me.HbId)
+            frm.ShowDialog()
+        End Using
     End Sub
 
     Private Sub ResultItemControl_Load(sender As Object, e As EventArgs) Handles MyBase.Load
