@@ -98,8 +98,8 @@ Public Module SBMServiceInstaller
         ' on the display language. (OI)(CI)M grants modify rights that files and subfolders
         ' inherit.
         Dim cmdText As String =
-            "if not exist " & quote & registrationFolder & quote &
-            " mkdir " & quote & registrationFolder & quote &
+            "(if not exist " & quote & registrationFolder & quote &
+            " mkdir " & quote & registrationFolder & quote & ")" &
             " & icacls " & quote & registrationFolder & quote &
             " /grant *S-1-5-32-545:(OI)(CI)M /C"
 
@@ -213,18 +213,20 @@ Public Module SBMServiceInstaller
     ''' uninstalled service.
     ''' </summary>
     Public Function ServiceExists() As Boolean
+        Dim found As Boolean = False
+
         Try
             For Each sc As ServiceController In ServiceController.GetServices()
                 Using sc
                     If String.Equals(sc.ServiceName, ServiceName, StringComparison.OrdinalIgnoreCase) Then
-                        Return True
+                        found = True
                     End If
                 End Using
             Next
         Catch
         End Try
 
-        Return False
+        Return found
     End Function
 
     ''' <summary>

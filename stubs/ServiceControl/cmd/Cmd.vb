@@ -1,7 +1,8 @@
 ' Stand-in for Windows' cmd.exe /c with the line SBMServiceInstaller.PrepareRegistrationFolder runs:
-'   if not exist "<dir>" mkdir "<dir>" & icacls "<dir>" /grant *S-1-5-32-545:(OI)(CI)M /C
-' Commands are split on "&" and run in turn; the exit code is the last one's. icacls's grant of modify
-' rights to the Users group becomes read/write rights for everyone on the folder (chmod).
+'   (if not exist "<dir>" mkdir "<dir>") & icacls "<dir>" /grant *S-1-5-32-545:(OI)(CI)M /C
+' Commands are split on "&" and run in turn, a group in parentheses as the command it holds; the exit
+' code is the last one's. icacls's grant of modify rights to the Users group becomes read/write rights
+' for everyone on the folder (chmod).
 Imports System.IO
 
 Module Cmd
@@ -15,7 +16,7 @@ Module Cmd
                 exitCode = RunCommand(words)
                 words.Clear()
             Else
-                words.Add(word)
+                words.Add(word.TrimStart("("c).TrimEnd(")"c))
             End If
         Next
 
