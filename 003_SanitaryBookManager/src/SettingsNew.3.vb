@@ -49,20 +49,22 @@ Partial Public Class SettingsNew
                 client = MailConfig.BuildSmtpClient()
             End If
 
-            ' In own-server mode the SMTP user name becomes the sender. Without a user name, the
-            ' shared default sender is used.
-            fromAddress = If(chkUseLocalSmtp.Checked AndAlso Not String.IsNullOrWhiteSpace(txtSmtpUser.Text), txtSmtpUser.Text.Trim(), MailConfig.DefaultFromAddress())
-            ' The test mail goes to the From address box if it is filled. Otherwise the sender
-            ' mails itself.
-            toAddress = If(Not String.IsNullOrWhiteSpace(txtFromAddress.Text), txtFromAddress.Text.Trim(), fromAddress)
+            Using client
+                ' In own-server mode the SMTP user name becomes the sender. Without a user name, the
+                ' shared default sender is used.
+                fromAddress = If(chkUseLocalSmtp.Checked AndAlso Not String.IsNullOrWhiteSpace(txtSmtpUser.Text), txtSmtpUser.Text.Trim(), MailConfig.DefaultFromAddress())
+                ' The test mail goes to the From address box if it is filled. Otherwise the sender
+                ' mails itself.
+                toAddress = If(Not String.IsNullOrWhiteSpace(txtFromAddress.Text), txtFromAddress.Text.Trim(), fromAddress)
 
-            Using msg As New MailMessage()
-                msg.From = New MailAddress(fromAddress)
-                msg.To.Add(toAddress)
-                msg.Subject = "SMTP Test - OK"
-                msg.Body = "If you can read this, SMTP settings are correct."
-                msg.IsBodyHtml = False
-                client.Send(msg)
+                Using msg As New MailMessage()
+                    msg.From = New MailAddress(fromAddress)
+                    msg.To.Add(toAddress)
+                    msg.Subject = "SMTP Test - OK"
+                    msg.Body = "If you can read this, SMTP settings are correct."
+                    msg.IsBodyHtml = False
+                    client.Send(msg)
+                End Using
             End Using
 
             MessageBox.Show("Test email sent successfully.", "OK", MessageBoxButtons.OK, MessageBoxIcon.Information)
