@@ -1231,162 +1231,62 @@ Public Class UC_AllergenManagement
         sf.LineAlignment = StringAlignment.Near
         sf.Trimming = StringTrimming.EllipsisWord
 
-        Dim x As Single = e.MarginBounds.Left
-        Dim y As Single = e.MarginBounds.Top
-        Dim w As Single = e.MarginBounds.Width
-        Dim bottom As Single = e.MarginBounds.Bottom
+        Try
 
-        ' TITLE
-        g.DrawString("Allergen Management", titleFont, Brushes.Black, x, y)
-        y += 30
+            Dim x As Single = e.MarginBounds.Left
+            Dim y As Single = e.MarginBounds.Top
+            Dim w As Single = e.MarginBounds.Width
+            Dim bottom As Single = e.MarginBounds.Bottom
 
-        g.DrawString(
-        "Printed: " & DateTime.Now.ToString("dd.MM.yyyy HH:mm"),
-        textFont,
-        Brushes.Black,
-        x,
-        y)
-
-        y += 25
-
-        Dim columns As New List(Of DataGridViewColumn)
-
-        For Each col As DataGridViewColumn In dgv.Columns
-            If col.Visible Then
-                columns.Add(col)
-            End If
-        Next
-
-        ' With no visible columns there is no width to scale by, since the total would be zero, so
-        ' the page ends after the title.
-        If columns.Count = 0 Then
-            e.HasMorePages = False
-            Exit Sub
-        End If
-
-        Dim totalVisibleWidth As Single = 0
-
-        For Each col As DataGridViewColumn In columns
-            totalVisibleWidth += col.Width
-        Next
-
-        Dim colWidths As New Dictionary(Of Integer, Single)
-
-        For Each col As DataGridViewColumn In columns
-            ' Each printed column gets the share of the printable width that its grid column has
-            ' of the total visible width. Example: grid widths 100, 200 and 100 (total 400) on a
-            ' margin width of 1000 give 250, 500 and 250. Widths are keyed by column Index because
-            ' cells are looked up by that index.
-            colWidths(col.Index) =
-            w * (col.Width / totalVisibleWidth)
-        Next
-
-        Dim rowHeight As Single = 35
-        Dim colX As Single
-        Dim cellWidth As Single
-        Dim r As RectangleF
-
-        colX = x
-
-        For Each col As DataGridViewColumn In columns
-
-            cellWidth = colWidths(col.Index)
-
-            r = New RectangleF(colX, y, cellWidth, rowHeight)
-
-            g.FillRectangle(Brushes.LightGray, r)
-
-            g.DrawRectangle(
-            Pens.Black,
-            r.X,
-            r.Y,
-            r.Width,
-            r.Height)
+            ' TITLE
+            g.DrawString("Allergen Management", titleFont, Brushes.Black, x, y)
+            y += 30
 
             g.DrawString(
-            col.HeaderText.Replace("_", " "),
-            headerFont,
+            "Printed: " & DateTime.Now.ToString("dd.MM.yyyy HH:mm"),
+            textFont,
             Brushes.Black,
-            New RectangleF(
-                r.X + 3,
-                r.Y + 3,
-                r.Width - 6,
-                r.Height - 6
-            ),
-            sf)
+            x,
+            y)
 
-            colX += cellWidth
+            y += 25
 
-        Next
+            Dim columns As New List(Of DataGridViewColumn)
 
-        y += rowHeight
-
-        ' A row is only used up after it has been drawn. When it does not fit, the loop returns
-        ' with HasMorePages set and the same row index. The next PrintPage call draws the title
-        ' and header again, then starts with that row.
-        While _allergenPrintRow < dgv.Rows.Count
-
-            Dim row As DataGridViewRow =
-            dgv.Rows(_allergenPrintRow)
-
-            ' The grid's placeholder row for new entries holds no data. It is skipped without
-            ' drawing, but its index still advances.
-            If row.IsNewRow Then
-
-                _allergenPrintRow += 1
-                Continue While
-
-            End If
-
-            ' 24 is the minimum row height. Each cell's measured text height plus 8 for padding
-            ' can raise it, e.g. a measured height of 33 gives 41.
-            Dim dynamicHeight As Single = 24
-
-            For Each col As DataGridViewColumn In columns
-
-                Dim txt As String = ""
-                Dim val As Object = row.Cells(col.Index).Value
-
-                If val IsNot Nothing AndAlso
-               val IsNot DBNull.Value Then
-
-                    ' DateTime cells such as created_at print as the date only, without the time.
-                    If TypeOf val Is DateTime Then
-                        txt = CDate(val).ToString("dd.MM.yyyy")
-                    Else
-                        txt = val.ToString()
-                    End If
-
+            For Each col As DataGridViewColumn In dgv.Columns
+                If col.Visible Then
+                    columns.Add(col)
                 End If
-
-                ' Text is measured wrapped to the column width less 8, floored at 20 so that a
-                ' very narrow column never gives a zero or negative wrap width.
-                Dim size As SizeF =
-                g.MeasureString(
-                    txt,
-                    cellFont,
-                    CInt(
-                        Math.Max(
-                            20,
-                            colWidths(col.Index) - 8
-                        )
-                    )
-                )
-
-                If size.Height + 8 > dynamicHeight Then
-                    dynamicHeight = size.Height + 8
-                End If
-
             Next
 
-            ' The fit test uses the height of the tallest cell in the row. A row is drawn whole on
-            ' this page or moved whole to the next, never split across pages.
-            If y + dynamicHeight > bottom Then
-
-                e.HasMorePages = True
-                Return
-
+            ' With no visible columns there is no width to scale by, since the total would be zero, so
+            ' the page ends after the title.
+            If columns.Count = 0 Then
+                e.HasMorePages = False
+                Exit Sub
             End If
+
+            Dim totalVisibleWidth As Single = 0
+
+            For Each col As DataGridViewColumn In columns
+                totalVisibleWidth += col.Width
+            Next
+
+            Dim colWidths As New Dictionary(Of Integer, Single)
+
+            For Each col As DataGridViewColumn In columns
+                ' Each printed column gets the share of the printable width that its grid column has
+                ' of the total visible width. Example: grid widths 100, 200 and 100 (total 400) on a
+                ' margin width of 1000 give 250, 500 and 250. Widths are keyed by column Index because
+                ' cells are looked up by that index.
+                colWidths(col.Index) =
+                w * (col.Width / totalVisibleWidth)
+            Next
+
+            Dim rowHeight As Single = 35
+            Dim colX As Single
+            Dim cellWidth As Single
+            Dim r As RectangleF
 
             colX = x
 
@@ -1394,11 +1294,9 @@ Public Class UC_AllergenManagement
 
                 cellWidth = colWidths(col.Index)
 
-                r = New RectangleF(
-                colX,
-                y,
-                cellWidth,
-                dynamicHeight)
+                r = New RectangleF(colX, y, cellWidth, rowHeight)
+
+                g.FillRectangle(Brushes.LightGray, r)
 
                 g.DrawRectangle(
                 Pens.Black,
@@ -1407,23 +1305,9 @@ Public Class UC_AllergenManagement
                 r.Width,
                 r.Height)
 
-                Dim txt As String = ""
-                Dim val As Object = row.Cells(col.Index).Value
-
-                If val IsNot Nothing AndAlso
-               val IsNot DBNull.Value Then
-
-                    If TypeOf val Is DateTime Then
-                        txt = CDate(val).ToString("dd.MM.yyyy")
-                    Else
-                        txt = val.ToString()
-                    End If
-
-                End If
-
                 g.DrawString(
-                txt,
-                cellFont,
+                col.HeaderText.Replace("_", " "),
+                headerFont,
                 Brushes.Black,
                 New RectangleF(
                     r.X + 3,
@@ -1437,12 +1321,145 @@ Public Class UC_AllergenManagement
 
             Next
 
-            y += dynamicHeight
-            _allergenPrintRow += 1
+            y += rowHeight
 
-        End While
+            Dim rowsTop As Single = y
 
-        e.HasMorePages = False
+            ' A row is only used up after it has been drawn. When it does not fit, the loop returns
+            ' with HasMorePages set and the same row index. The next PrintPage call draws the title
+            ' and header again, then starts with that row.
+            While _allergenPrintRow < dgv.Rows.Count
+
+                Dim row As DataGridViewRow =
+                dgv.Rows(_allergenPrintRow)
+
+                ' The grid's placeholder row for new entries holds no data. It is skipped without
+                ' drawing, but its index still advances.
+                If row.IsNewRow Then
+
+                    _allergenPrintRow += 1
+                    Continue While
+
+                End If
+
+                ' 24 is the minimum row height. Each cell's measured text height plus 8 for padding
+                ' can raise it, e.g. a measured height of 33 gives 41.
+                Dim dynamicHeight As Single = 24
+
+                For Each col As DataGridViewColumn In columns
+
+                    Dim txt As String = ""
+                    Dim val As Object = row.Cells(col.Index).Value
+
+                    If val IsNot Nothing AndAlso
+                   val IsNot DBNull.Value Then
+
+                        ' DateTime cells such as created_at print as the date only, without the time.
+                        If TypeOf val Is DateTime Then
+                            txt = CDate(val).ToString("dd.MM.yyyy")
+                        Else
+                            txt = val.ToString()
+                        End If
+
+                    End If
+
+                    ' Text is measured wrapped to the column width less 8, floored at 20 so that a
+                    ' very narrow column never gives a zero or negative wrap width.
+                    Dim size As SizeF =
+                    g.MeasureString(
+                        txt,
+                        cellFont,
+                        CInt(
+                            Math.Max(
+                                20,
+                                colWidths(col.Index) - 8
+                            )
+                        )
+                    )
+
+                    If size.Height + 8 > dynamicHeight Then
+                        dynamicHeight = size.Height + 8
+                    End If
+
+                Next
+
+                ' The fit test uses the height of the tallest cell in the row. A row is drawn whole on
+                ' this page or moved whole to the next, never split across pages. A row taller than
+                ' the space below the header is drawn cut off at the bottom margin.
+                If y + dynamicHeight > bottom AndAlso y > rowsTop Then
+
+                    e.HasMorePages = True
+                    Return
+
+                End If
+
+                If y + dynamicHeight > bottom Then
+                    dynamicHeight = bottom - y
+                End If
+
+                colX = x
+
+                For Each col As DataGridViewColumn In columns
+
+                    cellWidth = colWidths(col.Index)
+
+                    r = New RectangleF(
+                    colX,
+                    y,
+                    cellWidth,
+                    dynamicHeight)
+
+                    g.DrawRectangle(
+                    Pens.Black,
+                    r.X,
+                    r.Y,
+                    r.Width,
+                    r.Height)
+
+                    Dim txt As String = ""
+                    Dim val As Object = row.Cells(col.Index).Value
+
+                    If val IsNot Nothing AndAlso
+                   val IsNot DBNull.Value Then
+
+                        If TypeOf val Is DateTime Then
+                            txt = CDate(val).ToString("dd.MM.yyyy")
+                        Else
+                            txt = val.ToString()
+                        End If
+
+                    End If
+
+                    g.DrawString(
+                    txt,
+                    cellFont,
+                    Brushes.Black,
+                    New RectangleF(
+                        r.X + 3,
+                        r.Y + 3,
+                        r.Width - 6,
+                        r.Height - 6
+                    ),
+                    sf)
+
+                    colX += cellWidth
+
+                Next
+
+                y += dynamicHeight
+                _allergenPrintRow += 1
+
+            End While
+
+            e.HasMorePages = False
+
+        Finally
+            titleFont.Dispose()
+            textFont.Dispose()
+            headerFont.Dispose()
+            cellFont.Dispose()
+            sf.Dispose()
+        End Try
 
     End Sub
 
