@@ -185,6 +185,7 @@ Partial Public Class UC_Cleaning
     )
 
             LoadCleaningPlans()
+            LoadCleaningPlansForRecord()
             ClearCleaningForm()
 
             insert_panel.Visible = False
