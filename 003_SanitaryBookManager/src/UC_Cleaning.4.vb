@@ -109,12 +109,11 @@ Partial Public Class UC_Cleaning
 
         Dim g = e.Graphics
 
-        Dim titleFont = New System.Drawing.Font("Arial", 16, FontStyle.Bold)
-        Dim headerFont = New System.Drawing.Font("Arial", 8, FontStyle.Regular)
-        Dim bodyFont = New System.Drawing.Font("Arial", 8, FontStyle.Bold)
-        Dim cellFont = New System.Drawing.Font("Arial", 7, FontStyle.Regular)
-
-        Dim sf As StringFormat = New StringFormat() With {.Alignment = StringAlignment.Near, .LineAlignment = StringAlignment.Near,
+        Using titleFont As New System.Drawing.Font("Arial", 16, FontStyle.Bold),
+              headerFont As New System.Drawing.Font("Arial", 8, FontStyle.Regular),
+              bodyFont As New System.Drawing.Font("Arial", 8, FontStyle.Bold),
+              cellFont As New System.Drawing.Font("Arial", 7, FontStyle.Regular),
+              sf As StringFormat = New StringFormat() With {.Alignment = StringAlignment.Near, .LineAlignment = StringAlignment.Near,
                                                           .Trimming = StringTrimming.EllipsisWord
                                                          }
 
@@ -263,6 +262,8 @@ Partial Public Class UC_Cleaning
         ' again at the first row.
         _printRowIndex = 0
         e.HasMorePages = False
+
+        End Using
 
     End Sub
 
