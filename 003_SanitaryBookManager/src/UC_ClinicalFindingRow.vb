@@ -39,8 +39,10 @@ Public Class UC_ClinicalFindingRow
             Dim index As Integer = cmbClinicalFinding.FindStringExact(value)
             If index >= 0 Then
                 cmbClinicalFinding.SelectedIndex = index
+            ElseIf Not String.IsNullOrEmpty(value) Then
+                ' Value is not in the list: add it as an item and select it
+                cmbClinicalFinding.SelectedIndex = cmbClinicalFinding.Items.Add(value)
             Else
-                ' Value is not in the list: set the text directly
                 cmbClinicalFinding.Text = value
             End If
         End Set
