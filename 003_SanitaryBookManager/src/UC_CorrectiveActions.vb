@@ -158,14 +158,15 @@ Public Class UC_CorrectiveActions
         ' Relies on the grid having an "id" column, which comes from ca.id in both queries.
         selectActionId = CInt(Guna2DataGridView1.Rows(e.RowIndex).Cells("id").Value)
 
-        Dim frm As New frmCorrectiveAction(selectActionId)
+        Using frm As New frmCorrectiveAction(selectActionId)
 
-        Dim result As DialogResult = frm.ShowDialog()
+            Dim result As DialogResult = frm.ShowDialog()
 
-        ' Reloads only when the dialog returns OK. Any other result leaves the grid as it is.
-        If result = DialogResult.OK Then
-            LoadCorrectiveActions()
-        End If
+            ' Reloads only when the dialog returns OK. Any other result leaves the grid as it is.
+            If result = DialogResult.OK Then
+                LoadCorrectiveActions()
+            End If
+        End Using
     End Sub
 
     Private Sub _searchTimer_Tick(sender As Object, e As EventArgs) Handles _searchTimer.Tick
