@@ -89,23 +89,26 @@ Public Class UC_FB
 
 
     Private Sub LinkLabel4_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel4.LinkClicked
-        Dim viewer As New frmTicketMessagesViewer()
-        viewer.txtMessage.Text = UserMessage
-        viewer.MessageTitle = TicketTitle
-        viewer.ShowDialog()
+        Using viewer As New frmTicketMessagesViewer()
+            viewer.txtMessage.Text = UserMessage
+            viewer.MessageTitle = TicketTitle
+            viewer.ShowDialog()
+        End Using
     End Sub
 
     Private Sub SupportPreview_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles SupportPreview.LinkClicked
         ' An empty reply opens the viewer without setting MessageTitle.
         If String.IsNullOrWhiteSpace(SupportReply) Then
-            Dim viewer As New frmTicketMessagesViewer()
-            viewer.txtMessage.Text = "Support has not replied yet."
-            viewer.ShowDialog()
+            Using viewer As New frmTicketMessagesViewer()
+                viewer.txtMessage.Text = "Support has not replied yet."
+                viewer.ShowDialog()
+            End Using
         Else
-            Dim viewer As New frmTicketMessagesViewer()
-            viewer.txtMessage.Text = SupportReply
-            viewer.MessageTitle = "Reply: " & TicketTitle
-            viewer.ShowDialog()
+            Using viewer As New frmTicketMessagesViewer()
+                viewer.txtMessage.Text = SupportReply
+                viewer.MessageTitle = "Reply: " & TicketTitle
+                viewer.ShowDialog()
+            End Using
         End If
     End Sub
 
