@@ -443,171 +443,86 @@ Partial Public Class UC_MaintenanceCalibration
         .Trimming = StringTrimming.EllipsisWord
     }
 
-        Dim leftMargin As Single = e.MarginBounds.Left
-        Dim topMargin As Single = e.MarginBounds.Top
-        Dim printableWidth As Single = e.MarginBounds.Width
-        Dim bottom As Single = e.MarginBounds.Bottom
+        Try
 
-        g.DrawString(
-        _printTitle,
-        titleFont,
-        Brushes.Black,
-        leftMargin,
-        topMargin)
-
-        ' These are fixed offsets that clear the 16 pt title and then the timestamp line.
-        topMargin += 30
-
-        g.DrawString(
-        "Printed: " &
-        Date.Now.ToString("dd.MM.yyyy HH:mm"),
-        normalFont,
-        Brushes.Black,
-        leftMargin,
-        topMargin)
-
-        topMargin += 25
-
-        Dim visibleColumns As New List(Of DataGridViewColumn)
-
-        For Each c As DataGridViewColumn In _printGrid.Columns
-
-            If c.Visible Then
-                visibleColumns.Add(c)
-            End If
-
-        Next
-
-        ' With no visible columns, the page carries only the title and timestamp.
-        If visibleColumns.Count = 0 Then
-
-            e.HasMorePages = False
-            Return
-
-        End If
-
-        Dim totalGridWidth As Single = 0
-
-        For Each c In visibleColumns
-            totalGridWidth += c.Width
-        Next
-
-        Dim columnWidths As New Dictionary(Of Integer, Single)
-
-        ' Each visible column gets the same share of the page width that it has on screen. For
-        ' example, widths 100 and 300 on a 1000-unit printable width print as 250 and 750.
-        For Each c In visibleColumns
-            Dim percent As Single =
-            c.Width / totalGridWidth
-
-            columnWidths(c.Index) =
-            printableWidth * percent
-        Next
-
-        Dim headerHeight As Single = 35
-        Dim x As Single = leftMargin
-
-        For Each c In visibleColumns
-
-            Dim w As Single =
-            columnWidths(c.Index)
-
-            Dim rect As New RectangleF(
-            x,
-            topMargin,
-            w,
-            headerHeight)
-
-            g.FillRectangle(
-            Brushes.LightGray,
-            rect)
-
-            g.DrawRectangle(
-            Pens.Black,
-            rect.X,
-            rect.Y,
-            rect.Width,
-            rect.Height)
+            Dim leftMargin As Single = e.MarginBounds.Left
+            Dim topMargin As Single = e.MarginBounds.Top
+            Dim printableWidth As Single = e.MarginBounds.Width
+            Dim bottom As Single = e.MarginBounds.Bottom
 
             g.DrawString(
-            c.HeaderText,
-            headerFont,
+            _printTitle,
+            titleFont,
             Brushes.Black,
-            rect,
-            sf)
+            leftMargin,
+            topMargin)
 
-            x += w
+            ' These are fixed offsets that clear the 16 pt title and then the timestamp line.
+            topMargin += 30
 
-        Next
+            g.DrawString(
+            "Printed: " &
+            Date.Now.ToString("dd.MM.yyyy HH:mm"),
+            normalFont,
+            Brushes.Black,
+            leftMargin,
+            topMargin)
 
-        topMargin += headerHeight
+            topMargin += 25
 
-        While _printRowIndex < _printGrid.Rows.Count
+            Dim visibleColumns As New List(Of DataGridViewColumn)
 
-            Dim row As DataGridViewRow =
-            _printGrid.Rows(_printRowIndex)
+            For Each c As DataGridViewColumn In _printGrid.Columns
 
-            ' The placeholder row a grid shows for adding entries holds no data and is skipped.
-            If row.IsNewRow Then
-
-                _printRowIndex += 1
-                Continue While
-
-            End If
-
-            Dim rowHeight As Single = 22
-
-            For Each c In visibleColumns
-
-                Dim txt As String = ""
-
-                If row.Cells(c.Index).Value IsNot Nothing AndAlso
-                   Not row.Cells(c.Index).Value Is DBNull.Value Then
-
-                    txt =
-                    row.Cells(c.Index).Value.ToString()
-
+                If c.Visible Then
+                    visibleColumns.Add(c)
                 End If
-
-                Dim cw As Single =
-                columnWidths(c.Index)
-
-                ' The measuring width matches innerRect, which is inset 3 on each side. The floor
-                ' of 10 keeps very narrow columns from measuring at zero or negative widths.
-                Dim stringSize As SizeF =
-                g.MeasureString(
-                txt,
-                cellFont,
-                Math.Max(10, cw - 6))
-
-                ' A row is at least 22 high and grows to the tallest wrapped cell plus 8, which
-                ' covers the 3+3 inset and a little slack.
-                rowHeight = Math.Max(rowHeight,
-                                 stringSize.Height + 8)
 
             Next
 
-            ' When the row does not fit, the method returns without advancing _printRowIndex, so
-            ' the same row opens the next page. The header is drawn again there.
-            If topMargin + rowHeight > bottom Then
+            ' With no visible columns, the page carries only the title and timestamp.
+            If visibleColumns.Count = 0 Then
 
-                e.HasMorePages = True
+                e.HasMorePages = False
                 Return
 
             End If
 
-            x = leftMargin
+            Dim totalGridWidth As Single = 0
+
+            For Each c In visibleColumns
+                totalGridWidth += c.Width
+            Next
+
+            Dim columnWidths As New Dictionary(Of Integer, Single)
+
+            ' Each visible column gets the same share of the page width that it has on screen. For
+            ' example, widths 100 and 300 on a 1000-unit printable width print as 250 and 750.
+            For Each c In visibleColumns
+                Dim percent As Single =
+                c.Width / totalGridWidth
+
+                columnWidths(c.Index) =
+                printableWidth * percent
+            Next
+
+            Dim headerHeight As Single = 35
+            Dim x As Single = leftMargin
 
             For Each c In visibleColumns
 
-                Dim cw As Single =
+                Dim w As Single =
                 columnWidths(c.Index)
 
                 Dim rect As New RectangleF(
                 x,
                 topMargin,
-                cw,
-                rowHeight)
+                w,
+                headerHeight)
+
+                g.FillRectangle(
+                Brushes.LightGray,
+                rect)
 
                 g.DrawRectangle(
                 Pens.Black,
@@ -616,53 +531,155 @@ Partial Public Class UC_MaintenanceCalibration
                 rect.Width,
                 rect.Height)
 
-                Dim txt As String = ""
-                Dim v = row.Cells(c.Index).Value
-
-                If v IsNot Nothing AndAlso
-                   Not v Is DBNull.Value Then
-
-                    ' Dates print as day.month.year without a time, the same format as the PDF
-                    ' export.
-                    If TypeOf v Is DateTime Then
-
-                        txt =
-                        Convert.ToDateTime(
-                        v).ToString(
-                        "dd.MM.yyyy")
-
-                    Else
-
-                        txt = v.ToString()
-
-                    End If
-
-                End If
-
-                Dim innerRect As New RectangleF(
-                rect.X + 3,
-                rect.Y + 3,
-                rect.Width - 6,
-                rect.Height - 6)
-
                 g.DrawString(
-                txt,
-                cellFont,
+                c.HeaderText,
+                headerFont,
                 Brushes.Black,
-                innerRect,
+                rect,
                 sf)
 
-                x += cw
+                x += w
 
             Next
 
-            topMargin += rowHeight
+            topMargin += headerHeight
 
-            _printRowIndex += 1
+            Dim firstRowTop As Single = topMargin
 
-        End While
+            While _printRowIndex < _printGrid.Rows.Count
 
-        e.HasMorePages = False
+                Dim row As DataGridViewRow =
+                _printGrid.Rows(_printRowIndex)
+
+                ' The placeholder row a grid shows for adding entries holds no data and is skipped.
+                If row.IsNewRow Then
+
+                    _printRowIndex += 1
+                    Continue While
+
+                End If
+
+                Dim rowHeight As Single = 22
+
+                For Each c In visibleColumns
+
+                    Dim txt As String = ""
+
+                    If row.Cells(c.Index).Value IsNot Nothing AndAlso
+                       Not row.Cells(c.Index).Value Is DBNull.Value Then
+
+                        txt =
+                        row.Cells(c.Index).Value.ToString()
+
+                    End If
+
+                    Dim cw As Single =
+                    columnWidths(c.Index)
+
+                    ' The measuring width matches innerRect, which is inset 3 on each side. The floor
+                    ' of 10 keeps very narrow columns from measuring at zero or negative widths.
+                    Dim stringSize As SizeF =
+                    g.MeasureString(
+                    txt,
+                    cellFont,
+                    Math.Max(10, cw - 6))
+
+                    ' A row is at least 22 high and grows to the tallest wrapped cell plus 8, which
+                    ' covers the 3+3 inset and a little slack.
+                    rowHeight = Math.Max(rowHeight,
+                                     stringSize.Height + 8)
+
+                Next
+
+                ' When the row does not fit, the method returns without advancing _printRowIndex, so
+                ' the same row opens the next page. The header is drawn again there. A row that does
+                ' not fit even as the first row of a page is cut to the remaining height.
+                If topMargin + rowHeight > bottom Then
+
+                    If topMargin > firstRowTop Then
+                        e.HasMorePages = True
+                        Return
+                    End If
+
+                    rowHeight = bottom - topMargin
+
+                End If
+
+                x = leftMargin
+
+                For Each c In visibleColumns
+
+                    Dim cw As Single =
+                    columnWidths(c.Index)
+
+                    Dim rect As New RectangleF(
+                    x,
+                    topMargin,
+                    cw,
+                    rowHeight)
+
+                    g.DrawRectangle(
+                    Pens.Black,
+                    rect.X,
+                    rect.Y,
+                    rect.Width,
+                    rect.Height)
+
+                    Dim txt As String = ""
+                    Dim v = row.Cells(c.Index).Value
+
+                    If v IsNot Nothing AndAlso
+                       Not v Is DBNull.Value Then
+
+                        ' Dates print as day.month.year without a time, the same format as the PDF
+                        ' export.
+                        If TypeOf v Is DateTime Then
+
+                            txt =
+                            Convert.ToDateTime(
+                            v).ToString(
+                            "dd.MM.yyyy")
+
+                        Else
+
+                            txt = v.ToString()
+
+                        End If
+
+                    End If
+
+                    Dim innerRect As New RectangleF(
+                    rect.X + 3,
+                    rect.Y + 3,
+                    rect.Width - 6,
+                    rect.Height - 6)
+
+                    g.DrawString(
+                    txt,
+                    cellFont,
+                    Brushes.Black,
+                    innerRect,
+                    sf)
+
+                    x += cw
+
+                Next
+
+                topMargin += rowHeight
+
+                _printRowIndex += 1
+
+            End While
+
+            e.HasMorePages = False
+
+        Finally
+            titleFont.Dispose()
+            headerFont.Dispose()
+            cellFont.Dispose()
+            normalFont.Dispose()
+            sf.Dispose()
+        End Try
 
     End Sub
 
