@@ -57,7 +57,9 @@ Public Class UserFailureReport
                             If Not IsDBNull(reader("picture")) Then
                                 Dim img() As Byte = DirectCast(reader("picture"), Byte())
                                 Using ms As New MemoryStream(img)
-                                    PictureData.Image = Image.FromStream(ms)
+                                    Using tmp As Image = Image.FromStream(ms)
+                                        PictureData.Image = New Bitmap(tmp)
+                                    End Using
                                 End Using
                             End If
 
