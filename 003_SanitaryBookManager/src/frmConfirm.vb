@@ -181,9 +181,8 @@ Public Class frmConfirm
 
         If Me.localIT.Checked Then
             Try
-                ' Both senders catch their own exceptions, so this Catch does not see mail
-                ' failures. The confirmation mail is sent and the success message is shown even if
-                ' the IT mail failed.
+                ' The IT mail passes its errors on to this Catch, so a failure there shows the
+                ' error and keeps the form filled. The confirmation mail catches its own errors.
                 SendHelpdeskMailToLocalIT(newTicketId, screenshotFile)
                 SendConfirmationMailToUser(newTicketId)
 
@@ -421,7 +420,7 @@ Public Class frmConfirm
     Private Sub SendHelpdeskMailToLocalIT(ticketId As String, attachmentPath As String)
         Try
             Dim fromMail As String = MailConfig.DefaultFromAddress()
-            ' An empty admin_mail setting makes To.Add throw, which is caught and shown below.
+            ' An empty admin_mail setting makes To.Add throw, which is passed on to the caller.
             Dim adminMail As String = My.Settings.admin_mail
 
             Dim subjectText As String =
@@ -455,7 +454,7 @@ Public Class frmConfirm
                 End Using
             End Using
         Catch ex As Exception
-            MessageBox.Show("Ticket saved, but local IT email failed: " & ex.Message)
+            Throw
         End Try
     End Sub
     Private Sub SendConfirmationMailToUser(ticketId As String)
