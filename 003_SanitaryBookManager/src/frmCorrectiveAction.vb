@@ -593,6 +593,7 @@ Public Class frmCorrectiveAction
 
         dtpActionDate.Enabled = False
         defName.ReadOnly = True
+        Guna2TextBox1.ReadOnly = True
         txtActionTaken.ReadOnly = True
         txtResponsible.ReadOnly = True
         cmbStatus.Enabled = False
