@@ -166,7 +166,9 @@ Public Class sqldatabaselist
         ' Null or empty data leaves the current picture unchanged.
         If imageData IsNot Nothing AndAlso imageData.Length > 0 Then
             Using ms As New MemoryStream(imageData)
-                profilePictureBox.Image = Image.FromStream(ms)
+                Using img As Image = Image.FromStream(ms)
+                    profilePictureBox.Image = New Bitmap(img)
+                End Using
             End Using
         Else
 
