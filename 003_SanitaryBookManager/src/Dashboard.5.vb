@@ -353,7 +353,11 @@ Partial Public Class Dashboard
 
         ' The previous view is removed before the match. A leaf whose text matches no Case leaves
         ' the area empty.
+        Dim oldViews As List(Of Control) = uccontrolmain.Controls.Cast(Of Control)().ToList()
         uccontrolmain.Controls.Clear()
+        For Each oldView As Control In oldViews
+            oldView.Dispose()
+        Next
         ' Matching is on the exact node text, so renaming a tree node needs the same change here.
         Select Case e.Node.Text
             Case "Water Analysis"
@@ -537,7 +541,11 @@ Partial Public Class Dashboard
     End Sub
 
     Private Sub LinkLabel2_LinkClicked_1(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
+        Dim oldControls As List(Of Control) = database_load.Controls.OfType(Of Control)().ToList()
         database_load.Controls.Clear()
+        For Each oldCtrl As Control In oldControls
+            oldCtrl.Dispose()
+        Next
 
         ' The reload source depends on the database mode. Each branch recounts after reloading, so
         ' the total matches the rebuilt list.

@@ -213,6 +213,9 @@ Partial Public Class DashboardNew
 
 
     Public Sub LoadEmployees()
+        For Each oldCtrl As Control In database_load.Controls.Cast(Of Control)().ToList()
+            oldCtrl.Dispose()
+        Next
         database_load.Controls.Clear()
 
         ' 🔒 DB credentials
