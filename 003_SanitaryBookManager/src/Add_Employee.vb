@@ -123,7 +123,7 @@ Public Class Add_Employee
     Private Sub changeday_TextChanged(sender As Object, e As EventArgs) Handles changeday.TextChanged
     End Sub
     ''' <summary>
-    ''' Image.FromFile keeps the file open while the Image is in use. The size check below only
+    ''' The picture is a copy of the file's, so the file is not kept open. The size check below only
     ''' warns; the picture and its path stay loaded either way.
     ''' </summary>
     Private Sub insertpicture_btn_Click(sender As Object, e As EventArgs) Handles insertpicture_btn.Click
@@ -132,7 +132,11 @@ Public Class Add_Employee
         }
 
         If ofd.ShowDialog() = DialogResult.OK Then
-            picturebox_img.Image = Image.FromFile(ofd.FileName)
+            Dim oldImage As Image = picturebox_img.Image
+            Using img As Image = Image.FromFile(ofd.FileName)
+                picturebox_img.Image = New Bitmap(img)
+            End Using
+            If oldImage IsNot Nothing Then oldImage.Dispose()
 
             Dim fi As New FileInfo(ofd.FileName)
             picturebox_txt.Text = ofd.FileName

@@ -498,7 +498,9 @@ Partial Public Class Dashboard
         End If
 
         Using ms As New MemoryStream(bytes)
-            Return New Bitmap(ms)
+            Using tmp As New Bitmap(ms)
+                Return New Bitmap(tmp)
+            End Using
         End Using
     End Function
 

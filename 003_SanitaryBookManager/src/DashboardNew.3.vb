@@ -696,7 +696,9 @@ Partial Public Class DashboardNew
                         If reader.Read() AndAlso Not IsDBNull(reader.Item("picture")) Then
                             Dim imageData As Byte() = CType(reader.Item("picture"), Byte())
                             Using ms As New MemoryStream(imageData)
-                                picBox.Image = System.Drawing.Image.FromStream(ms)
+                                Using img As System.Drawing.Image = System.Drawing.Image.FromStream(ms)
+                                    picBox.Image = New System.Drawing.Bitmap(img)
+                                End Using
                             End Using
                         Else
                             picBox.Image = Nothing

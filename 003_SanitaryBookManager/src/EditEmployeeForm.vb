@@ -538,8 +538,9 @@ parasitesResult.Equals("Negative", StringComparison.OrdinalIgnoreCase)
                         Dim pictureData As Byte() = Nothing
                         If picturebox_img.Image IsNot Nothing Then
                             Using ms As New System.IO.MemoryStream()
-                                Dim bmp As New Bitmap(picturebox_img.Image)
-                                bmp.Save(ms, System.Drawing.Imaging.ImageFormat.Jpeg)
+                                Using bmp As New Bitmap(picturebox_img.Image)
+                                    bmp.Save(ms, System.Drawing.Imaging.ImageFormat.Jpeg)
+                                End Using
                                 pictureData = ms.ToArray()
                             End Using
                         End If

@@ -246,7 +246,11 @@ Public Class Form1
         OpenFileDialog1.Filter = "Image Files (*.jpg;*.jpeg;*.png)|*.jpg;*.jpeg;*.png"
         If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
             picProfile.SizeMode = PictureBoxSizeMode.Zoom
-            picProfile.Image = Image.FromFile(OpenFileDialog1.FileName)
+            Dim oldImage As Image = picProfile.Image
+            Using img As Image = Image.FromFile(OpenFileDialog1.FileName)
+                picProfile.Image = New Bitmap(img)
+            End Using
+            If oldImage IsNot Nothing Then oldImage.Dispose()
             picProfile.Visible = True
         End If
     End Sub

@@ -266,7 +266,9 @@ Partial Public Class Settings
                 ' the file path.
                 selectedImageBytes = File.ReadAllBytes(ofd.FileName)
                 Using ms As New MemoryStream(selectedImageBytes)
-                    picLogoPreview.Image = Image.FromStream(ms)
+                    Using img As Image = Image.FromStream(ms)
+                        picLogoPreview.Image = New Bitmap(img)
+                    End Using
                 End Using
                 picLogoPreview.SizeMode = PictureBoxSizeMode.Zoom
             End If
@@ -326,7 +328,9 @@ Partial Public Class Settings
                                 selectedImageBytes = CType(rd("company_logo"), Byte())
 
                                 Using ms As New MemoryStream(selectedImageBytes)
-                                    picLogoPreview.Image = Image.FromStream(ms)
+                                    Using img As Image = Image.FromStream(ms)
+                                        picLogoPreview.Image = New Bitmap(img)
+                                    End Using
                                 End Using
 
                                 picLogoPreview.SizeMode = PictureBoxSizeMode.Zoom

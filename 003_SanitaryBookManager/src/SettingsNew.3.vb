@@ -562,7 +562,9 @@ Partial Public Class SettingsNew
                     If img IsNot DBNull.Value Then
                         Dim imgBytes As Byte() = CType(img, Byte())
                         Using ms As New MemoryStream(imgBytes)
-                            pictureBoxProfile.Image = System.Drawing.Image.FromStream(ms)
+                            Using loadedImage As System.Drawing.Image = System.Drawing.Image.FromStream(ms)
+                                pictureBoxProfile.Image = New Bitmap(loadedImage)
+                            End Using
                         End Using
                     End If
                 End Using

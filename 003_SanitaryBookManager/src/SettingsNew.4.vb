@@ -98,7 +98,9 @@ Partial Public Class SettingsNew
                 selectedImageBytes = File.ReadAllBytes(ofd.FileName)
 
                 Using ms As New MemoryStream(selectedImageBytes)
-                    picLogoPreview.Image = Image.FromStream(ms)
+                    Using img As Image = Image.FromStream(ms)
+                        picLogoPreview.Image = New Bitmap(img)
+                    End Using
                 End Using
 
                 picLogoPreview.SizeMode = PictureBoxSizeMode.Zoom
@@ -175,7 +177,9 @@ Partial Public Class SettingsNew
                                 selectedImageBytes = CType(rd("company_logo"), Byte())
 
                                 Using ms As New MemoryStream(selectedImageBytes)
-                                    picLogoPreview.Image = Image.FromStream(ms)
+                                    Using img As Image = Image.FromStream(ms)
+                                        picLogoPreview.Image = New Bitmap(img)
+                                    End Using
                                 End Using
 
                                 picLogoPreview.SizeMode = PictureBoxSizeMode.Zoom
