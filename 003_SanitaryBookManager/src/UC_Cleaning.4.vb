@@ -184,6 +184,8 @@ Partial Public Class UC_Cleaning
 
         yPos += rowHeight
 
+        Dim firstRowTop As Single = yPos
+
         While _printRowIndex < _printGrid.Rows.Count
 
             Dim row As DataGridViewRow = _printGrid.Rows(_printRowIndex)
@@ -221,10 +223,15 @@ Partial Public Class UC_Cleaning
             Next
 
             ' When the row does not fit, the page ends before anything of the row is drawn. The
-            ' index is not advanced, so the same row starts the next page.
+            ' index is not advanced, so the same row starts the next page. A row that does not fit
+            ' even as the first row of a page is cut to the remaining height.
             If yPos + currentRowHeight > bottomLimit Then
-                e.HasMorePages = True
-                Return
+                If yPos > firstRowTop Then
+                    e.HasMorePages = True
+                    Return
+                End If
+
+                currentRowHeight = bottomLimit - yPos
             End If
 
             x = leftMargin
