@@ -493,6 +493,8 @@ Partial Public Class Dashboard
 
         ' 4) Ends the job (because we use only one page)
         e.HasMorePages = False
+        titleFont.Dispose()
+        regularFont.Dispose()
     End Sub
 
 
