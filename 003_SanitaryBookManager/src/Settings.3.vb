@@ -210,12 +210,14 @@ Partial Public Class Settings
             Dim fromAddress As String = If(chkUseLocalSmtp.Checked AndAlso Not String.IsNullOrWhiteSpace(txtSmtpUser.Text), txtSmtpUser.Text.Trim(), MailConfig.DefaultFromAddress())
             Dim toAddress As String = If(Not String.IsNullOrWhiteSpace(txtFromAddress.Text), txtFromAddress.Text.Trim(), fromAddress)
 
-            Using msg As New MailMessage()
-                msg.From = New MailAddress(fromAddress)
-                msg.To.Add(toAddress)
-                msg.Subject = "SMTP Test - OK"
-                msg.Body = "If you can read this, SMTP settings are correct."
-                client.Send(msg)
+            Using client
+                Using msg As New MailMessage()
+                    msg.From = New MailAddress(fromAddress)
+                    msg.To.Add(toAddress)
+                    msg.Subject = "SMTP Test - OK"
+                    msg.Body = "If you can read this, SMTP settings are correct."
+                    client.Send(msg)
+                End Using
             End Using
 
             MessageBox.Show("Test email sent successfully.", "OK", MessageBoxButtons.OK, MessageBoxIcon.Information)
