@@ -117,158 +117,158 @@ Partial Public Class UC_Cleaning
                                                           .Trimming = StringTrimming.EllipsisWord
                                                          }
 
-        Dim leftMargin As Single = e.MarginBounds.Left
-        Dim yPos As Single = e.MarginBounds.Top
-        Dim pageWidth As Single = e.MarginBounds.Width
-        Dim bottomLimit As Single = e.MarginBounds.Bottom
+            Dim leftMargin As Single = e.MarginBounds.Left
+            Dim yPos As Single = e.MarginBounds.Top
+            Dim pageWidth As Single = e.MarginBounds.Width
+            Dim bottomLimit As Single = e.MarginBounds.Bottom
 
-        g.DrawString(_printTitle, titleFont, Brushes.Black, leftMargin, yPos)
-        yPos += 30
+            g.DrawString(_printTitle, titleFont, Brushes.Black, leftMargin, yPos)
+            yPos += 30
 
-        g.DrawString("Printed: " & DateTime.Now.ToString("dd.MM.yyyy HH:mm"), headerFont, Brushes.Black, leftMargin,
-                     yPos
-                    )
-        yPos += 25
-
-        Dim visibleColumns As New List(Of DataGridViewColumn)
-
-        ' Only visible columns are printed. Hidden ones, such as ids, take no share of the page
-        ' width.
-        For Each col As DataGridViewColumn In _printGrid.Columns
-            If col.Visible Then visibleColumns.Add(col)
-        Next
-
-        If visibleColumns.Count = 0 Then
-            e.HasMorePages = False
-            Return
-        End If
-
-        Dim totalWidth As Single = 0
-
-        For Each col In visibleColumns
-            totalWidth += col.Width
-        Next
-
-        If totalWidth <= 0 Then
-            e.HasMorePages = False
-            Return
-        End If
-
-        ' Each column gets the page width in proportion to its grid width. For example, grid
-        ' widths of 100 and 300 on a 1000 wide page print as 250 and 750.
-        Dim columnWidths As New Dictionary(Of Integer, Single)
-
-        For Each col In visibleColumns
-            Dim colRatio = col.Width / totalWidth
-            columnWidths(col.Index) = pageWidth * colRatio
-        Next
-
-        Dim rowHeight As Single = 35
-        Dim x As Single = leftMargin
-
-        For Each col In visibleColumns
-            Dim w = columnWidths(col.Index)
-
-            Dim rect = New RectangleF(x, yPos, w, rowHeight)
-            g.FillRectangle(Brushes.LightGray, rect)
-            g.DrawRectangle(Pens.Black, rect.X, rect.Y, rect.Width, rect.Height)
-
-            Dim headerText = col.HeaderText.Replace("_", " ")
-
-            g.DrawString(headerText, bodyFont, Brushes.Black,
-                         New RectangleF(rect.X + 3, rect.Y + 3, rect.Width - 6, rect.Height - 6), sf
+            g.DrawString("Printed: " & DateTime.Now.ToString("dd.MM.yyyy HH:mm"), headerFont, Brushes.Black, leftMargin,
+                         yPos
                         )
+            yPos += 25
 
-            x += w
-        Next
+            Dim visibleColumns As New List(Of DataGridViewColumn)
 
-        yPos += rowHeight
-
-        Dim firstRowTop As Single = yPos
-
-        While _printRowIndex < _printGrid.Rows.Count
-
-            Dim row As DataGridViewRow = _printGrid.Rows(_printRowIndex)
-
-            If row.IsNewRow Then
-                _printRowIndex += 1
-                Continue While
-            End If
-
-            Dim currentRowHeight As Single = 24
-
-            ' The first pass only measures. The tallest wrapped cell sets the height for the whole
-            ' row, so all cells in the row line up.
-            For Each col In visibleColumns
-
-                Dim value As String = ""
-                Dim cellValue = row.Cells(col.Index).Value
-
-                If cellValue IsNot Nothing AndAlso cellValue IsNot DBNull.Value Then
-                    If TypeOf cellValue Is DateTime Then
-                        value = Convert.ToDateTime(cellValue).ToString("dd.MM.yyyy")
-                    Else
-                        value = cellValue.ToString()
-                    End If
-                End If
-
-                Dim colWidth = columnWidths(col.Index)
-                ' Text is measured 8 narrower than the column to allow for the 3 inset on each
-                ' side, with at least 20 so that narrow columns still wrap.
-                Dim measured = g.MeasureString(value, cellFont, CInt(Math.Max(20, colWidth - 8)))
-
-                If measured.Height + 8 > currentRowHeight Then _
-                    currentRowHeight = measured.Height + 8
-
+            ' Only visible columns are printed. Hidden ones, such as ids, take no share of the page
+            ' width.
+            For Each col As DataGridViewColumn In _printGrid.Columns
+                If col.Visible Then visibleColumns.Add(col)
             Next
 
-            ' When the row does not fit, the page ends before anything of the row is drawn. The
-            ' index is not advanced, so the same row starts the next page. A row that does not fit
-            ' even as the first row of a page is cut to the remaining height.
-            If yPos + currentRowHeight > bottomLimit Then
-                If yPos > firstRowTop Then
-                    e.HasMorePages = True
-                    Return
-                End If
-
-                currentRowHeight = bottomLimit - yPos
+            If visibleColumns.Count = 0 Then
+                e.HasMorePages = False
+                Return
             End If
 
-            x = leftMargin
+            Dim totalWidth As Single = 0
 
-            ' The second pass draws the cells at the shared height found above.
             For Each col In visibleColumns
+                totalWidth += col.Width
+            Next
 
+            If totalWidth <= 0 Then
+                e.HasMorePages = False
+                Return
+            End If
+
+            ' Each column gets the page width in proportion to its grid width. For example, grid
+            ' widths of 100 and 300 on a 1000 wide page print as 250 and 750.
+            Dim columnWidths As New Dictionary(Of Integer, Single)
+
+            For Each col In visibleColumns
+                Dim colRatio = col.Width / totalWidth
+                columnWidths(col.Index) = pageWidth * colRatio
+            Next
+
+            Dim rowHeight As Single = 35
+            Dim x As Single = leftMargin
+
+            For Each col In visibleColumns
                 Dim w = columnWidths(col.Index)
-                Dim rect = New RectangleF(x, yPos, w, currentRowHeight)
+
+                Dim rect = New RectangleF(x, yPos, w, rowHeight)
+                g.FillRectangle(Brushes.LightGray, rect)
                 g.DrawRectangle(Pens.Black, rect.X, rect.Y, rect.Width, rect.Height)
-                Dim value = ""
-                Dim cellValue = row.Cells(col.Index).Value
 
-                If cellValue IsNot Nothing AndAlso cellValue IsNot DBNull.Value Then
-                    If TypeOf cellValue Is DateTime Then
-                        value = Convert.ToDateTime(cellValue).ToString("dd.MM.yyyy")
-                    Else
-                        value = cellValue.ToString()
-                    End If
-                End If
+                Dim headerText = col.HeaderText.Replace("_", " ")
 
-                Dim r = New RectangleF(rect.X + 3, rect.Y + 3, rect.Width - 6, rect.Height - 6)
+                g.DrawString(headerText, bodyFont, Brushes.Black,
+                             New RectangleF(rect.X + 3, rect.Y + 3, rect.Width - 6, rect.Height - 6), sf
+                            )
 
-                g.DrawString(value, cellFont, Brushes.Black, r, sf)
                 x += w
-
             Next
 
-            yPos += currentRowHeight
-            _printRowIndex += 1
+            yPos += rowHeight
 
-        End While
+            Dim firstRowTop As Single = yPos
 
-        ' The index is reset once the last row is printed, so a new render from the preview starts
-        ' again at the first row.
-        _printRowIndex = 0
-        e.HasMorePages = False
+            While _printRowIndex < _printGrid.Rows.Count
+
+                Dim row As DataGridViewRow = _printGrid.Rows(_printRowIndex)
+
+                If row.IsNewRow Then
+                    _printRowIndex += 1
+                    Continue While
+                End If
+
+                Dim currentRowHeight As Single = 24
+
+                ' The first pass only measures. The tallest wrapped cell sets the height for the whole
+                ' row, so all cells in the row line up.
+                For Each col In visibleColumns
+
+                    Dim value As String = ""
+                    Dim cellValue = row.Cells(col.Index).Value
+
+                    If cellValue IsNot Nothing AndAlso cellValue IsNot DBNull.Value Then
+                        If TypeOf cellValue Is DateTime Then
+                            value = Convert.ToDateTime(cellValue).ToString("dd.MM.yyyy")
+                        Else
+                            value = cellValue.ToString()
+                        End If
+                    End If
+
+                    Dim colWidth = columnWidths(col.Index)
+                    ' Text is measured 8 narrower than the column to allow for the 3 inset on each
+                    ' side, with at least 20 so that narrow columns still wrap.
+                    Dim measured = g.MeasureString(value, cellFont, CInt(Math.Max(20, colWidth - 8)))
+
+                    If measured.Height + 8 > currentRowHeight Then _
+                        currentRowHeight = measured.Height + 8
+
+                Next
+
+                ' When the row does not fit, the page ends before anything of the row is drawn. The
+                ' index is not advanced, so the same row starts the next page. A row that does not fit
+                ' even as the first row of a page is cut to the remaining height.
+                If yPos + currentRowHeight > bottomLimit Then
+                    If yPos > firstRowTop Then
+                        e.HasMorePages = True
+                        Return
+                    End If
+
+                    currentRowHeight = bottomLimit - yPos
+                End If
+
+                x = leftMargin
+
+                ' The second pass draws the cells at the shared height found above.
+                For Each col In visibleColumns
+
+                    Dim w = columnWidths(col.Index)
+                    Dim rect = New RectangleF(x, yPos, w, currentRowHeight)
+                    g.DrawRectangle(Pens.Black, rect.X, rect.Y, rect.Width, rect.Height)
+                    Dim value = ""
+                    Dim cellValue = row.Cells(col.Index).Value
+
+                    If cellValue IsNot Nothing AndAlso cellValue IsNot DBNull.Value Then
+                        If TypeOf cellValue Is DateTime Then
+                            value = Convert.ToDateTime(cellValue).ToString("dd.MM.yyyy")
+                        Else
+                            value = cellValue.ToString()
+                        End If
+                    End If
+
+                    Dim r = New RectangleF(rect.X + 3, rect.Y + 3, rect.Width - 6, rect.Height - 6)
+
+                    g.DrawString(value, cellFont, Brushes.Black, r, sf)
+                    x += w
+
+                Next
+
+                yPos += currentRowHeight
+                _printRowIndex += 1
+
+            End While
+
+            ' The index is reset once the last row is printed, so a new render from the preview starts
+            ' again at the first row.
+            _printRowIndex = 0
+            e.HasMorePages = False
 
         End Using
 
