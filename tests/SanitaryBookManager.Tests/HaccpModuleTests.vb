@@ -1,3 +1,4 @@
+Imports System.Drawing.Printing
 Imports System.IO
 Imports System.Reflection
 Imports System.Windows.Forms
@@ -201,6 +202,13 @@ Public Class HaccpModuleTests
         Answering(AddressOf cleaning.btnSaveCleaningRecord.PerformClick)
         DoubleClick(cleaning.Guna2DataGridViewRecords, "notes")
         Assert.Equal("Floor - Daily|Floor|Marko", String.Join("|", cleaning.cmbCleaningPlan.Text, Box(cleaning, "txtAreaEquipmentRecord").Text, Box(cleaning, "txtPerformedBy").Text))
+
+        cleaning.Guna2Button1.PerformClick()
+        cleaning.cmbCleaningPlan.SelectedIndex = 0
+        Box(cleaning, "txtPerformedBy").Text = "Marko"
+        Box(cleaning, "txtCleaningNotes").Text = TallText
+        Answering(AddressOf cleaning.btnSaveCleaningRecord.PerformClick)
+        Assert.Equal(2, PreviewPages(cleaning.btnprint, Member(Of PrintDocument)(cleaning, "pdCleaning")))
     End Sub
 
     <Fact>
@@ -222,6 +230,14 @@ Public Class HaccpModuleTests
         Box(maintenance, "txtMaintenanceWorkPerformed").Text = "Calibrated"
         Answering(AddressOf maintenance.btnSaveMaintenanceRecord.PerformClick)
         Assert.Equal("Thermometer|Tech|Completed", Grid(maintenance.Guna2DataGridViewMaintenanceRecords, "equipment_device", "performed_by_service", "status"))
+
+        maintenance.Guna2Button1.PerformClick()
+        maintenance.cmbMaintenancePlan.SelectedIndex = 0
+        Box(maintenance, "txtMaintenancePerformedBy").Text = "Tech"
+        Box(maintenance, "txtMaintenanceWorkPerformed").Text = "Checked"
+        Box(maintenance, "txtMaintenanceRecordNotes").Text = TallText
+        Answering(AddressOf maintenance.btnSaveMaintenanceRecord.PerformClick)
+        Assert.Equal(2, PreviewPages(maintenance.btnPrint, Member(Of PrintDocument)(maintenance, "pdMaintenance")))
     End Sub
 
     <Fact>
@@ -240,7 +256,31 @@ Public Class HaccpModuleTests
         Answering(AddressOf allergens.btnSaveAllergen.PerformClick)
         Assert.Equal("Pesto|Milk,Nuts", Execute("SELECT CONCAT_WS('|', p.product_material, GROUP_CONCAT(i.allergen_name ORDER BY i.allergen_name))
                      FROM haccp_allergen_products p JOIN haccp_allergen_product_items i ON i.allergen_product_id = p.id WHERE p.user_id = @p0 GROUP BY p.id", user.Id))
+
+        DoubleClick(allergens.Guna2DataGridViewAllergens, "notes")
+        Box(allergens, "txtAllergenNotes").Text = TallText
+        Answering(AddressOf allergens.btnSaveAllergen.PerformClick)
+        Assert.Equal(1, PreviewPages(allergens.btnPrintAllergens, Member(Of PrintDocument)(allergens, "pdAllergens")))
     End Sub
+
+    ''' <summary>Notes that wrap to more than a page's height in a grid column.</summary>
+    Private Shared ReadOnly TallText As String = String.Join(" ", Enumerable.Repeat("Seal checked and cleaned", 100))
+
+    ''' <summary>
+    ''' Clicks the screen's print button and counts the pages its preview renders. A row that never fits would ask
+    ''' for pages without end, so the count stops at 30.
+    ''' </summary>
+    Private Shared Function PreviewPages(print As Control, document As PrintDocument) As Integer
+        Dim pages = 0
+        Dim counter As PrintPageEventHandler = Sub(sender, e)
+                                                   pages += 1
+                                                   If pages = 30 Then e.HasMorePages = False
+                                               End Sub
+        AddHandler document.PrintPage, counter
+        WhileDialogOpen(Of PrintPreviewDialog, Boolean)(Sub() Click(print), Function(preview) PumpUntil(Function() pages > 0))
+        RemoveHandler document.PrintPage, counter
+        Return pages
+    End Function
 
     ''' <summary>The screen as the Documents tree shows it: alone in the panel, loading itself.</summary>
     Private Function Show(Of T As UserControl)(screen As T) As T
