@@ -38,6 +38,19 @@ Public Class HelpDeskTests
                     Assert.Contains("Subject: [Feedback][High] Export empty - " & confirm.TicketID, mail)
                 End Using
                 Assert.Equal("", form.txtTitle.Text)
+
+                ' Local IT without an admin address: the error is shown and the ticket stays on the form.
+                form.txtTitle.Text = "Printer jam"
+                form.txtDescription.Text = "Paper stuck."
+                form.cmbPriority.SelectedIndex = 0
+                Sanitary_Book_Manager.My.Settings.admin_mail = ""
+                Using confirm As New frmConfirm()
+                    confirm.Show()
+                    confirm.localIT.Checked = True
+                    confirm.btnsend.PerformClick()
+                End Using
+                Assert.StartsWith("Error while sending ticket to Local IT:", dialogs.Messages.Last())
+                Assert.Equal("Printer jam", form.txtTitle.Text)
             Finally
                 HelpDesk("DELETE FROM feedback_tickets WHERE user_id = @p0", user.Id)
                 Sanitary_Book_Manager.My.MyProject.Forms.FeedBack.Dispose()
