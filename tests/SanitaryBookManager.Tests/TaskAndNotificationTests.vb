@@ -22,7 +22,7 @@ Public Class TaskAndNotificationTests
     End Sub
 
     <Fact>
-    Public Sub MyTaskSavesARunningTaskWithItsNotificationAndRefusesAnEndInThePast()
+    Public Sub MyTaskSavesARunningTaskWithItsNotificationAndRefusesAnEndInThePastOrBeforeTheStart()
         Using form As New MyTask(), dialogs As New DialogAnswers()
             form.Show()
             form.txtTaskName.Text = "Task A"
@@ -34,6 +34,11 @@ Public Class TaskAndNotificationTests
             Assert.Equal("End time must be in the future.", dialogs.Messages.Last())
 
             form.dtEnd.Value = Date.Today.AddDays(1)
+            form.dtStart.Value = Date.Today.AddDays(2)
+            form.savetask_task.PerformClick()
+            Assert.Equal("Start time cannot be after end time.", dialogs.Messages.Last())
+
+            form.dtStart.Value = Date.Today
             form.savetask_task.PerformClick()
 
             Assert.Equal("Task created.", dialogs.Messages.Last())
