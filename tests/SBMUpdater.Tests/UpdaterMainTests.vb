@@ -6,7 +6,7 @@ Imports System.Windows.Forms
 Imports SBM.Updater
 Imports Xunit
 
-' Job U1: SBM.Updater started as the main program starts it, with one argument "zip|::|appDir|::|exeName".
+' SBM.Updater started as the main program starts it, with one argument "zip|::|appDir|::|exeName".
 ' Needs a display (xvfb-run) and MONO_IOMAP=all, as the updater itself.
 Public Class UpdaterMainTests
     Implements IDisposable

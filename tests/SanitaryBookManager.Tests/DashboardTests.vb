@@ -4,8 +4,8 @@ Imports System.Windows.Forms
 Imports Sanitary_Book_Manager
 Imports Xunit
 
-' Jobs D1-D8, D12 and D13 (the main window, DashboardNew) through its own handlers, on the local database, and L1's
-' sign-in in the program itself before its logout. Each dashboard lives on a thread of its own, so its load, timers
+' The main window (DashboardNew) through its own handlers, on the local database, and the login
+' window's sign-in in the program itself before its logout. Each dashboard lives on a thread of its own, so its load, timers
 ' and awaited work stop with that thread. Needs a display (xvfb-run) with xdotool.
 Public Class DashboardTests
 

@@ -3,8 +3,8 @@ Imports System.Windows.Forms
 Imports Sanitary_Book_Manager
 Imports Xunit
 
-' Jobs W1 (documents: save through WaterAnalisisNew, the list, its status rules), W2 (operating licence mails)
-' and W3 (My_Document) on the local database, as the test's own user and group. Needs a display (xvfb-run):
+' Documents (save through WaterAnalisisNew, the list, its status rules), operating licence mails
+' and My_Document on the local database, as the test's own user and group. Needs a display (xvfb-run):
 ' file dialogs are answered and message boxes closed as a user would.
 Public Class DocumentTests
     Implements IDisposable

@@ -5,7 +5,7 @@ Imports System.Windows.Forms
 Imports Sanitary_Book_Manager
 Imports Xunit
 
-' Jobs E1-E3 (add employee, edit / renew a book, profile) through the forms' own handlers, on the local
+' Add employee, edit / renew a book and the profile through the forms' own handlers, on the local
 ' database. Needs a display (xvfb-run).
 Public Class EmployeeTests
 

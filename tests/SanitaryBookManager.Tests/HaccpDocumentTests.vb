@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 Imports Sanitary_Book_Manager
 Imports Xunit
 
-' Job H1 (HACCP plan and HACCP records: list, search, add new, archive with its versions, disable, delete) on the
+' HACCP plan and HACCP records (list, search, add new, archive with its versions, disable, delete) on the
 ' local database, as the test's own user and group. Needs a display (xvfb-run): file dialogs are answered,
 ' questions answered Yes and other dialogs closed, as a user would.
 Public Class HaccpDocumentTests

@@ -5,7 +5,7 @@ Imports System.Windows.Forms
 Imports Sanitary_Book_Manager
 Imports Xunit
 
-' Jobs H2-H8 (CCP logs and their corrective actions, internal audits, traceability, cleaning, maintenance,
+' The HACCP screens (CCP logs and their corrective actions, internal audits, traceability, cleaning, maintenance,
 ' allergens) through the screens' own handlers, on the program's database as the test's own user without a
 ' group. Needs a display (xvfb-run): message boxes are closed, file dialogs answered and the corrective action
 ' and audit dialogs filled as a user would.

@@ -3,7 +3,7 @@ Imports MySql.Data.MySqlClient
 Imports Sanitary_Book_Manager
 Imports Xunit
 
-' D15: FeedBack (the default instance the main window shows) → frmConfirm → feedback_tickets in the help desk's
+' Help desk: FeedBack (the default instance the main window shows) → frmConfirm → feedback_tickets in the help desk's
 ' database, the history FeedBack shows, the message viewer and the rating.
 Public Class HelpDeskTests
 

@@ -4,7 +4,7 @@ Imports System.Windows.Forms
 Imports Sanitary_Book_Manager
 Imports Xunit
 
-' Jobs L7 (TrialOver) and L8 (licence activation). Needs a display (xvfb-run) and the local database,
+' TrialOver and licence activation. Needs a display (xvfb-run) and the local database,
 ' where no licence row exists.
 Public Class LicensingTests
 

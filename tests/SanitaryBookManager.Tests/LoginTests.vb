@@ -6,7 +6,7 @@ Imports System.Windows.Forms
 Imports Sanitary_Book_Manager
 Imports Xunit
 
-' Jobs L1-L6 (the login window, Form1) through its own handlers; the sign-in in the program itself is DashboardTests'
+' The login window (Form1) through its own handlers; the sign-in in the program itself is DashboardTests'
 ' before its logout. Needs a display (xvfb-run) and the local database; the Active Directory stand-in reads the
 ' ActiveDirectory.txt these tests write beside them.
 Public Class LoginTests

@@ -5,8 +5,8 @@ Imports System.Windows.Forms
 Imports Sanitary_Book_Manager
 Imports Xunit
 
-' The older main window (Dashboard, reached from the old Settings' Back): jobs D4, D6, D8 and D13 that issue 11
-' joined, through its own handlers, on the local database. Each dashboard is shown on a thread of its own, so its
+' The older main window (Dashboard, reached from the old Settings' Back): export, add employee, session and
+' print, through its own handlers, on the local database. Each dashboard is shown on a thread of its own, so its
 ' load, timers and awaited work stop with that thread. Needs a display (xvfb-run) and, for printing, the CUPS-PDF printer.
 Public Class OldDashboardTests
 

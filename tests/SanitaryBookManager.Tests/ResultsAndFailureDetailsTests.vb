@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports Sanitary_Book_Manager
 Imports Xunit
 
-' Job D16: Results search (Result → ResultItemControl → frmResultViewer) and failure details
+' Results search (Result → ResultItemControl → frmResultViewer) and failure details
 ' (FDetails → UserFailureReport → frmFailureDetails). Needs a display (xvfb-run) and the local database.
 Public Class ResultsAndFailureDetailsTests
 

@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 Imports Sanitary_Book_Manager
 Imports Xunit
 
-' Jobs E4-E5 (sanitary examination, result viewer) through the forms' own handlers, on the local
+' The sanitary examination and the result viewer through the forms' own handlers, on the local
 ' database, with the status mails sent to a sink of the test's own. Needs a display (xvfb-run).
 Public Class SanitaryExaminationTests
     Implements IDisposable

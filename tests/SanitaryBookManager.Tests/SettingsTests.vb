@@ -4,7 +4,7 @@ Imports System.Windows.Forms
 Imports Sanitary_Book_Manager
 Imports Xunit
 
-' Jobs S5-S6 (SettingsNew and the old Settings window) through the forms' own handlers, on the program's
+' SettingsNew and the old Settings window through the forms' own handlers, on the program's
 ' database as the test's own user. Needs a display (xvfb-run): message boxes are answered Yes, file dialogs
 ' open the test's image. The mail settings, admin mail and messages the tests change are put back.
 Public Class SettingsTests

@@ -4,7 +4,7 @@ Imports System.Windows.Forms
 Imports Sanitary_Book_Manager
 Imports Xunit
 
-' Jobs D9 (my tasks: MyTask, the task cards, the finish mail) and D10 (notifications in the older Dashboard's
+' My tasks (MyTask, the task cards, the finish mail) and notifications (in the older Dashboard's
 ' centre). Needs a display (xvfb-run) and the local database.
 Public Class TaskAndNotificationTests
     Implements IDisposable

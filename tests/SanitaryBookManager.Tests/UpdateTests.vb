@@ -5,7 +5,7 @@ Imports System.Windows.Forms
 Imports Sanitary_Book_Manager
 Imports Xunit
 
-' Job D14 / S5-S6 "check for update" through the settings forms' own buttons, against an appcast feed this test
+' "Check for update" through the settings forms' own buttons, against an appcast feed this test
 ' serves on 127.0.0.1 (My.Settings.AppcastUrl pointed at it). Needs a display (xvfb-run); message boxes are
 ' answered Yes. Only refused updates are tried: an accepted one starts SBM.Updater and exits the program.
 Public Class UpdateTests

@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports Sanitary_Book_Manager
 Imports Xunit
 
-' Jobs S7 (the workgroup: AdminPanel and its adminUserControl rows) and S8 (report recipients: AdminMain).
+' The workgroup (AdminPanel and its adminUserControl rows) and the report recipients (AdminMain).
 ' Needs a display (xvfb-run) and the local database, where no licence row exists.
 Public Class WorkgroupTests
     Implements IDisposable
