@@ -2381,12 +2381,12 @@ Public Class ProfilView
                 Exit Sub
             End If
 
-            Dim fileBytes() As Byte = IO.File.ReadAllBytes(ofd.FileName)
             Dim fileName As String = IO.Path.GetFileName(ofd.FileName)
             Dim fileExtension As String = IO.Path.GetExtension(ofd.FileName).ToLower()
 
 
             Try
+                Dim fileBytes() As Byte = IO.File.ReadAllBytes(ofd.FileName)
                 Using conn As New MySqlConnection(GetConnectionString())
                     conn.Open()
 
