@@ -16,11 +16,7 @@ Partial Public Class Dashboard
     Inherits System.Windows.Forms.Form
 
     Private Sub loadlocaldatabase()
-        Dim oldControls As List(Of Control) = database_load.Controls.OfType(Of Control)().ToList()
-        database_load.Controls.Clear()
-        For Each oldCtrl As Control In oldControls
-            oldCtrl.Dispose()
-        Next
+        ClearAndDispose(database_load)
         ' 🔹 MySQL veza
 
 

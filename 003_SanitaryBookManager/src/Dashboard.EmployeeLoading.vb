@@ -62,11 +62,7 @@ Partial Public Class Dashboard
     ''' duplicate entries.
     ''' </summary>
     Private Sub LoadEmployeesLocal()
-        Dim oldControls As List(Of Control) = database_load.Controls.OfType(Of Control)().ToList()
-        database_load.Controls.Clear()
-        For Each oldCtrl As Control In oldControls
-            oldCtrl.Dispose()
-        Next
+        ClearAndDispose(database_load)
         Dim dbServer As String = RegistrySecureSettings.ReadStringSecure("DbServer", My.Settings.GlobalServer)
         Dim dbPort As Integer = RegistrySecureSettings.ReadIntSecure("DbPort", 3306)
         Dim dbName As String = RegistrySecureSettings.ReadStringSecure("DbName", "obvevan_healty_book")
@@ -410,11 +406,7 @@ Partial Public Class Dashboard
     ''' which entries a page limit keeps depends on the order the server returns.
     ''' </summary>
     Public Sub LoadEmployees()
-        Dim oldControls As List(Of Control) = database_load.Controls.OfType(Of Control)().ToList()
-        database_load.Controls.Clear()
-        For Each oldCtrl As Control In oldControls
-            oldCtrl.Dispose()
-        Next
+        ClearAndDispose(database_load)
 
         Dim dbServer As String = RegistrySecureSettings.ReadStringSecure("DbServer", "")
         Dim dbPort As Integer = RegistrySecureSettings.ReadIntSecure("DbPort", 3306)

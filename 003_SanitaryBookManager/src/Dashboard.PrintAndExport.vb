@@ -605,11 +605,7 @@ Partial Public Class Dashboard
     ''' end_date puts the soonest expiries first, and MySQL sorts NULL dates before all others.
     ''' </summary>
     Public Sub RefreshLocalFromSession()
-        Dim oldControls As List(Of Control) = database_load.Controls.OfType(Of Control)().ToList()
-        database_load.Controls.Clear()
-        For Each oldCtrl As Control In oldControls
-            oldCtrl.Dispose()
-        Next
+        ClearAndDispose(database_load)
 
         Dim connStr As String = GetConnectionString()
         If String.IsNullOrWhiteSpace(connStr) Then

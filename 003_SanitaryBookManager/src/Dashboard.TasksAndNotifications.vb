@@ -87,14 +87,6 @@ Partial Public Class Dashboard
     End Sub
 
 
-    Private Sub ClearNotificationItems()
-        Dim oldItems = FlowPanelNotif.Controls.OfType(Of Control)().ToArray()
-        FlowPanelNotif.Controls.Clear()
-        For Each c In oldItems
-            c.Dispose()
-        Next
-    End Sub
-
     Private Sub LoadNotifications()
 
         ' In local mode every row is stored under user_id 0. In shared mode rows are filtered by
@@ -102,7 +94,7 @@ Partial Public Class Dashboard
         If IsLocalDatabase Then
             ' The panel is cleared before the connection opens. There is no Try here, so an open
             ' or read error reaches the caller with the list already emptied.
-            ClearNotificationItems()
+            ClearAndDispose(FlowPanelNotif)
             Using conn As New MySqlConnection(GetConnectionString())
                 conn.Open()
                 Dim sql As String =
@@ -128,7 +120,7 @@ Partial Public Class Dashboard
             End Using
         Else
 
-            ClearNotificationItems()
+            ClearAndDispose(FlowPanelNotif)
             Using conn As New MySqlConnection(GetConnectionString())
                 conn.Open()
                 Dim sql As String =
@@ -353,11 +345,7 @@ Partial Public Class Dashboard
 
         ' The previous view is removed before the match. A leaf whose text matches no Case leaves
         ' the area empty.
-        Dim oldViews As List(Of Control) = uccontrolmain.Controls.Cast(Of Control)().ToList()
-        uccontrolmain.Controls.Clear()
-        For Each oldView As Control In oldViews
-            oldView.Dispose()
-        Next
+        ClearAndDispose(uccontrolmain)
         ' Matching is on the exact node text, so renaming a tree node needs the same change here.
         Select Case e.Node.Text
             Case "Water Analysis"
@@ -541,11 +529,7 @@ Partial Public Class Dashboard
     End Sub
 
     Private Sub LinkLabel2_LinkClicked_1(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
-        Dim oldControls As List(Of Control) = database_load.Controls.OfType(Of Control)().ToList()
-        database_load.Controls.Clear()
-        For Each oldCtrl As Control In oldControls
-            oldCtrl.Dispose()
-        Next
+        ClearAndDispose(database_load)
 
         ' The reload source depends on the database mode. Each branch recounts after reloading, so
         ' the total matches the rebuilt list.

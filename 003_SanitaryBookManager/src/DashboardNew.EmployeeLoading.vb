@@ -213,10 +213,7 @@ Partial Public Class DashboardNew
 
 
     Public Sub LoadEmployees()
-        For Each oldCtrl As Control In database_load.Controls.Cast(Of Control)().ToList()
-            oldCtrl.Dispose()
-        Next
-        database_load.Controls.Clear()
+        ClearAndDispose(database_load)
 
         ' 🔒 DB credentials
         Dim DbServer = RegistrySecureSettings.ReadStringSecure("DbServer", "")

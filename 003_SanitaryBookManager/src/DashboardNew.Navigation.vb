@@ -74,16 +74,12 @@ Partial Public Class DashboardNew
     ''' </summary>
     Private Sub netxttoexpire()
         nextexpirepanel.SuspendLayout()
-        Dim oldCards As List(Of Control) = nextexpirepanel.Controls.Cast(Of Control)().ToList()
-        nextexpirepanel.Controls.Clear()
-        For Each oldControl As Control In oldCards
-            Dim oldCard As NextExpireUC = TryCast(oldControl, NextExpireUC)
-            If oldCard IsNot Nothing AndAlso oldCard.picUser.Image IsNot Nothing Then
-                Dim oldImage As Image = oldCard.picUser.Image
-                oldCard.picUser.Image = Nothing
-                oldImage.Dispose()
-            End If
-            oldControl.Dispose()
+        ' The cards' pictures are their own copies, so they go with the cards.
+        Dim oldImages As List(Of Image) = nextexpirepanel.Controls.OfType(Of NextExpireUC)().
+            Select(Function(card) card.picUser.Image).Where(Function(img) img IsNot Nothing).ToList()
+        ClearAndDispose(nextexpirepanel)
+        For Each oldImage As Image In oldImages
+            oldImage.Dispose()
         Next
 
         Dim candidates As New List(Of Tuple(Of sqldatabaselist, Date, Integer))
@@ -451,11 +447,7 @@ Partial Public Class DashboardNew
             Exit Sub
         End If
         ' Only one section view is kept in the panel at a time.
-        Dim oldViews As List(Of Control) = uccontrolmain.Controls.Cast(Of Control)().ToList()
-        uccontrolmain.Controls.Clear()
-        For Each oldView As Control In oldViews
-            oldView.Dispose()
-        Next
+        ClearAndDispose(uccontrolmain)
 
         ' Cases match the node text exactly, so renaming a tree node without changing its case
         ' here stops that section from opening.

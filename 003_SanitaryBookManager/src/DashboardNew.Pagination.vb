@@ -423,10 +423,7 @@ Partial Public Class DashboardNew
     Private Sub LoadEmployeesLocal()
         ' The list is cleared before connecting, so after any error it stays empty instead of
         ' showing old rows.
-        For Each oldCtrl As Control In database_load.Controls.Cast(Of Control)().ToList()
-            oldCtrl.Dispose()
-        Next
-        database_load.Controls.Clear()
+        ClearAndDispose(database_load)
         Dim connStr As String = GetConnectionString()
 
         Try

@@ -201,12 +201,7 @@ Public Class FDetails
             End If
 
             Me.fhistory_floatpanel.SuspendLayout()
-            Dim oldRows(Me.fhistory_floatpanel.Controls.Count - 1) As Control
-            Me.fhistory_floatpanel.Controls.CopyTo(oldRows, 0)
-            Me.fhistory_floatpanel.Controls.Clear()
-            For Each oldRow As Control In oldRows
-                oldRow.Dispose()
-            Next
+            ClearAndDispose(Me.fhistory_floatpanel)
 
             Dim count As Integer = 0
             For Each hbId As Integer In healthBookIds

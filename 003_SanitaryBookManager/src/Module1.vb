@@ -51,6 +51,18 @@ Module Module1
         WaterAnalysis
     End Enum
 
+    ''' <summary>
+    ''' Takes every control off the panel and disposes it, so a list that is rebuilt does not keep
+    ''' the old rows' window handles.
+    ''' </summary>
+    Public Sub ClearAndDispose(panel As Control)
+        Dim oldControls As List(Of Control) = panel.Controls.Cast(Of Control)().ToList()
+        panel.Controls.Clear()
+        For Each oldControl As Control In oldControls
+            oldControl.Dispose()
+        Next
+    End Sub
+
     Public Sub AddNotification(userId As Integer, level As String, message As String)
         Try
             Using conn As New MySqlConnection(GetConnectionString())

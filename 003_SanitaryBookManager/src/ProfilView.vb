@@ -184,10 +184,7 @@ Public Class ProfilView
     ''' </summary>
     Public Sub LoadHistory()
         ' Očisti prethodne stavke
-        While flpHistory.Controls.Count > 0
-            flpHistory.Controls(0).Dispose()
-        End While
-        flpHistory.Controls.Clear()
+        ClearAndDispose(flpHistory)
 
         ' Uzmem ID restrikcije iz prethodne forme
         Dim hbId As Integer = Me.HealthBookId
@@ -1842,9 +1839,7 @@ Public Class ProfilView
     ''' Days left follows the same rule as in Load.
     ''' </summary>
     Private Sub LoadProfile1(hbId As Integer)
-        While flpHistory.Controls.Count > 0
-            flpHistory.Controls(0).Dispose()
-        End While
+        ClearAndDispose(flpHistory)
 
         Dim server As String = RegistrySecureSettings.ReadStringSecure("DbServer", My.Settings.GlobalServer)
         Dim port As Integer = RegistrySecureSettings.ReadIntSecure("DbPort", 3306)
