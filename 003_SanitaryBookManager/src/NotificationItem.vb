@@ -17,9 +17,6 @@ Public Class NotificationItem
 
     Private CreatedTime As DateTime
 
-    ' Set by DeleteNotification when the delete command ran without error
-    Private deleteSucceeded As Boolean
-
     Public Sub New(id As Integer, level As String, message As String, createdAt As DateTime)
         InitializeComponent()
 
@@ -82,9 +79,8 @@ Public Class NotificationItem
     Private Sub Guna2Button13_Click(sender As Object, e As EventArgs)
     End Sub
 
-    ' Delete from database
-    Private Sub DeleteNotification(id As Integer)
-        deleteSucceeded = False
+    ' Delete from database; says whether the delete command ran without error
+    Private Function DeleteNotification(id As Integer) As Boolean
         Try
             Using conn As New MySqlConnection(GetConnectionString())
                 conn.Open()
@@ -94,24 +90,22 @@ Public Class NotificationItem
                     cmd.Parameters.AddWithValue("@id", id)
                     cmd.Parameters.AddWithValue("@uid", If(IsLocalDatabase, 0, LoggedInUserID))
                     cmd.ExecuteNonQuery()
-                    deleteSucceeded = True
+                    Return True
                 End Using
             End Using
         Catch ex As Exception
             MessageBox.Show("Error deleting notification: " & ex.Message)
         End Try
-    End Sub
+        Return False
+    End Function
 
     ''' <summary>
     ''' DeleteNotification shows its own errors and never throws; the parent is told to remove the
     ''' control only when the delete went through.
     ''' </summary>
     Private Sub Guna2Button1_Click(sender As Object, e As EventArgs) Handles btnDeleteNotification.Click
-        ' Delete from DB
-        DeleteNotification(NotificationId)
-
-        ' Raise event to parent so it can remove this control
-        If deleteSucceeded Then RaiseEvent NotificationDeleted(Me, EventArgs.Empty)
+        ' Delete from DB, then raise event to parent so it can remove this control
+        If DeleteNotification(NotificationId) Then RaiseEvent NotificationDeleted(Me, EventArgs.Empty)
     End Sub
 
     Private Sub refreshTimer_Tick(sender As Object, e As EventArgs) Handles refreshTimer.Tick
