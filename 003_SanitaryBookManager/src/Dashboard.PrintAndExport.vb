@@ -107,7 +107,7 @@ Partial Public Class Dashboard
                 ' The admin report is built after the user loop and lists every expiring user,
                 ' including those whose mail was skipped or failed. If the PDF could not be
                 ' created, generatedPdfPath is Nothing, the Attachment constructor throws, and
-                ' this block ends with no message or log entry.
+                ' the failure is logged like a user's.
                 Using adminMail As New MailMessage()
                     adminMail.From = New MailAddress(MailConfig.DefaultFromAddress())
                     adminMail.To.Add(My.Settings.admin_mail)
@@ -122,6 +122,9 @@ Partial Public Class Dashboard
 
                 End Using
             Catch ex As Exception
+                If log_list IsNot Nothing Then
+                    log_list.Items.Add("❌ Failed to send expiration PDF to administrator: " & ex.Message)
+                End If
             End Try
         End Using
     End Sub
