@@ -75,11 +75,11 @@ Public Class Add_Employee
 
     End Sub
     ''' <summary>
-    ''' Empty text keeps the box open and leaves the setting unchanged. The designer's MaxLength of
-    ''' 3 caps the entry at three characters.
+    ''' Empty or non-numeric text keeps the box open and leaves the setting unchanged. The
+    ''' designer's MaxLength of 3 caps the entry at three characters.
     ''' </summary>
     Private Sub changeday_MouseLeave(sender As Object, e As EventArgs) Handles changeday.MouseLeave
-        If changeday.Text = "" Then
+        If changeday.Text = "" OrElse Not IsNumeric(changeday.Text) Then
             Exit Sub
         End If
         changeday.Visible = False

@@ -23,6 +23,12 @@ Public Class EmployeeTests
                 profile.Show()
                 form.Show(profile)
 
+                ' A day count that is not a number is not taken.
+                Dim days = Find(form, "changeday")
+                days.Text = "abc"
+                Raise(days, "OnMouseLeave", EventArgs.Empty)
+                Assert.Equal(180, Sanitary_Book_Manager.My.Settings.days)
+
                 FillEmployee(form, "", "1234567890123")
                 form.edit_saveed.PerformClick()
                 Assert.Equal("Please insert all required fields...", dialogs.Messages.Last())
