@@ -63,11 +63,9 @@ Partial Public Class Dashboard
 
                             Dim firstName As String = reader("first_name").ToString()
                             Dim lastName As String = reader("last_name").ToString()
-                            ' A NULL start_date or end_date makes Convert.ToDateTime throw. The
-                            ' outer Catch then shows the message, and the rows added so far stay
-                            ' in the panel.
-                            Dim startDate As DateTime = Convert.ToDateTime(reader("start_date"))
-                            Dim endDate As DateTime = Convert.ToDateTime(reader("end_date"))
+                            ' A NULL start_date or end_date is read as DateTime.MinValue.
+                            Dim startDate As DateTime = If(reader.IsDBNull(reader.GetOrdinal("start_date")), DateTime.MinValue, Convert.ToDateTime(reader("start_date")))
+                            Dim endDate As DateTime = If(reader.IsDBNull(reader.GetOrdinal("end_date")), DateTime.MinValue, Convert.ToDateTime(reader("end_date")))
                             Dim userEmail As String = reader("user_email").ToString()
                             Dim StatusNr As String = reader("status").ToString()
                             Dim commentNr As String = reader("comment").ToString()

@@ -453,8 +453,8 @@ Partial Public Class Dashboard
                             Dim lastName As String = reader("last_name").ToString()
 
 
-                            Dim startData As DateTime = Convert.ToDateTime(reader("start_date"))
-                            Dim enddata As DateTime = Convert.ToDateTime(reader("end_date"))
+                            Dim startData As DateTime = If(reader.IsDBNull(reader.GetOrdinal("start_date")), DateTime.MinValue, Convert.ToDateTime(reader("start_date")))
+                            Dim enddata As DateTime = If(reader.IsDBNull(reader.GetOrdinal("end_date")), DateTime.MinValue, Convert.ToDateTime(reader("end_date")))
 
                             Dim userEmail As String = reader("user_email").ToString()
 

@@ -379,9 +379,8 @@ Partial Public Class DashboardNew
     End Sub
 
     ''' <summary>
-    ''' Unlike LoadEmployees, rows come unsorted and only picture is checked for NULL. A NULL
-    ''' start_date or end_date makes Convert.ToDateTime throw, which ends the loop with the message
-    ''' box and leaves the rows read so far in the panel.
+    ''' Unlike LoadEmployees, rows come unsorted. A NULL start_date or end_date is read as
+    ''' DateTime.MinValue.
     ''' </summary>
     Private Sub loadlocaldatabase()
         database_load.Controls.Clear()
@@ -427,8 +426,8 @@ Partial Public Class DashboardNew
 
                             Dim firstName As String = reader("first_name").ToString()
                             Dim lastName As String = reader("last_name").ToString()
-                            Dim startDate As DateTime = Convert.ToDateTime(reader("start_date"))
-                            Dim endDate As DateTime = Convert.ToDateTime(reader("end_date"))
+                            Dim startDate As DateTime = If(reader.IsDBNull(reader.GetOrdinal("start_date")), DateTime.MinValue, Convert.ToDateTime(reader("start_date")))
+                            Dim endDate As DateTime = If(reader.IsDBNull(reader.GetOrdinal("end_date")), DateTime.MinValue, Convert.ToDateTime(reader("end_date")))
                             Dim email As String = reader("user_email").ToString()
                             Dim statuss As String = reader("status").ToString()
                             Dim komentari As String = reader("comment").ToString()
