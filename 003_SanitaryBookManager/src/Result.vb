@@ -84,11 +84,11 @@ Public Class Result
             Dim searchText As String = searchtxt.Text.Trim()
             ' Empty or whitespace-only text clears the list and runs no query.
             If searchText = "" Then
-                FlowPanelResults.Controls.Clear()
+                ClearAndDispose(FlowPanelResults)
                 Return
             End If
 
-            FlowPanelResults.Controls.Clear()
+            ClearAndDispose(FlowPanelResults)
             Dim conStr As String = GetConnectionString()
 
             Try
@@ -135,11 +135,11 @@ Public Class Result
 
             Dim searchText As String = searchtxt.Text.Trim()
             If searchText = "" Then
-                FlowPanelResults.Controls.Clear()
+                ClearAndDispose(FlowPanelResults)
                 Return
             End If
 
-            FlowPanelResults.Controls.Clear()
+            ClearAndDispose(FlowPanelResults)
             Dim conStr As String = GetConnectionString()
 
             Try

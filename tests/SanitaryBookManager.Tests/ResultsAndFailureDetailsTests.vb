@@ -22,7 +22,9 @@ Public Class ResultsAndFailureDetailsTests
                     form.searchtxt.Focus()
 
                     Assert.Equal({CInt(groupBook)}, Search(form, token.Substring(2, 6)))
+                    Dim found = form.FlowPanelResults.Controls(0)
                     Assert.Empty(Search(form, token & "x"))
+                    Assert.True(found.IsDisposed)
                     Module1.IsLocalDatabase = True
                     Assert.Equal({CInt(localBook)}, Search(form, token.Substring(2, 6)))
                     Module1.IsLocalDatabase = False
