@@ -133,6 +133,38 @@ Public Class OldDashboardTests
     End Sub
 
     <Fact>
+    Public Sub TheRefreshListsABookWithoutDates()
+        WithDashboard(
+            Sub(dashboard, userId)
+                Execute("INSERT INTO health_books (user_id, first_name, last_name) VALUES (@p0, 'Bez', 'Datuma')", userId)
+                Using dialogs As New DialogAnswers()
+                    dashboard.refresh_btn.PerformClick()
+                    Assert.Empty(dialogs.Messages)
+                End Using
+                Assert.Contains("Bez Datuma", Rows(dashboard).Select(Function(r) r.fullname.Text))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheAlertMailsTheExpiringHolderAndLogsAnAdminReportThatCannotBeSent()
+        Using sink As New SmtpSink(), mailSettings As New SavedMailSettings(sink.Port)
+            Sanitary_Book_Manager.My.Settings.admin_mail = ""
+            WithDashboard(
+                Sub(dashboard, userId)
+                    AddBook(userId, "Soon Petrovic", 10)
+                    Using dialogs As New DialogAnswers()
+                        Click(Member(Of Control)(dashboard, "btnSendNotifications"))
+                    End Using
+                    Dim log = dashboard.log_list.Items.Cast(Of Object)().Select(Function(i) i.ToString()).ToList()
+                    Assert.Equal(2, log.Count)
+                    Assert.Equal("✅ [SEND] Soon Petrovic - book@example.test", log(0))
+                    Assert.StartsWith("❌ Failed to send expiration PDF to administrator: ", log(1))
+                    Assert.Equal({"book@example.test"}, sink.Recipients)
+                End Sub)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TheStatusLineWarnsWhileTheGlobalServerCannotBeReached()
         WithDashboard(
             Sub(dashboard, userId)
